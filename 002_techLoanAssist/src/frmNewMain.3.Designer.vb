@@ -1,0 +1,55 @@
+Partial Class frmNewMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblCust As System.Windows.Forms.Label
+    Friend WithEvents flwCust As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuAddCust As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuCustList As System.Windows.Forms.LinkLabel
+    Friend WithEvents tlpMnuIssue As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlRcpt As System.Windows.Forms.Panel
+    Friend WithEvents picRcpt As System.Windows.Forms.PictureBox
+    Friend WithEvents lblRcpt As System.Windows.Forms.Label
+    Friend WithEvents flwRcpt As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuIssue As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuIssueLst As System.Windows.Forms.LinkLabel
+    Friend WithEvents tlpMnuDep As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlBill As System.Windows.Forms.Panel
+    Friend WithEvents picBill As System.Windows.Forms.PictureBox
+    Friend WithEvents lblBill As System.Windows.Forms.Label
+    Friend WithEvents flwBill As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuDeposite As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuDepList As System.Windows.Forms.LinkLabel
+    Friend WithEvents tlpMnuPDC As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlRtLoan As System.Windows.Forms.Panel
+    Friend WithEvents picRtLoan As System.Windows.Forms.PictureBox
+    Friend WithEvents lblRtLoan As System.Windows.Forms.Label
+    Friend WithEvents flwRtLoan As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuAddPDC As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuRtLoanLst As System.Windows.Forms.LinkLabel
+    Friend WithEvents tlpMnuBnk As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlBnk As System.Windows.Forms.Panel
+    Friend WithEvents picBnk As System.Windows.Forms.PictureBox
+    Friend WithEvents lblBnk As System.Windows.Forms.Label
+    Friend WithEvents flwBnk As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuAddBnk As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuBnkList As System.Windows.Forms.LinkLabel
+    Friend WithEvents picSetting As System.Windows.Forms.PictureBox
+    Friend WithEvents picChange As System.Windows.Forms.PictureBox
+    Friend WithEvents picUser As System.Windows.Forms.PictureBox
+    Friend WithEvents TimerMenu As System.Windows.Forms.Timer
+    Friend WithEvents tlpMnuChqBk As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents picRcdBill As System.Windows.Forms.PictureBox
+    Friend WithEvents lblChqBk As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents mnuNewChq As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuChqList As System.Windows.Forms.LinkLabel
+    Friend WithEvents timDateTime As System.Windows.Forms.Timer
+    Friend WithEvents tlpMnuRpt As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents lblRpt As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents ChqToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddChqToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChqLstToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,463 @@
+Imports System.Data
+Imports Microsoft.VisualBasic
+Imports CrystalDecisions.CrystalReports.Engine
+Imports System.Data.OleDb
+Partial Public Class frmNewMain
+    Inherits System.Windows.Forms.Form
+
+    Public Sub WorkingDatesChecking()
+
+        Dim cmd As OleDbCommand
+        Dim adp As OleDbDataAdapter
+        Dim ds As DataSet
+        Dim strToYear As Integer
+        Dim strWrkYrVal As String = ""
+        Dim strWrkStatus As String = ""
+        Dim strWorkingYrForApplication As String = ""
+        Dim i As Integer
+        cmd = New OleDbCommand
+        adp = New OleDbDataAdapter
+        ds = New DataSet
+        i = 0
+        Try
+            ' con is shared across methods, so it is closed and then reopened to guarantee a fresh
+            ' open state.
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            cmd.CommandText = "Select * from Working_dates where User_Id=?"
+            cmd.Parameters.AddWithValue("@User_Id", strLoginID)
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "Working_dates")
+            ' Only the first row for the user is read, because i is always 0 here.
+            If i <= ds.Tables("Working_dates").Rows.Count - 1 Then
+                strWrkYrVal = ds.Tables("Working_dates").Rows(i).Item(0)
+                ' Any value not listed leaves strToYear at 0, and lblWorkYr unchanged.
+                If strWrkYrVal = "2012/13" Then
+                    strToYear = 2012
+                    lblWorkYr.Text = "Working On : 2012 to 2013"
+                ElseIf strWrkYrVal = "2013/14" Then
+                    strToYear = 2013
+                    lblWorkYr.Text = "Working On : 2013 to 2014"
+                ElseIf strWrkYrVal = "2014/15" Then
+                    strToYear = 2014
+                    lblWorkYr.Text = "Working On : 2014 to 2015"
+                ElseIf strWrkYrVal = "2015/16" Then
+                    strToYear = 2015
+                    lblWorkYr.Text = "Working On : 2015 to 2016"
+                ElseIf strWrkYrVal = "2016/17" Then
+                    strToYear = 2016
+                    lblWorkYr.Text = "Working On : 2016 to 2017"
+                ElseIf strWrkYrVal = "2017/18" Then
+                    strToYear = 2017
+                    lblWorkYr.Text = "Working On : 2017 to 2018"
+                ElseIf strWrkYrVal = "2018/19" Then
+                    strToYear = 2018
+                    lblWorkYr.Text = "Working On : 2018 to 2019"
+                ElseIf strWrkYrVal = "2019/20" Then
+                    strToYear = 2019
+                    lblWorkYr.Text = "Working On : 2019 to 2020"
+                End If
+
+
+                strWrkStatus = ds.Tables("Working_dates").Rows(i).Item(1)
+
+                If strWrkStatus = "Enabled" Then
+                    ' strToYear is the start year. A working year that starts before the current
+                    ' calendar year asks for a date, unless strChkedWrkDates is already set.
+                    If strToYear < CInt(Date.Today.Year) Then
+
+                        If strChkedWrkDates = "" Then
+                            frmSelectDate.ShowDialog(Me)
+                        End If
+
+                    End If
+                Else
+                    ' January to March belong to the financial year that began in the previous
+                    ' calendar year. So a date in February 2024 yields 2023 as the start year.
+                    If Date.Today.Month <= 3 Then
+                        Dim strToYrInt As Integer
+                        strToYrInt = Val(DateTime.Today.Year) - 1
+                        strWorkingYrForApplication = strToYrInt
+
+                    Else
+                        strWorkingYrForApplication = Date.Today.Year
+                    End If
+
+                    ' The year string is built as start year, a slash, then the last two digits
+                    ' plus one. For example, 2024 gives "24", then 25, so the result is "2024/25".
+                    strWorkingYrForApplication = strWorkingYrForApplication & "/" & Val(strWorkingYrForApplication.Substring(2, 2)) + 1
+
+                    cmd.CommandText = "Update Working_dates set wrk_dts=? where User_Id=?"
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@wrk_dts", strWorkingYrForApplication)
+                    cmd.Parameters.AddWithValue("@User_Id", strLoginID)
+                    cmd.ExecuteNonQuery()
+                    strInvYear = strWorkingYrForApplication
+                    strEnableWorkIng = "Updated"
+
+                End If
+
+                ' The non-Enabled branch has just set strEnableWorkIng, so the prompt is skipped
+                ' after that branch.
+                If strEnableWorkIng = "" Then
+                    frmSelectDate.ShowDialog(Me)
+                End If
+
+            Else
+                ' With no Working_dates row for the user, the dialog is the only way a working
+                ' year gets chosen.
+                If strEnableWorkIng = "" Then
+                    frmSelectDate.ShowDialog(Me)
+                End If
+
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+
+#Region "show data"
+    Sub showDataOnLables()
+        Try
+            Dim cmd As New OleDbCommand
+            Dim ds As New DataSet
+            Dim adp As New OleDbDataAdapter
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            Dim bounceCount, clearCount As Integer
+            Dim cancelled, totPrcess As Integer
+            bounceCount = 0
+            clearCount = 0
+            cancelled = 0
+            totPrcess = 0
+
+            cmd.Connection = con
+            ' Access date literals inside # are read as month/day/year, so the MM/dd/yyyy format
+            ' is required whatever the locale. In Process counts cheques dated up to today, while
+            ' the later counts match StatusDate to today exactly.
+            cmd.CommandText = "select count(DepositeID) as INProcess from Deposite_Entry_tb where Status='In Process' and Payment_type='Cheque' and ChequeDate<=#" & Format(Date.Today, "MM/dd/yyyy") & "# "
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "LabelDtls")
+            If ds.Tables("LabelDtls").Rows.Count - 1 >= 0 Then
+                totPrcess = Val(ds.Tables("LabelDtls").Rows(0).Item("INProcess").ToString)
+            End If
+            ' The rows are cleared so that the next Fill into "LabelDtls" starts empty, and
+            ' Rows(0) then holds the new count instead of the first query's row.
+            ds.Tables("LabelDtls").Rows.Clear()
+
+            cmd.CommandText = "select count(DepositeID) as InClear from Deposite_Entry_tb where Status='Clear' and Payment_type='Cheque' and StatusDate=#" & Format(Date.Today, "MM/dd/yyyy") & "# "
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "LabelDtls")
+            If ds.Tables("LabelDtls").Rows.Count - 1 >= 0 Then
+                clearCount = Val(ds.Tables("LabelDtls").Rows(0).Item("InClear").ToString)
+            End If
+            ds.Tables("LabelDtls").Rows.Clear()
+
+            cmd.CommandText = "select count(DepositeID) as INCANCELLED from Deposite_Entry_tb where Status='Cancelled' and Payment_type='Cheque' and StatusDate=#" & Format(Date.Today, "MM/dd/yyyy") & "# "
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "LabelDtls")
+            If ds.Tables("LabelDtls").Rows.Count - 1 >= 0 Then
+                cancelled = Val(ds.Tables("LabelDtls").Rows(0).Item("INCANCELLED").ToString)
+            End If
+            ds.Tables("LabelDtls").Rows.Clear()
+
+            cmd.CommandText = "select count(DepositeID) as INBounce from Deposite_Entry_tb where Status='Bounce' and Payment_type='Cheque' and StatusDate=#" & Format(Date.Today, "MM/dd/yyyy") & "# "
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "LabelDtls")
+            If ds.Tables("LabelDtls").Rows.Count - 1 >= 0 Then
+                bounceCount = Val(ds.Tables("LabelDtls").Rows(0).Item("INBounce").ToString)
+            End If
+            ds.Tables("LabelDtls").Rows.Clear()
+
+
+            lblShowDlyClear.Text = Val(clearCount)
+            lblShowTotalProcess.Text = Val(totPrcess)
+            lblShowBounce.Text = Val(bounceCount)
+
+            cmd.CommandText = "select count(Issu_ChqID) as issued from IssueCheque_Entry_tb where Status='Issued'  and Cheque_Date<=#" & Format(Date.Today, "MM/dd/yyyy") & "#"
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "issued")
+            If ds.Tables("issued").Rows.Count - 1 >= 0 Then
+                lblShowIssuedChq.Text = ds.Tables("issued").Rows(0).Item("issued").ToString
+            End If
+            ds.Tables("issued").Rows.Clear()
+
+            ds.Dispose()
+            con.Close()
+        Catch ex As Exception
+
+        End Try
+
+
+    End Sub
+#End Region
+
+    Private Sub frmNewMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim wid, hi As Integer
+        wid = Screen.PrimaryScreen.Bounds.Width - 10
+        hi = Screen.PrimaryScreen.Bounds.Height - 40
+
+        Me.Size = New Size(wid, hi)
+        Dim leftWid, hgt As Integer
+        Dim leftLbl As Integer
+        ' With the requested size applied, this is 10 and 5, giving a small offset. Location is
+        ' set again from the working area further down.
+        leftWid = wid + 10 - Me.Width
+        hgt = hi + 5 - Me.Height
+        Me.Location = New Point(leftWid / 2, hgt / 2)
+
+        pnlAllCont.Size = New Size(wid - 80, hi - 150)
+        pnlModeDetails.Size = New Size(pnlTop.Width, pnlModeDetails.Height)
+
+        leftLbl = lblCompNm.Left + lblCompNm.Width
+        lblVersion.Text = "Version : " & Application.ProductVersion
+        lblLogNm.Text = "Hi, " & strLoginNm
+        showDataOnLables()
+
+        TodaysDay = DateTime.Now.DayOfWeek.ToString
+        lblVersion.Text = "Version : " & Application.ProductVersion
+        getSMTPSetting()
+        ' The day, short month and two-digit year are stored as strings for the backup logic.
+        strDateBKUP = Convert.ToString(Format(Date.Today, "dd"))
+        strMonthBKUP = Convert.ToString(Format(Date.Today, "MMM"))
+        strYearBKUP = Convert.ToString(Format(Date.Today, "yy"))
+
+        ' The auto-backup timer fires every 5000 ms, which is 5 seconds.
+        timAutoBk.Interval = 5000
+        timAutoBk.Start()
+
+        lblDate.Text = Format(Date.Today, "dd/MM/yyyy")
+        lblDay.Text = Format(Date.Today, "dddd")
+
+
+        ' The select is a probe for the IssueType column. If it fails, the database is treated as
+        ' having the older schema, and the Catch block upgrades it.
+        Dim CmdDayChk As OleDbCommand
+        CmdDayChk = New OleDbCommand
+        Try
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            CmdDayChk.Connection = con
+            CmdDayChk.CommandText = "Select IssueType from IssueCheque_Entry_tb"
+            CmdDayChk.ExecuteReader()
+            con.Close()
+        Catch ex As Exception
+            ' The statements run in order inside one Try, so the first one that fails stops all
+            ' the rest, including the default-value updates.
+            Try
+
+                If con.State <> 0 Then con.Close()
+                con.Open()
+                CmdDayChk.Connection = con
+                CmdDayChk.CommandText = "ALTER TABLE IssueCheque_Entry_tb ADD COLUMN IssueType Text(100)"
+                CmdDayChk.ExecuteNonQuery()
+                CmdDayChk.CommandText = "ALTER TABLE Comapany_General_Setting_tb ADD COLUMN PopUpNegative Text(100)"
+                CmdDayChk.ExecuteNonQuery()
+                CmdDayChk.CommandText = "ALTER TABLE Company_Details_tb ADD COLUMN PortraitCryNm Text(100)"
+                CmdDayChk.ExecuteNonQuery()
+                CmdDayChk.CommandText = "ALTER TABLE Company_Details_tb ADD COLUMN LandScapCryNm Text(100)"
+                CmdDayChk.ExecuteNonQuery()
+                ' The new columns are empty on existing rows, so every row is given a default
+                ' value.
+                CmdDayChk.CommandText = "Update IssueCheque_Entry_tb set IssueType='Cheque'"
+                CmdDayChk.ExecuteNonQuery()
+                CmdDayChk.CommandText = "Update Comapany_General_Setting_tb set PopUpNegative='False'"
+                CmdDayChk.ExecuteNonQuery()
+                CmdDayChk.CommandText = "Update Company_Details_tb set PortraitCryNm='cryChqPortrait',LandScapCryNm='cryChqLandscap'"
+                CmdDayChk.ExecuteNonQuery()
+                con.Close()
+            Catch ex1 As Exception
+
+            End Try
+
+
+        End Try
+
+        ' At -80 the panel sits above the visible area.
+        pnlModeDetails.Location = New Point(0, -80)
+        strLicMsg = ""
+        ' LicenceDtls runs off the UI thread. FillDelegateData starts a fresh thread in the same
+        ' way when strLicMsg is empty or after an invalid key is deleted.
+        t1 = New Threading.Thread(AddressOf callFunOfFromThread)
+        t1.Start()
+        Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
+        Me.Top = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2
+        AddHandler picClose.MouseEnter, AddressOf picClose_MouseEnter
+        AddHandler picClose.MouseLeave, AddressOf picClose_MouseLeave
+        TimerMenu.Stop()
+        lblTime.Text = Format(TimeOfDay, "HH:mm")
+        lblTime.Font = New Font(lblTime.Font, FontStyle.Underline)
+        timDateTime.Start()
+        ' 38 is the collapsed height for each menu panel.
+        tlpMnuCust.Height = 38
+        tlpMnuDep.Height = 38
+        tlpMnuBnk.Height = 38
+        tlpMnuIssue.Height = 38
+        tlpMnuPDC.Height = 38
+        tlpMnuWIth.Height = 38
+        ' The click handler is given Nothing for its event arguments, so it must not read e.
+        picCust_MouseClick(sender, Nothing)
+        ' This runs after the schema upgrade above, because it reads PortraitCryNm, LandScapCryNm
+        ' and PopUpNegative, which that upgrade adds to older databases.
+        GetcmpDtls()
+    End Sub
+#Region "getSettingfromcompanyTable"
+
+    Friend Sub getSMTPSetting()
+        Dim cmd As New OleDbCommand
+        Dim ds As New DataSet
+        Dim adp As New OleDbDataAdapter
+        Try
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            cmd.CommandText = "select * from SMTPdata_tb"
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "SMTPdata_tb")
+            ' With no settings row, Rows(0) throws, and the SMTP globals keep their earlier
+            ' values.
+            strSMTP = ds.Tables("SMTPdata_tb").Rows(0).Item("SMTP_Value").ToString
+            strSMTPPortNo = ds.Tables("SMTPdata_tb").Rows(0).Item("Port_No").ToString
+            strSMTPEmail = ds.Tables("SMTPdata_tb").Rows(0).Item("Email_From").ToString
+            strSMTPPass = ds.Tables("SMTPdata_tb").Rows(0).Item("Email_Pass").ToString
+            ds.Tables("SMTPdata_tb").Rows.Clear()
+            con.Close()
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+    Private Sub timRmder_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timRmder.Tick
+        ' The timer is stopped while the reminder thread runs. RmndrDelgateData restarts it, so
+        ' only one check is ever in flight.
+        timRmder.Stop()
+        tRmdr = New Threading.Thread(AddressOf callFunOfForRmnder)
+        tRmdr.Start()
+    End Sub
+    Private Sub callFunOfForRmnder()
+        getTDSREminder()
+        t1.Abort()
+    End Sub
+    Private Sub getTDSREminder()
+        ' A reminder is shown when some receipt has an applicable value other than 'None' or empty
+        ' and has no matching row in this company's _Applicable_tb. Both table names are prefixed
+        ' with strCmpId.
+        If isNoPresent("Rcpt_No", strCmpId & "_Recpt_Details_tb", "Rcpt_Applicable not in('None','') and Rcpt_No not in(select Rcpt_No from " & strCmpId & "_Applicable_tb)") Then
+            bTDSRMD = True
+        Else
+            bTDSRMD = False
+        End If
+        ' picRmdr and timRmder belong to the UI thread, so the update is marshalled there through
+        ' Invoke.
+        lblReminder.Invoke(New RmderMain(AddressOf RmndrDelgateData))
+    End Sub
+    Private Sub RmndrDelgateData()
+        If bTDSRMD Then
+            picRmdr.Visible = True
+        Else
+            picRmdr.Visible = False
+        End If
+        ' 50000 ms sets a 50-second wait between reminder checks.
+        timRmder.Interval = 50000
+        timRmder.Start()
+    End Sub
+#End Region
+
+    Private Sub callFunOfFromThread()
+
+        LicenceDtls()
+
+        t1.Abort()
+
+    End Sub
+    Private Sub FillDelegateData()
+        frmMessgage.strMsgType = "Warning"
+        frmMessgage.strMsgButton = "Diff"
+        frmMessgage.btnClose.Visible = False
+        frmMessgage.btnOk.Visible = True
+        frmMessgage.btnOk.Text = "Ok"
+        If strLicMsg = "Invalid" Then
+            frmMessgage.lblMessage.Text = "Invalid Licence Key"
+
+            frmMessgage.ShowDialog(Me)
+            Dim cmd As New OleDbCommand
+            Try
+                ' This uses con1, not the shared con, to delete the key row for this company
+                ' before the check runs again.
+                If con1.State <> 0 Then con1.Close()
+                con1.Open()
+                cmd.Connection = con1
+                cmd.CommandText = "Delete From SerialKey_tb where CompId=?"
+                cmd.Parameters.AddWithValue("@CompId", strCmpId)
+
+                cmd.ExecuteNonQuery()
+                t1 = New Threading.Thread(AddressOf callFunOfFromThread)
+                t1.Start()
+            Catch ex As Exception
+
+            End Try
+
+
+        ElseIf strLicMsg = "SysDt" Then
+            frmMessgage.strMsgType = "Warning"
+            frmMessgage.lblMessage.Text = "Please Change System Date"
+            frmMessgage.ShowDialog(Me)
+
+        End If
+        ' An empty message, like "Invalid" above, restarts the licence check. "SysDt" or any other
+        ' text does not.
+        If strLicMsg = "" Then
+            t1 = New Threading.Thread(AddressOf callFunOfFromThread)
+            t1.Start()
+        End If
+        TimerProgressive.Start()
+        lblTrialDaysLeft.Text = strLicMsg
+
+    End Sub
+
+    Friend Sub GetcmpDtls()
+        Dim cmd As New OleDbCommand
+        Dim ds As New DataSet
+        Dim adp As New OleDbDataAdapter
+        Try
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            ' One joined row per company is expected. With no row, Rows(0) throws before any
+            ' global is assigned.
+            cmd.CommandText = "select * from Company_Details_tb c,Comapany_General_Setting_tb cg where c.CompId= cg.CompId and c.CompId=?"
+            cmd.Parameters.AddWithValue("@CompId", strCmpId)
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "Comp_dtls")
+            strCmpName = ds.Tables("Comp_dtls").Rows(0).Item("Company_Name").ToString
+            lblCompNm.Text = strCmpName
+            strCmpAdd = ds.Tables("Comp_dtls").Rows(0).Item("Company_Address").ToString
+            strCryPortNm = ds.Tables("Comp_dtls").Rows(0).Item("PortraitCryNm").ToString
+            strCryLandNm = ds.Tables("Comp_dtls").Rows(0).Item("LandScapCryNm").ToString
+            strSave = ds.Tables("Comp_dtls").Rows(0).Item("SaveAllow").ToString
+            strAllwEsc = ds.Tables("Comp_dtls").Rows(0).Item("EscapAllow").ToString
+            strChkSettSign = ds.Tables("Comp_dtls").Rows(0).Item("SignAllow").ToString
+            strSignOnCheque = ds.Tables("Comp_dtls").Rows(0).Item("chq_text").ToString
+            strChkBalAmt = ds.Tables("Comp_dtls").Rows(0).Item("ShowBal").ToString
+            strChkUpper = ds.Tables("Comp_dtls").Rows(0).Item("PrintUpperCase").ToString
+            strChkSettParty = ds.Tables("Comp_dtls").Rows(0).Item("Auto_Create").ToString
+            strPrintMode = ds.Tables("Comp_dtls").Rows(0).Item("PrintMode").ToString
+            strChkAllowNegative = ds.Tables("Comp_dtls").Rows(0).Item("PopUpNegative").ToString
+
+
+            ds.Tables("Comp_dtls").Rows.Clear()
+            ds.Dispose()
+            adp.Dispose()
+            con.Close()
+        Catch ex As Exception
+
+        End Try
+
+
+
+    End Sub
+
+End Class

@@ -1,0 +1,24 @@
+Imports System.Data.OleDb
+Module mdlDelete
+    Public Function deleData(ByVal tableNM As String, ByVal ColumnNM As String) As Boolean
+        Dim delCmd As New OleDbCommand
+        Dim con As New OleDbConnection(constr)
+        Dim count As Integer = 0
+        Try
+            If con.State <> 0 Then
+                con.Close()
+            End If
+            con.Open()
+            delCmd.Connection = con
+            delCmd.CommandText = "delete from " & tableNM & " where " & ColumnNM
+            count = delCmd.ExecuteNonQuery
+            If count > 0 Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Function
+End Module
