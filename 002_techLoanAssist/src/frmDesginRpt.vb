@@ -88,9 +88,21 @@ Public Class frmDesginRpt
     End Sub
 
     Private Sub getObjectfromCrystals()
+        ' Runs before the first preview, so the report is loaded here. The object names are also
+        ' the Parameter_TextName keys of the layout rows saved by saveOnEnter.
+        getCryslNm()
+        cmbSection.Items.Clear()
+        For idx As Integer = 0 To rpt.ReportDefinition.Sections.Count - 1
+            cmbSection.Items.Add(rpt.ReportDefinition.Sections(idx).Name)
+        Next
+        cmbFieldNm.Items.Clear()
+        For idx As Integer = 0 To rpt.ReportDefinition.ReportObjects.Count - 1
+            cmbFieldNm.Items.Add(rpt.ReportDefinition.ReportObjects(idx).Name)
+        Next
     End Sub
 
     Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click, btnCancel.Click
+        Me.Close()
     End Sub
 
     Private Sub cmbFieldNm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFieldNm.SelectedIndexChanged
@@ -598,10 +610,9 @@ Public Class frmDesginRpt
             sqlupdate.Parameters.AddWithValue("@Label_Height", Trim(txtH.Text))
             sqlupdate.Parameters.AddWithValue("@Label_ForeColor", Trim(cmbColor.Text))
             sqlupdate.Parameters.AddWithValue("@Label_Alignment", Trim(cmbAlign.Text))
-            ' This is read from the report object, not from cmbVisible. It holds the suppress
-            ' state applied at the last preview rebuild. When called from OnEnter_KeyPress it runs
-            ' before that rebuild, so it is the value from before the current Enter.
-            sqlupdate.Parameters.AddWithValue("@Align_Suppress", CStr(rpt.ReportDefinition.ReportObjects(strFieldNm).ObjectFormat.EnableSuppress))
+            ' Taken from cmbVisible as ChangesONEnterCrystl applies it: this runs before the
+            ' rebuild, so the report object still holds the state from before the current Enter.
+            sqlupdate.Parameters.AddWithValue("@Align_Suppress", CStr(cmbVisible.Text = "False"))
             sqlupdate.Parameters.AddWithValue("@Default_Text", Trim(txtDefaultText.Text))
             sqlupdate.Parameters.AddWithValue("@Parameter_TextName", cmbFieldNm.Text)
             sqlupdate.ExecuteNonQuery()
@@ -630,7 +641,6 @@ Public Class frmDesginRpt
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
-        MsgBox(rptId)
         ' The file name carries today's date as dd-MM-yyyy. "Invoice" selects InvoiceExport after
         ' the three common tables.
         ExportDetails(rptId, "Invoice Design - selretix solution - [" & Format(Date.Now(), "dd-MM-yyyy") & "].tes", "Invoice", txtInvExp)

@@ -276,5 +276,9 @@ INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES
 INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'paramCross');
 INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'paramAmtInWords');
 INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'paramPayName');
+INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'bkImage1');
+INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'lnCross1');
+INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'lnCross2');
+INSERT INTO Desg_Default_Report_OthDetails_tb (RepID, Parameter_TextName) VALUES (1, 'txtAmtEnd');
 
 COMMIT;

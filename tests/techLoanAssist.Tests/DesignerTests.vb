@@ -1,0 +1,139 @@
+Imports System.IO
+Imports techLoanAssist
+
+''' <summary>The cheque layout designer (frmDesginRpt) on the seeded layout rows of cryChqPortrait (RepID 1).</summary>
+Public Class DesignerTests
+
+    Private Shared Function OpenDesigner() As frmDesginRpt
+        Dim f = Ui.Forms.frmDesginRpt
+        f.rptId = "1"
+        f.Show()
+        Ui.Pump()
+        Return f
+    End Function
+
+    ''' <summary>Raises KeyUp with Enter on the control, as a key press there does.</summary>
+    Private Shared Sub PressEnter(ctl As Control)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    Private Shared Function Saved(col As String, name As String) As String
+        Return GetValuefromID(col, "Desg_Default_Report_OthDetails_tb", "RepID=1 and Parameter_TextName='" & name & "'")
+    End Function
+
+    ''' <summary>Answers the modal dialog of that type once it shows (Mono's folder browser and MsgBox forms have no Name).</summary>
+    Private Shared Sub Answer(typeName As String, result As DialogResult)
+        Dim tim As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tim.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.GetType().Name = typeName AndAlso f.Visible Then
+                                         tim.Stop()
+                                         tim.Dispose()
+                                         f.DialogResult = result
+                                         Return
+                                     End If
+                                 Next
+                             End Sub
+        tim.Start()
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAFieldShowsItsLayoutValues()
+        Ui.Run(Sub()
+                   Dim f = OpenDesigner()
+                   Assert.Equal({"Section1", "Section2", "Section3", "Section4", "Section5"}, f.cmbSection.Items.Cast(Of String).ToArray())
+                   Assert.Equal(16, f.cmbFieldNm.Items.Count)
+
+                   f.cmbFieldNm.SelectedItem = "paramAmt"
+                   Assert.Equal({"8880", "2100", "1900", "360"}, {f.txtLeft.Text, f.txtTop.Text, f.txtW.Text, f.txtH.Text})
+                   ' Arial as this machine resolves it.
+                   Assert.Equal({New Drawing.Font("Arial", 12).Name, "12", "Bold"}, {f.lblFontNm.Text, f.lblSize.Text, f.lblStyle.Text})
+                   Assert.Equal({"3", "True", "Black"}, {f.cmbAlign.Text, f.cmbVisible.Text, f.cmbColor.Text})
+                   ' A field object has no text of its own: the preview's parameter value is shown.
+                   Assert.Equal("10000", f.txtDefaultText.Text)
+
+                   f.cmbFieldNm.SelectedItem = "txtAmtEnd"
+                   Assert.Equal("/-", f.txtDefaultText.Text)
+
+                   f.cmbFieldNm.SelectedItem = "lnCross1"
+                   Assert.Equal({"360", "2520", "240", "240"}, {f.txtLeft.Text, f.txtRight.Text, f.txtTop.Text, f.txtBtm.Text})
+                   Assert.False(f.txtDefaultText.Enabled)
+
+                   f.btnCancel.PerformClick()
+                   Assert.True(f.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnterSavesTheRowAndMovesTheFieldInThePreview()
+        Ui.Run(Sub()
+                   Dim f = OpenDesigner()
+                   f.cmbFieldNm.SelectedItem = "paramAmt"
+                   f.txtLeft.Text = "9000"
+                   PressEnter(f.txtLeft)
+
+                   Assert.Equal({"9000", "2100", "1900", "360", "Changed", "False"},
+                                {Saved("Align_Left", "paramAmt"), Saved("Align_Top", "paramAmt"), Saved("Label_Width", "paramAmt"),
+                                 Saved("Label_Height", "paramAmt"), Saved("Align_Status", "paramAmt"), Saved("Align_Suppress", "paramAmt")})
+                   Assert.Equal("", Saved("Align_Status", "paramD1"))
+                   Assert.Equal(9000, f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").Left)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HidingAFieldSavesAlignSuppress()
+        Ui.Run(Sub()
+                   Dim f = OpenDesigner()
+                   f.cmbFieldNm.SelectedItem = "paramCross"
+                   f.cmbVisible.Text = "False"
+                   PressEnter(f.cmbVisible)
+
+                   Assert.Equal("True", Saved("Align_Suppress", "paramCross"))
+                   Assert.True(f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramCross").ObjectFormat.EnableSuppress)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MovingALineKeepsItStraight()
+        Ui.Run(Sub()
+                   Dim f = OpenDesigner()
+                   f.cmbFieldNm.SelectedItem = "lnCross2"
+                   f.txtTop.Text = "700"
+                   PressEnter(f.txtTop)
+
+                   Assert.Equal({"700", "700"}, {Saved("Align_Top", "lnCross2"), Saved("Align_Bottom", "lnCross2")})
+                   Dim line = f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("lnCross2")
+                   Assert.Equal({700, 700}, {CInt(line.Top), CInt(line.Bottom)})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheLayoutRows()
+        Dim strFolder = Path.Combine(Path.GetTempPath(), "designer-export-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strFolder)
+        Try
+            Ui.Run(Sub()
+                       Dim f = OpenDesigner()
+                       f.cmbFieldNm.SelectedItem = "paramAmt"
+                       f.txtLeft.Text = "9000"
+                       PressEnter(f.txtLeft)
+
+                       f.fld.SelectedPath = strFolder
+                       Answer("DialogForm", DialogResult.OK)
+                       Answer("MessageBoxForm", DialogResult.OK)
+                       f.btnExport.PerformClick()
+
+                       Dim strFile = Path.Combine(strFolder, "Invoice Design - selretix solution - [" & Format(Date.Now(), "dd-MM-yyyy") & "].tes")
+                       Dim lines = File.ReadAllLines(strFile)
+                       ' One line per row of the layout, columns joined by "$", "^" after every row but the last, ";" after the last.
+                       Assert.Equal(16, lines.Length)
+                       Assert.Equal("1$paramD2$$$$$$$$$$$^", lines(0))
+                       Assert.Equal("1$paramAmt$9000$$2100$$1900$360$Black$3$False$Changed$10000^", lines(8))
+                       Assert.Equal("1$txtAmtEnd$$$$$$$$$$$;", lines(15))
+                   End Sub)
+        Finally
+            Directory.Delete(strFolder, True)
+        End Try
+    End Sub
+
+End Class
