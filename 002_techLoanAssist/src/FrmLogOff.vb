@@ -70,8 +70,12 @@ Public Class frmLogOff
 
     End Sub
 
+    ''' <summary>
+    ''' The caller exits once this dialog has closed: Mono's Application.Exit called inside a
+    ''' modal dialog closes every form but leaves the program running.
+    ''' </summary>
     Private Sub picExit_Click(sender As Object, e As EventArgs) Handles pnlExit.Click, picExit.Click, lblExit.Click
-        Application.Exit()
+        Me.DialogResult = DialogResult.Abort
     End Sub
 
 End Class

@@ -303,7 +303,175 @@ Partial Public Class frmNewMain
         ' This runs after the schema upgrade above, because it reads PortraitCryNm, LandScapCryNm
         ' and PopUpNegative, which that upgrade adds to older databases.
         GetcmpDtls()
+        WorkingDatesChecking()
     End Sub
+
+#Region "Menu panels"
+    Private Sub picBnk_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBnk.MouseClick, lblBnk.MouseClick
+        MenuOpenClose(tlpMnuBnk, picBnk)
+    End Sub
+
+    Private Sub picRcdBill_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picRcdBill.MouseClick, lblChqBk.MouseClick
+        MenuOpenClose(tlpMnuChqBk, picRcdBill)
+    End Sub
+
+    Private Sub picCust_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCust.MouseClick, lblCust.MouseClick
+        MenuOpenClose(tlpMnuCust, picCust)
+    End Sub
+
+    Private Sub picRcpt_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picRcpt.MouseClick, lblRcpt.MouseClick
+        MenuOpenClose(tlpMnuIssue, picRcpt)
+    End Sub
+
+    Private Sub picBill_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBill.MouseClick, lblBill.MouseClick
+        MenuOpenClose(tlpMnuDep, picBill)
+    End Sub
+
+    Private Sub picRtLoan_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picRtLoan.MouseClick, lblRtLoan.MouseClick
+        MenuOpenClose(tlpMnuPDC, picRtLoan)
+    End Sub
+
+    Private Sub picAdjust_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picAdjust.MouseClick, lblAdjust.MouseClick
+        MenuOpenClose(tlpMnuWIth, picAdjust)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the clicked section, or closes it when it is open; the other sections close at once.
+    ''' TimerMenu then moves PnlName's height to pnlSize: 38 shows the header row, 108 both rows.
+    ''' </summary>
+    Private Sub MenuOpenClose(ByVal tlpMnu As TableLayoutPanel, ByVal picMnu As PictureBox)
+        Dim tlpAll() As TableLayoutPanel = {tlpMnuBnk, tlpMnuChqBk, tlpMnuCust, tlpMnuIssue, tlpMnuDep, tlpMnuPDC, tlpMnuWIth}
+        Dim picAll() As PictureBox = {picBnk, picRcdBill, picCust, picRcpt, picBill, picRtLoan, picAdjust}
+        TimerMenu.Stop()
+        For i As Integer = 0 To tlpAll.Length - 1
+            If tlpAll(i) IsNot tlpMnu Then tlpAll(i).Height = 38
+            picAll(i).Image = My.Resources.DownArrow_N
+        Next
+        PnlName = tlpMnu
+        If tlpMnu.Height > 38 Then
+            pnlSize = 38
+        Else
+            pnlSize = 108
+            picMnu.Image = My.Resources.UpArrow_N
+        End If
+        TimerMenu.Start()
+    End Sub
+
+    Private Sub TimerMenu_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerMenu.Tick
+        If PnlName.Height < pnlSize Then
+            PnlName.Height = Math.Min(PnlName.Height + 10, pnlSize)
+        Else
+            PnlName.Height = Math.Max(PnlName.Height - 10, pnlSize)
+        End If
+        If PnlName.Height = pnlSize Then TimerMenu.Stop()
+    End Sub
+#End Region
+
+#Region "Window"
+    Private Sub pnlTop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseDown, lblTag.MouseDown, lblTrialDaysLeft.MouseDown, pnlContTrial.MouseDown, pnlModeDetails.MouseDown, pnlTagTrail.MouseDown
+        If e.Button = MouseButtons.Left Then
+            IsFormBeingDragged = True
+            MouseDownX = e.X
+            MouseDownY = e.Y
+        End If
+    End Sub
+
+    Private Sub pnlTop_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseMove, lblTag.MouseMove, lblTrialDaysLeft.MouseMove, pnlContTrial.MouseMove, pnlModeDetails.MouseMove, pnlTagTrail.MouseMove
+        If IsFormBeingDragged Then
+            Dim temp As Point = New Point()
+            temp.X = Me.Location.X + (e.X - MouseDownX)
+            temp.Y = Me.Location.Y + (e.Y - MouseDownY)
+            Me.Location = temp
+            temp = Nothing
+        End If
+    End Sub
+
+    Private Sub pnlTop_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseUp, lblTag.MouseUp, lblTrialDaysLeft.MouseUp, pnlContTrial.MouseUp, pnlModeDetails.MouseUp, pnlTagTrail.MouseUp
+        If e.Button = MouseButtons.Left Then
+            IsFormBeingDragged = False
+        End If
+    End Sub
+
+    Private Sub picMin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picMin.Click, minimizeSetMnu.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub picClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picClose.Click, ExitSetMnu.Click
+        frmMessgage.strMsgType = "Info"
+        frmMessgage.strMsgButton = "Diff"
+        frmMessgage.btnClose.Visible = True
+        frmMessgage.btnOk.Visible = True
+        frmMessgage.btnOk.Text = "Ok"
+        frmMessgage.btnClose.Text = "Cancel"
+        frmMessgage.lblMessage.Text = "Are You Sure You Want to Exit?"
+        frmMessgage.ShowDialog(Me)
+        If frmMessgage.strClickbtn = "Ok" Then
+            Application.Exit()
+        End If
+    End Sub
+
+    ' Joined by AddHandler in Load.
+    Private Sub picClose_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+        picClose.Image = My.Resources.Close_O
+    End Sub
+
+    Private Sub picClose_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        picClose.Image = My.Resources.Close
+    End Sub
+
+    Private Sub picMin_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picMin.MouseEnter
+        picMin.Image = My.Resources.Minimize_O
+    End Sub
+
+    Private Sub picMin_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picMin.MouseLeave
+        picMin.Image = My.Resources.Minimize_N
+    End Sub
+
+    Private Sub picSetting_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSetting.MouseEnter
+        picSetting.Image = My.Resources.Setting_O
+    End Sub
+
+    Private Sub picSetting_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSetting.MouseLeave
+        picSetting.Image = My.Resources.Setting_N
+    End Sub
+
+    Private Sub picUser_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picUser.MouseEnter
+        picUser.Image = My.Resources.UserSetting_O
+    End Sub
+
+    Private Sub picUser_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picUser.MouseLeave
+        picUser.Image = My.Resources.UserSetting_N
+    End Sub
+
+    Private Sub picChange_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picChange.Enter, picChange.MouseEnter
+        picChange.Image = My.Resources.PassChng_O
+    End Sub
+
+    Private Sub picChange_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles picChange.Leave, picChange.MouseLeave
+        picChange.Image = My.Resources.PassChng_N
+    End Sub
+
+    Private Sub timDateTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timDateTime.Tick
+        lblTime.Text = Format(TimeOfDay, "HH:mm")
+        lblDate.Text = Format(Date.Today, "dd/MM/yyyy")
+        lblDay.Text = Format(Date.Today, "dddd")
+    End Sub
+#End Region
+
+    Private Sub logSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles logSetMnu.Click
+        If frmLogOff.ShowDialog(Me) = DialogResult.Abort Then Application.Exit()
+    End Sub
+
+    Private Sub ChangeWrkSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeWrkSetMnu.Click
+        frmSelectDate.ShowDialog(Me)
+    End Sub
+
+    Private Sub lblCompNm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblCompNm.Click
+        frmCmpDetails.strCmpFrom = "main"
+        frmCmpDetails.ShowDialog(Me)
+        GetcmpDtls()
+    End Sub
+
 #Region "getSettingfromcompanyTable"
 
     Friend Sub getSMTPSetting()
@@ -341,6 +509,7 @@ Partial Public Class frmNewMain
         getTDSREminder()
         t1.Abort()
     End Sub
+    Delegate Sub RmderMain()
     Private Sub getTDSREminder()
         ' A reminder is shown when some receipt has an applicable value other than 'None' or empty
         ' and has no matching row in this company's _Applicable_tb. Both table names are prefixed
@@ -372,6 +541,9 @@ Partial Public Class frmNewMain
 
         t1.Abort()
 
+    End Sub
+    Private Sub LicenceDtls()
+        ' issue 4
     End Sub
     Private Sub FillDelegateData()
         frmMessgage.strMsgType = "Warning"

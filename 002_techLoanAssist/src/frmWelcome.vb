@@ -77,11 +77,26 @@ ds.Tables("Company_Details_tb").Rows(i)("Company_Name"))
         End Try
     End Sub
     Private Sub FormVisibleValue(ByVal strEnable As Boolean)
-
+        frmNewMain.tlpMnuBnk.Visible = strEnable
+        frmNewMain.tlpMnuChqBk.Visible = strEnable
+        frmNewMain.tlpMnuCust.Visible = strEnable
+        frmNewMain.tlpMnuIssue.Visible = strEnable
+        frmNewMain.tlpMnuDep.Visible = strEnable
+        frmNewMain.tlpMnuPDC.Visible = strEnable
+        frmNewMain.tlpMnuWIth.Visible = strEnable
+        bCust = strEnable : bCustEdit = strEnable : bCustDel = strEnable : bCustList = strEnable : bSubCust = strEnable
+        bBank = strEnable : bBankEdit = strEnable : bBankDel = strEnable : bBankList = strEnable
+        bIssue = strEnable : bIssueEdit = strEnable : bIssueDel = strEnable : bIssueList = strEnable
+        bWithd = strEnable : bWithdEdit = strEnable : bWithdDel = strEnable : bWithdList = strEnable
+        bDepo = strEnable : bDepoEdit = strEnable : bDepoDel = strEnable : bDepoList = strEnable
+        bChq = strEnable : bChqEdit = strEnable : bChqDel = strEnable : bChqList = strEnable
+        bPDC = strEnable : bPDCDel = strEnable : bPDCList = strEnable
+        bUser = strEnable : bUserEdit = strEnable : bUserDel = strEnable : bUserLst = strEnable
     End Sub
 #Region "Report Visible"
     Private Sub RptVisibleValue(ByVal strEnable As Boolean)
-
+        frmNewMain.tlpMnuRpt.Visible = strEnable
+        bIssueRpt = strEnable : bDepoRpt = strEnable : bRegRpt = strEnable
     End Sub
 
 #End Region
@@ -122,7 +137,7 @@ ds.Tables("Company_Details_tb").Rows(i)("Company_Name"))
                 ' OleDb binds ? placeholders by position, so the parameters must be added in the
                 ' order User_Name, then Cmp_ID.
                 cmd1.CommandText = "select * from User_Control where User_Name=? and Cmp_ID=?"
-                cmd1.Parameters.AddWithValue("?", strLoginID)
+                cmd1.Parameters.AddWithValue("?", strLoginNm)
                 cmd1.Parameters.AddWithValue("?", strCmpId)
                 da1.SelectCommand = cmd1
                 da1.Fill(ds1, "UserRights")
