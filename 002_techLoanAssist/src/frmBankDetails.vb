@@ -328,6 +328,16 @@ Public Class frmBankDetails
         End If
     End Sub
 
+    ''' <summary>
+    ''' Fields are cleared before RefreshData, so a new bank starts blank and an edit (strBankId set)
+    ''' fills them with the stored bank.
+    ''' </summary>
+    Private Sub frmBankDetails_Load(ByVal sender As Object, ByVal e As EventArgs)
+        ClearAll()
+        RefreshData()
+        EventHandler()
+    End Sub
+
     Private Sub EventHandler()
         AddHandler txtPh1.KeyPress, AddressOf txtValidationNum_KeyPress
         AddHandler txtPh2.KeyPress, AddressOf txtValidationNum_KeyPress

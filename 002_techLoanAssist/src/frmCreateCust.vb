@@ -106,8 +106,8 @@ Public Class frmCreateCust
                     txtCustAddr2.Text = ds.Tables("Party").Rows(i).Item("Party_AddressB2").ToString
                     txtCustAddr3.Text = ds.Tables("Party").Rows(i).Item("Party_AddressB3").ToString
                     ' Val turns a null or non-numeric Master_ID into 0.
-                    strCity = GetValuefromID("Master_City", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID")) & "")
-                    strState = GetValuefromID("Master_State", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID")) & "")
+                    strCity = GetValuefromID("Master_City", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID").ToString) & "")
+                    strState = GetValuefromID("Master_State", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID").ToString) & "")
                     cmbCity1.Text = StrQuoteReplace(Trim(strCity))
                     cmbState1.Text = StrQuoteReplace(Trim(strState))
                     txtPincode.Text = ds.Tables("Party").Rows(i).Item("Party_Pincode").ToString
@@ -157,6 +157,121 @@ Public Class frmCreateCust
 
         Return strImageCopy
     End Function
+
+    ''' <summary>
+    ''' Saves the party: an insert when strPartyId is empty, otherwise an update of that party. An edit
+    ''' that keeps the loaded name (strExistCustNm) is not checked for a duplicate, so a party never
+    ''' matches itself. City and state are stored as the Master_ID of their pair in Master_City_info;
+    ''' a pair not there yet is added. The form has no picture, so ImageCopy is not used.
+    ''' </summary>
+    Private Sub save()
+        frmMessgage.strMsgType = "Info"
+        frmMessgage.strMsgButton = "Diff"
+        frmMessgage.btnClose.Visible = False
+        frmMessgage.btnOk.Visible = True
+        frmMessgage.btnOk.Text = "Ok"
+
+        If isBlank(cmbPartyNM.Text) Then
+            frmMessgage.lblMessage.Text = "Please Enter Party Name"
+            frmMessgage.ShowDialog(Me)
+            cmbPartyNM.Select()
+            Exit Sub
+        End If
+        If strPartyId = "" Or Trim(cmbPartyNM.Text) <> strExistCustNm Then
+            If isValuePresent("Party_ID", "Party_Details_tb", "Party_Name", Trim(cmbPartyNM.Text)) Then
+                frmMessgage.lblMessage.Text = "Sorry this Party Name already Exists !"
+                frmMessgage.ShowDialog(Me)
+                cmbPartyNM.Select()
+                Exit Sub
+            End If
+        End If
+        If chkCombo(cmbCategory, "Category") Then
+            cmbCategory.Select()
+            Exit Sub
+        End If
+        If chkCombo(cmbChqType, "Cheque Type") Then
+            cmbChqType.Select()
+            Exit Sub
+        End If
+        If chkCombo(cmbType, "Type") Then
+            cmbType.Select()
+            Exit Sub
+        End If
+        If Not isBlank(txtEmail1.Text) And Not EmailAddressCheck(txtEmail1.Text) Then
+            frmMessgage.lblMessage.Text = "Please Enter Valid Email Address 1"
+            frmMessgage.ShowDialog(Me)
+            txtEmail1.Select()
+            Exit Sub
+        End If
+        If Not isBlank(txtEmail2.Text) And Not EmailAddressCheck(txtEmail2.Text) Then
+            frmMessgage.lblMessage.Text = "Please Enter Valid Email Address 2"
+            frmMessgage.ShowDialog(Me)
+            txtEmail2.Select()
+            Exit Sub
+        End If
+
+        Dim cmd As New OleDbCommand, da As New OleDbDataAdapter, ds As New DataSet, strMasterId As String = "0"
+        Try
+            If con.State <> ConnectionState.Closed Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            If Not isBlank(cmbCity1.Text) Or Not isBlank(cmbState1.Text) Then
+                cmd.CommandText = "select Master_ID from Master_City_info where Master_City=? and Master_State=?"
+                cmd.Parameters.AddWithValue("@Master_City", Trim(cmbCity1.Text))
+                cmd.Parameters.AddWithValue("@Master_State", Trim(cmbState1.Text))
+                da.SelectCommand = cmd
+                da.Fill(ds, "City")
+                If ds.Tables("City").Rows.Count = 0 Then
+                    cmd.CommandText = "insert into Master_City_info(Master_City,Master_State) values(?,?)"
+                    cmd.ExecuteNonQuery()
+                    cmd.CommandText = "select Master_ID from Master_City_info where Master_City=? and Master_State=?"
+                    da.Fill(ds, "City")
+                End If
+                strMasterId = ds.Tables("City").Rows(0).Item("Master_ID").ToString
+                cmd.Parameters.Clear()
+            End If
+
+            If strPartyId <> "" Then
+                cmd.CommandText = "Update Party_Details_tb set Party_Name=?,Party_Code=?,Party_AddressB1=?,Party_AddressB2=?,Party_AddressB3=?,Master_ID=?,Party_Pincode=?,Party_Tele1=?,Party_Tele2=?,Party_Mob1=?,Party_Mob2=?,Party_Email1=?,Party_Email2=?,Party_Type=?,Party_Category=?,Cheque_Type=?,Remarks=? where Party_ID=?"
+                AddPartyParameters(cmd, strMasterId)
+                cmd.Parameters.AddWithValue("@Party_ID", strPartyId)
+            Else
+                cmd.CommandText = "Insert into Party_Details_tb(Party_Name,Party_Code,Party_AddressB1,Party_AddressB2,Party_AddressB3,Master_ID,Party_Pincode,Party_Tele1,Party_Tele2,Party_Mob1,Party_Mob2,Party_Email1,Party_Email2,Party_Type,Party_Category,Cheque_Type,Remarks,CreatedBy,CreationDate) values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+                AddPartyParameters(cmd, strMasterId)
+                cmd.Parameters.AddWithValue("@CreatedBy", strLoginID)
+                cmd.Parameters.AddWithValue("@CreationDate", Date.Today.ToShortDateString)
+            End If
+            cmd.ExecuteNonQuery()
+            con.Close()
+            frmDone.Show()
+            ClearAll()
+        Catch ex As Exception
+        End Try
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the first 17 placeholders of both statements, in their column order.
+    ''' </summary>
+    Private Sub AddPartyParameters(ByVal cmd As OleDbCommand, ByVal strMasterId As String)
+        cmd.Parameters.AddWithValue("@Party_Name", Trim(cmbPartyNM.Text))
+        cmd.Parameters.AddWithValue("@Party_Code", Trim(txtCode.Text))
+        cmd.Parameters.AddWithValue("@Party_AddressB1", Trim(txtCustAddr1.Text))
+        cmd.Parameters.AddWithValue("@Party_AddressB2", Trim(txtCustAddr2.Text))
+        cmd.Parameters.AddWithValue("@Party_AddressB3", Trim(txtCustAddr3.Text))
+        cmd.Parameters.AddWithValue("@Master_ID", Val(strMasterId))
+        cmd.Parameters.AddWithValue("@Party_Pincode", Trim(txtPincode.Text))
+        cmd.Parameters.AddWithValue("@Party_Tele1", Trim(txtTeleNo1.Text))
+        cmd.Parameters.AddWithValue("@Party_Tele2", Trim(txtTeleNo2.Text))
+        cmd.Parameters.AddWithValue("@Party_Mob1", Trim(txtMobNo1.Text))
+        cmd.Parameters.AddWithValue("@Party_Mob2", Trim(txtMobNo2.Text))
+        cmd.Parameters.AddWithValue("@Party_Email1", Trim(txtEmail1.Text))
+        cmd.Parameters.AddWithValue("@Party_Email2", Trim(txtEmail2.Text))
+        cmd.Parameters.AddWithValue("@Party_Type", Trim(cmbType.Text))
+        cmd.Parameters.AddWithValue("@Party_Category", Trim(cmbCategory.Text))
+        cmd.Parameters.AddWithValue("@Cheque_Type", Trim(cmbChqType.Text))
+        cmd.Parameters.AddWithValue("@Remarks", Trim(txtRemarks.Text))
+    End Sub
 
     ''' <summary>
     ''' The hidden menu item gives Ctrl+S the same action as the Save button.
@@ -318,8 +433,8 @@ Allw:
                     txtCustAddr1.Text = ds.Tables("Party").Rows(i).Item("Party_AddressB1").ToString
                     txtCustAddr2.Text = ds.Tables("Party").Rows(i).Item("Party_AddressB2").ToString
                     txtCustAddr3.Text = ds.Tables("Party").Rows(i).Item("Party_AddressB3").ToString
-                    strCity = GetValuefromID("Master_City", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID")) & "")
-                    strState = GetValuefromID("Master_State", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID")) & "")
+                    strCity = GetValuefromID("Master_City", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID").ToString) & "")
+                    strState = GetValuefromID("Master_State", "Master_City_info", "Master_ID=" & Val(ds.Tables("Party").Rows(i).Item("Master_ID").ToString) & "")
                     cmbCity1.Text = StrQuoteReplace(Trim(strCity))
                     cmbState1.Text = StrQuoteReplace(Trim(strState))
                     txtPincode.Text = ds.Tables("Party").Rows(i).Item("Party_Pincode").ToString
