@@ -509,6 +509,31 @@ Partial Public Class frmNewMain
         getTDSREminder()
         t1.Abort()
     End Sub
+#Region "Forms"
+    Private Sub AddNewCustMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewCustMnu.Click, mnuAddCust.Click
+        frmCreateCust.strPartyId = ""
+        frmCreateCust.ShowDialog(Me)
+    End Sub
+
+    Private Sub custlistCustMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles custlistCustMnu.Click, mnuCustList.Click
+        frmCustList.ShowDialog(Me)
+    End Sub
+
+    Private Sub NewBankToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewBankToolStripMenuItem.Click, mnuAddBnk.Click
+        frmBankDetails.strBankId = ""
+        frmBankDetails.ShowDialog(Me)
+    End Sub
+
+    Private Sub BnkLstToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BnkLstToolStripMenuItem.Click, mnuBnkList.Click
+        frmBankList.ShowDialog(Me)
+    End Sub
+
+    Private Sub ReportsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem.Click, lblRpt.Click
+        frmDesginRpt.rptId = "1"
+        frmDesginRpt.ShowDialog(Me)
+    End Sub
+#End Region
+
     Delegate Sub RmderMain()
     Private Sub getTDSREminder()
         ' A reminder is shown when some receipt has an applicable value other than 'None' or empty
