@@ -11,6 +11,14 @@ Public Class frmCashWithdrawList
         ' Load is wired here instead of with a Handles clause.
         AddHandler Load, AddressOf frmReciptList_Load
     End Sub
+    ''' <summary>
+    ''' TotalCount fills cmbPages and sets its index, which runs the first search.
+    ''' </summary>
+    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        picLoading.Visible = False
+        txtSearch.Text = ""
+        TotalCount()
+    End Sub
 
     ''' <summary>
     ''' e.X and e.Y are relative to the control that was pressed. That control moves with the form,
@@ -50,7 +58,7 @@ Public Class frmCashWithdrawList
         Else
             ' OLE DB placeholders are positional. The six entries in searchParams must stay in the
             ' same order as the six "?" marks below.
-            strqry = "Select Top " & Val(cmbPages.Text) & " * from Bank_Withdrawal_tb where Bank_ID in (select Bank_ID from BankDetails_tb where Account_No like ?) or Bank_ID in (select Bank_ID from BankDetails_tb where Bank_Name like ?) or Bank_ID in (select Bank_ID from BankDetails_tb where Branch_Name like ?) or Cheque_Type like ? or Cheque_No like ? or Party_ID in (select Party_ID from Party_Details_tb where Party_Name like ?) order by Issu_ChqID desc"
+            strqry = "Select Top " & Val(cmbPages.Text) & " * from Bank_Withdrawal_tb where Bank_ID in (select Bank_ID from BankDetails_tb where Account_No like ?) or Bank_ID in (select Bank_ID from BankDetails_tb where Bank_Name like ?) or Bank_ID in (select Bank_ID from BankDetails_tb where Branch_Name like ?) or Cheque_Type like ? or Cheque_No like ? or Party_ID in (select Party_ID from Party_Details_tb where Party_Name like ?) order by Cash_Id desc"
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")

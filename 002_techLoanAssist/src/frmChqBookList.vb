@@ -17,6 +17,14 @@ Public Class frmChqBookList
         InitializeComponent()
         AddHandler Me.Load, AddressOf frmReciptList_Load
     End Sub
+    ''' <summary>
+    ''' TotalCount fills cmbPages and sets its index, which runs the first search.
+    ''' </summary>
+    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        picLoading.Visible = False
+        txtSearch.Text = ""
+        TotalCount()
+    End Sub
     '////////////////////////////////////////////////////////////////////////////
     Private Sub pnlTop_MouseDown(ByVal sender As Object, _
      ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseDown, Label2.MouseDown, _

@@ -14,6 +14,14 @@ Public Class frmPDCList
         InitializeComponent()
         AddHandler Me.Load, AddressOf frmReciptList_Load
     End Sub
+    ''' <summary>
+    ''' TotalCount fills cmbPages and sets its index, which runs the first search.
+    ''' </summary>
+    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        picLoading.Visible = False
+        txtSearch.Text = ""
+        TotalCount()
+    End Sub
 
     ''' <summary>
     ''' Dragging starts from the title panel, the caption or the logo, and only with the left
@@ -281,16 +289,14 @@ Public Class frmPDCList
                 frmMessgage.lblMessage.Text = "Are you sure you want to delete all PDC Cheques?"
                 frmMessgage.ShowDialog(Me)
                 If frmMessgage.strClickbtn = "Ok" Then
-                    ' The issued cheques are deleted first, and the PDC row is removed only when
-                    ' that delete returns True. Both use the hidden id in column 0 of the current
-                    ' row.
-                    If deleData("IssueCheque_Entry_tb", "PDC_ID in(" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value & ")") = True Then
+                    ' The issued cheques are deleted first (a PDC may have none left), then the PDC
+                    ' row. Both use the hidden id in column 0 of the current row.
+                    deleData("IssueCheque_Entry_tb", "PDC_ID in(" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value & ")")
                         If deleData("PDC_Details_tb", "PDC_ID=" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value & "") = True Then
                             frmDone.ShowDialog()
                             txtSearch.Text = ""
                             search()
                         End If
-                    End If
                 Else
                     Exit Sub
                 End If
