@@ -528,6 +528,46 @@ Partial Public Class frmNewMain
         frmBankList.ShowDialog(Me)
     End Sub
 
+    Private Sub AddChqToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddChqToolStripMenuItem.Click, mnuNewChq.Click
+        frmChqBookDtls.strFrom = ""
+        frmChqBookDtls.strChqBkId = ""
+        frmChqBookDtls.ShowDialog(Me)
+    End Sub
+
+    Private Sub ChqLstToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChqLstToolStripMenuItem.Click, mnuChqList.Click
+        frmChqBookList.ShowDialog(Me)
+    End Sub
+
+    Private Sub AddPDCToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddPDCToolStripMenuItem.Click, mnuAddPDC.Click
+        frmPDCDetails.strFrom = ""
+        frmPDCDetails.strPDCId = ""
+        frmPDCDetails.ShowDialog(Me)
+        showDataOnLables()
+    End Sub
+
+    Private Sub PDCListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PDCListToolStripMenuItem.Click, mnuRtLoanLst.Click
+        frmPDCList.ShowDialog(Me)
+        showDataOnLables()
+    End Sub
+
+    Private Sub NewWithToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewWithToolStripMenuItem.Click
+        frmCashWithdraw.strFrom = ""
+        frmCashWithdraw.strIssueChqBkId = ""
+        frmCashWithdraw.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuNewWithdraw_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mnuNewWithdraw.MouseDown
+        NewWithToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub WithdListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WithdListToolStripMenuItem.Click
+        frmCashWithdrawList.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuWithdrawList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles mnuWithdrawList.MouseDown
+        WithdListToolStripMenuItem_Click(sender, e)
+    End Sub
+
     Private Sub ReportsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem.Click, lblRpt.Click
         frmDesginRpt.rptId = "1"
         frmDesginRpt.ShowDialog(Me)

@@ -201,8 +201,7 @@ CREATE TABLE Bank_Withdrawal_tb (
     Cash_Dt         DATETIME,
     Cash_Amt        REAL,
     Cheque_Type     TEXT COLLATE NOCASE,
-    Cheque_No       TEXT COLLATE NOCASE,
-    Issu_ChqID      INTEGER
+    Cheque_No       TEXT COLLATE NOCASE
 );
 
 CREATE TABLE PDC_Details_tb (
