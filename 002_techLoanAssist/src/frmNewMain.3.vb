@@ -564,11 +564,68 @@ Partial Public Class frmNewMain
 
         LicenceDtls()
 
-        t1.Abort()
+        ' FillDelegateData may have put a new thread in t1 by now: this thread ends itself only.
+        Threading.Thread.CurrentThread.Abort()
 
     End Sub
+    ''' <summary>
+    ''' Runs on t1: decides strLicMsg from the company's SerialKey_tb row (local database, con1) and
+    ''' hands it to FillDelegateData on the UI thread. A clock earlier than the key's BuyDate gives
+    ''' "SysDt", a stored key unlike getLicenceKey(SerialKey, ProductCode, company name) "Invalid",
+    ''' a good key the expiry text of getExpireDtlsEssent; no row, or any exception, the trial text.
+    ''' </summary>
     Private Sub LicenceDtls()
-        ' issue 4
+        Dim objSerial As New WinJavaCompiler.JKeyCompWin
+        Dim cmd As New OleDbCommand
+        Dim ds As New DataSet
+        Dim adp As New OleDbDataAdapter
+        Dim strLicenceKey As String = ""
+        Dim dtBuy As Date
+        ' The schema keeps nothing for a trial (no key row is the trial), so the trial is not counted
+        ' and has no set length: every start without a key row shows this same text.
+        Dim strTrialMsg As String = "Trial Version"
+        Try
+            If con1.State <> 0 Then con1.Close()
+            con1.Open()
+            cmd.Connection = con1
+            cmd.CommandText = "select * from SerialKey_tb where CompId=?"
+            cmd.Parameters.AddWithValue("@CompId", strCmpId)
+            adp.SelectCommand = cmd
+            adp.Fill(ds, "SerialKey_tb")
+            con1.Close()
+            If ds.Tables("SerialKey_tb").Rows.Count > 0 Then
+                ' strCmpName is set only at the end of Load, so the name is read here.
+                strLic_Cmp = GetValuefromID("Company_Name", "Company_Details_tb", "CompId=" & Val(strCmpId))
+                strSerialKey = ds.Tables("SerialKey_tb").Rows(0).Item("SerialKey").ToString
+                strLicenceKey = ds.Tables("SerialKey_tb").Rows(0).Item("LicenceKey").ToString
+                strProductCode = ds.Tables("SerialKey_tb").Rows(0).Item("ProductCode").ToString
+                dtBuy = CDate(ds.Tables("SerialKey_tb").Rows(0).Item("BuyDate"))
+                strBuyDt = Format(dtBuy, "dd/MM/yyyy")
+                If Date.Today < dtBuy.Date Then
+                    strLicMsg = "SysDt"
+                ElseIf strLicenceKey = "" Or strLicenceKey <> CStr(objSerial.getLicenceKey(strSerialKey, strProductCode, strLic_Cmp)) Then
+                    strLicMsg = "Invalid"
+                Else
+                    ' The library names its marker files by company (strCmpId) and software (strMsg);
+                    ' Nothing from it means more than 15 days are left.
+                    strLicMsg = objSerial.getExpireDtlsEssent(dtBuy, strCmpId, strMsg)
+                    If strLicMsg = "" Then strLicMsg = "Licensed"
+                End If
+            Else
+                strLicMsg = strTrialMsg
+            End If
+        Catch ex As Exception
+            ' The library's drive functions throw under Mono (Environment.SystemDirectory is empty):
+            ' a failure is never a licence.
+            strLicMsg = strTrialMsg
+        End Try
+        ' Posted with BeginInvoke, not waited for: under Mono an Invoke made while Load still runs
+        ' runs on this thread, and a wait on a window closed meanwhile keeps the process alive.
+        Try
+            lblTrialDaysLeft.BeginInvoke(New RmderMain(AddressOf FillDelegateData))
+        Catch ex As Exception
+            ' The window was closed before the check ended.
+        End Try
     End Sub
     Private Sub FillDelegateData()
         frmMessgage.strMsgType = "Warning"
@@ -614,6 +671,38 @@ Partial Public Class frmNewMain
         lblTrialDaysLeft.Text = strLicMsg
 
     End Sub
+
+#Region "Licence banner"
+    ' The banner slides down to 0, stays TimerAutoHide's 5 s, then slides back up to -80.
+    Private Sub TimerProgressive_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerProgressive.Tick
+        pnlModeDetails.Top = Math.Min(pnlModeDetails.Top + 4, 0)
+        If pnlModeDetails.Top = 0 Then
+            TimerProgressive.Stop()
+            TimerAutoHide.Start()
+        End If
+    End Sub
+
+    Private Sub TimerAutoHide_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerAutoHide.Tick
+        TimerAutoHide.Stop()
+        TimerProgMinus.Start()
+    End Sub
+
+    Private Sub TimerProgMinus_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerProgMinus.Tick
+        pnlModeDetails.Top = Math.Max(pnlModeDetails.Top - 4, -80)
+        If pnlModeDetails.Top = -80 Then TimerProgMinus.Stop()
+    End Sub
+
+    Private Sub picPnlClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPnlClose.Click
+        TimerProgressive.Stop()
+        TimerAutoHide.Stop()
+        TimerProgMinus.Stop()
+        pnlModeDetails.Top = -80
+    End Sub
+
+    Private Sub btnRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRegister.Click
+        frmRegistration.ShowDialog(Me)
+    End Sub
+#End Region
 
     Friend Sub GetcmpDtls()
         Dim cmd As New OleDbCommand
