@@ -23,6 +23,15 @@ Public Class frmIssueList
         AddHandler Me.Load, AddressOf frmReciptList_Load
     End Sub
 
+    ''' <summary>
+    ''' TotalCount fills the page sizes, and selecting the first one runs the first search.
+    ''' </summary>
+    Private Sub frmReciptList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        picLoading.Visible = False
+        txtSearch.Text = ""
+        TotalCount()
+    End Sub
+
     Private Sub pnlTop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseDown, PictureBox2.MouseDown, Label2.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsFormBeingDragged = True
@@ -197,16 +206,14 @@ Public Class frmIssueList
                 ' index 0.
                 ds1.Tables("Bnk_Dtls").Rows.Clear()
 
-                StrParty = GetValuefromID("Party_Name", "Party_Details_tb", "Party_ID=" & Val(ds.Tables("IssChq").Rows(r)("Party_ID")), "")
+                StrParty = GetValuefromID("Party_Name", "Party_Details_tb", "Party_ID=" & Val(ds.Tables("IssChq").Rows(r)("Party_ID")))
 
                 ' The first value fills the hidden ID column, which edit, delete and print read
                 ' back as Item(0, row). Dates are shown as dd/MM/yyyy.
                 dgvRcpt.Rows.Add(ds.Tables("IssChq").Rows(r)("Issu_ChqID").ToString, Format(ds.Tables("IssChq").Rows(r)("Issue_On"), "dd/MM/yyyy"), _
                                  Trim(StrParty), Trim(strAcNO), Trim(strBankname), Trim(strbranch), _
                                  ds.Tables("IssChq").Rows(r)("Cheque_Amt").ToString, _
-                                 ds.Tables("IssChq").Rows(r)("ChequeNo").ToString, Format(ds.Tables("IssChq").Rows(r)("Cheque_Date"), "dd/MM/yyyy"), _
-                                 ds.Tables("IssChq").Rows(r)("Cheque_Type").ToString, Trim(StrNotes), _
-                                 Format(ds.Tables("IssChq").Rows(r)("CreationDate"), "dd/MM/yyyy"), strRcvdAmount)
+                                 ds.Tables("IssChq").Rows(r)("ChequeNo").ToString, Format(ds.Tables("IssChq").Rows(r)("Cheque_Date"), "dd/MM/yyyy"))
                 r = r + 1
             End While
             ' Errors are swallowed, so a failure partway through leaves the rows added so far and

@@ -174,7 +174,7 @@ CREATE TABLE IssueCheque_Entry_tb (
     Issue_On        DATETIME,
     Cheque_Date     DATETIME,
     ChequeNo        INTEGER,
-    Cheque_Amt      REAL,
+    Cheque_Amt      DOUBLE,      -- not REAL: Mono.Data.Sqlite reads REAL as Single (7 digits)
     Cheque_Type     TEXT COLLATE NOCASE,
     Status          TEXT COLLATE NOCASE,
     IssueType       TEXT COLLATE NOCASE,
