@@ -528,6 +528,17 @@ Partial Public Class frmNewMain
         frmBankList.ShowDialog(Me)
     End Sub
 
+    Private Sub AddNewIssueToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewIssueToolStripMenuItem.Click, mnuIssue.Click
+        frmIssueCheqDtls.strFrom = ""
+        frmIssueCheqDtls.strIssueChqBkId = ""
+        frmIssueCheqDtls.ShowDialog(Me)
+    End Sub
+
+    Private Sub IssueListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IssueListToolStripMenuItem.Click, mnuIssueLst.Click
+        frmIssueList.ShowDialog(Me)
+        showDataOnLables()
+    End Sub
+
     Private Sub AddChqToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddChqToolStripMenuItem.Click, mnuNewChq.Click
         frmChqBookDtls.strFrom = ""
         frmChqBookDtls.strChqBkId = ""

@@ -2,7 +2,8 @@
 -- The OleDb stand-in runs this script when the database file does not exist.
 -- Tables and columns as notes/schema.md derives them from the code. Text columns compare without
 -- case, as Jet does; DATETIME columns come back as DateTime; AutoNumber columns are
--- INTEGER PRIMARY KEY AUTOINCREMENT. Column order matters where the code reads "select *" by position.
+-- INTEGER PRIMARY KEY AUTOINCREMENT; money is DOUBLE (Mono.Data.Sqlite reads REAL as Single). Column
+-- order matters where the code reads "select *" by position.
 
 BEGIN TRANSACTION;
 
@@ -109,7 +110,7 @@ CREATE TABLE BankDetails_tb (
     IFSC_Code       TEXT COLLATE NOCASE,
     MICR_Code       TEXT COLLATE NOCASE,
     BSR_Code        TEXT COLLATE NOCASE,
-    Opening_Bal     REAL,
+    Opening_Bal     DOUBLE,
     Status          TEXT COLLATE NOCASE,
     Bnk_Phone1      TEXT COLLATE NOCASE,
     Bnk_Phone2      TEXT COLLATE NOCASE,
@@ -151,7 +152,7 @@ CREATE TABLE Deposite_Entry_tb (
     Deposite_Date   DATETIME,
     Party_ID        INTEGER,
     Payment_type    TEXT COLLATE NOCASE,
-    Deposite_Amt    REAL,
+    Deposite_Amt    DOUBLE,
     Bank_Name       TEXT COLLATE NOCASE,
     Branch_Name     TEXT COLLATE NOCASE,
     ChequeNo        TEXT COLLATE NOCASE,
@@ -174,7 +175,7 @@ CREATE TABLE IssueCheque_Entry_tb (
     Issue_On        DATETIME,
     Cheque_Date     DATETIME,
     ChequeNo        INTEGER,
-    Cheque_Amt      DOUBLE,      -- not REAL: Mono.Data.Sqlite reads REAL as Single (7 digits)
+    Cheque_Amt      DOUBLE,
     Cheque_Type     TEXT COLLATE NOCASE,
     Status          TEXT COLLATE NOCASE,
     IssueType       TEXT COLLATE NOCASE,
@@ -199,7 +200,7 @@ CREATE TABLE Bank_Withdrawal_tb (
     Bank_ID         INTEGER,
     Party_ID        INTEGER,
     Cash_Dt         DATETIME,
-    Cash_Amt        REAL,
+    Cash_Amt        DOUBLE,
     Cheque_Type     TEXT COLLATE NOCASE,
     Cheque_No       TEXT COLLATE NOCASE
 );
@@ -209,7 +210,7 @@ CREATE TABLE PDC_Details_tb (
     Bank_ID         INTEGER,
     Party_ID        INTEGER,
     PDC_StartDate   DATETIME,
-    PDCAmount       REAL,
+    PDCAmount       DOUBLE,
     ChequeType      TEXT COLLATE NOCASE,
     PDCTotalChequs  INTEGER
 );
