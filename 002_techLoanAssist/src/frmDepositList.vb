@@ -19,6 +19,14 @@ Public Class frmDepositList
         AddHandler Me.Load, AddressOf frmReciptList_Load
     End Sub
     ''' <summary>
+    ''' TotalCount ends by selecting the first page size, which runs search and loads the grid.
+    ''' </summary>
+    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        picLoading.Visible = False
+        txtSearch.Text = ""
+        TotalCount()
+    End Sub
+    ''' <summary>
     ''' Dragging the title panel, heading label or logo moves the borderless form. The press point
     ''' is kept in the coordinates of the control that was pressed.
     ''' </summary>

@@ -140,7 +140,7 @@ Public Class frmDepositeDetails
         Dim cmdSave As New OleDb.OleDbCommand
         Try
             If Trim(cmbPartyNm.Text) <> "" Then
-                If isNoPresent("Party_Name", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "'") Then
+                If Not isNoPresent("Party_Name", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "'") Then
                     insertData("Party_Name,CreatedBy,CreationDate", "Party_Details_tb", "'" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "', " & strLoginID & ",'" & Date.Today.ToShortDateString & "'")
                 End If
 sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "'")
@@ -225,8 +225,8 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
                     cmbPayBank.Text = ds.Tables("Depo").Rows(i).Item("Bank_Name").ToString
                     cmbPayBrnch.Text = ds.Tables("Depo").Rows(i).Item("Branch_Name").ToString
                     txtChqNo.Text = ds.Tables("Depo").Rows(i).Item("ChequeNo").ToString
-                    dtpChqDt.Value = Format(ds.Tables("Depo").Rows(i).Item("ChequeDate"), "dd/MM/yyyy")
-                    dtpDate.Value = Format(ds.Tables("Depo").Rows(i).Item("Deposite_Date"), "dd/MM/yyyy")
+                    dtpChqDt.Value = ds.Tables("Depo").Rows(i).Item("ChequeDate")
+                    dtpDate.Value = ds.Tables("Depo").Rows(i).Item("Deposite_Date")
                     txtRemark.Text = ds.Tables("Depo").Rows(i).Item("Remarks").ToString
                     cmbStatus.Text = ds.Tables("Depo").Rows(i).Item("Status").ToString
                     Exit For
@@ -290,6 +290,8 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
     End Sub
 
     Private Sub frmDepositeDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ClearAll()
+        RefreshData()
         EventHandler()
     End Sub
 

@@ -206,14 +206,12 @@ Public Class frmDepositeMainList
             frmMessgage.lblMessage.Text = "Are you sure you want to Delete this Receipt?"
             frmMessgage.ShowDialog(Me)
             If frmMessgage.strClickbtn = "Ok" Then
-                ' The PDC rows are deleted only after the receipt row is deleted, and the list is
-                ' refreshed only when both deletions succeed.
-                If deleData(strCmpId & "_Recpt_Details_tb", "Rcpt_ID=" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value) Then
-                    If deleData(strCmpId & "_Rcpt_PDC_dtls", "Rcpt_No='" & dgvRcpt.Item(1, dgvRcpt.CurrentRow.Index).Value & "'") Then
-                        frmDone.ShowDialog()
-                        txtSearch.Text = ""
-                        search()
-                    End If
+                ' Column 11 tells which table the row came from, and the list is refreshed only
+                ' when the row was deleted.
+                If deleData(IIf(dgvRcpt.Item(11, dgvRcpt.CurrentRow.Index).Value = "issue", "IssueCheque_Entry_tb", "Deposite_Entry_tb"), IIf(dgvRcpt.Item(11, dgvRcpt.CurrentRow.Index).Value = "issue", "Issu_ChqID=", "DepositeID=") & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value) Then
+                    frmDone.ShowDialog()
+                    txtSearch.Text = ""
+                    search()
                 End If
             End If
         Catch ex As Exception

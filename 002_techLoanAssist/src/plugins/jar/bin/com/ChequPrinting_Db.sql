@@ -181,7 +181,8 @@ CREATE TABLE IssueCheque_Entry_tb (
     BackSideDetails TEXT COLLATE NOCASE,
     CreatedBy       INTEGER,
     CreationDate    DATETIME,
-    UpdationDate    DATETIME
+    UpdationDate    DATETIME,
+    StatusDate      DATETIME
 );
 
 CREATE TABLE ChequeBook_Details_tb (
