@@ -528,6 +528,41 @@ Partial Public Class frmNewMain
         frmBankList.ShowDialog(Me)
     End Sub
 
+    Private Sub AddNewDepToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewDepToolStripMenuItem.Click, mnuDeposite.Click
+        frmDepositeDetails.strFrom = ""
+        frmDepositeDetails.strDepoId = ""
+        frmDepositeDetails.ShowDialog(Me)
+    End Sub
+
+    Private Sub DepListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DepListToolStripMenuItem.Click, mnuDepList.Click
+        frmDepositList.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' The four dashboard tiles (count and caption) open the drill-down list in their mode.
+    ''' </summary>
+    Private Sub lblShowTotalProcess_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowTotalProcess.Click, Label2.Click
+        ShowMainList("Inprocess")
+    End Sub
+
+    Private Sub lblShowBounce_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowBounce.Click, Label3.Click
+        ShowMainList("bounce")
+    End Sub
+
+    Private Sub lblShowIssuedChq_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowIssuedChq.Click, Label4.Click
+        ShowMainList("Issued")
+    End Sub
+
+    Private Sub lblShowDlyClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblShowDlyClear.Click, Label5.Click
+        ShowMainList("Clear")
+    End Sub
+
+    Private Sub ShowMainList(ByVal strFrom As String)
+        strReportFrom = strFrom
+        frmDepositeMainList.ShowDialog(Me)
+        showDataOnLables()
+    End Sub
+
     Private Sub AddNewIssueToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddNewIssueToolStripMenuItem.Click, mnuIssue.Click
         frmIssueCheqDtls.strFrom = ""
         frmIssueCheqDtls.strIssueChqBkId = ""
