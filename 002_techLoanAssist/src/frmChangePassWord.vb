@@ -17,6 +17,29 @@ Public Class frmChangePassWord
         AddHandler Me.Load, AddressOf frmChangePassWord_Load
     End Sub
 
+    ''' <summary>
+    ''' The signed-in user's name and id, and the stored password the old one is checked against.
+    ''' </summary>
+    Private Sub frmChangePassWord_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        clear()
+        txtLoginNM.Text = strLoginNm
+        lblUID.Text = strLoginID
+        strEditPW = ""
+        Try
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            sqlSelect.Connection = con
+            sqlSelect.CommandText = "select User_Password from User_List_tb where UserID=?"
+            sqlSelect.Parameters.Clear()
+            sqlSelect.Parameters.AddWithValue("@UserID", strLoginID)
+            readEdUser = sqlSelect.ExecuteReader
+            If readEdUser.Read Then strEditPW = readEdUser("User_Password").ToString
+            readEdUser.Close()
+            con.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
 #Region "Events"
     Private Sub pnlTop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseDown, _
 PictureBox2.MouseDown

@@ -197,6 +197,114 @@ Partial Public Class frmNewMain
     ''' </summary>
     Private Declare Function GetLastInputInfo Lib "user32" (ByRef plii As LASTINPUTINFO) As Boolean
 
+    ''' <summary>
+    ''' Each time the main window is shown: Load runs only the first time, and after a log off the
+    ''' hidden window is shown again for the new sign-in. Shows that user and company, and starts the
+    ''' idle check when the user's IdealTime_tb row says Yes.
+    ''' </summary>
+    Private Sub frmNewMain_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        tim.Stop()
+        If Not Me.Visible Then Exit Sub
+        lblLogNm.Text = "Hi, " & strLoginNm
+        GetcmpDtls()
+        showDataOnLables()
+        Dim cmd As New OleDbCommand
+        Try
+            iTimeMnu = 0
+            strLogOffValue = ""
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            cmd.CommandText = "select * from IdealTime_tb where UserID=?"
+            cmd.Parameters.AddWithValue("@UserID", strLoginID)
+            Dim dr As OleDbDataReader = cmd.ExecuteReader
+            If dr.Read Then
+                iTimeMnu = dr(1)
+                strLogOffValue = dr(2).ToString
+            End If
+            dr.Close()
+            con.Close()
+        Catch ex As Exception
+        End Try
+        If strLogOffValue = "Yes" Then tim.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Idle milliseconds are the ticks since the last input (taken as unsigned 32-bit, so the wrap
+    ''' of the tick count does not matter). Past the user's minutes it logs off as FrmLogOff does.
+    ''' </summary>
+    Private Sub tim_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tim.Tick
+        Dim lii As New LASTINPUTINFO
+        lii.cbSize = Marshal.SizeOf(lii)
+        If GetLastInputInfo(lii) = False Then Exit Sub
+        If ((CLng(GetTickCount()) - lii.dwTime) And &HFFFFFFFFL) >= iTimeMnu * 60000L Then
+            If My.Settings.strLoanChkRem <> "True" Then
+                frmLogin.txtPW.Text = ""
+                frmLogin.cmbUserNM.Text = ""
+            End If
+            frmLogin.cmbUserNM.Select()
+            frmLogin.lblError.Visible = False
+            frmLogin.Show()
+            Me.Hide()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The automatic backup, the steps of frmSettings' chkDaysForAutoBakup / getAutoBackUp: on the
+    ''' day of AutoBackUp_db (or "All") at its hour, once a day as UserLog_BackUp_dtls records, the
+    ''' database the program uses is copied to &lt;path&gt;\AutoBackUP.
+    ''' </summary>
+    Private Sub timAutoBk_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timAutoBk.Tick
+        Dim cmd As New OleDbCommand
+        Dim dr As OleDbDataReader
+        Dim strAutoBakDay As String = ""
+        Dim iAutoBakTime As Integer = -1
+        yDate = Format(Date.Today, "dd/MM/yyyy")
+        TodaysDay = DateTime.Now.DayOfWeek.ToString
+        strDateBKUP = Format(Date.Today, "dd")
+        strMonthBKUP = Format(Date.Today, "MMM")
+        strYearBKUP = Format(Date.Today, "yy")
+        iCountTotBack = 0
+        Try
+            If con.State <> 0 Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            cmd.CommandText = "select BackUp_Day,BackUp_Time,BackUp_Path from AutoBackUp_db"
+            dr = cmd.ExecuteReader
+            If dr.Read AndAlso dr("BackUp_Time").ToString <> "" Then
+                iAutoBakTime = dr("BackUp_Time")
+                strAutoBakDay = dr("BackUp_Day").ToString
+                strBackPT = dr("BackUp_Path") & "\"
+            End If
+            dr.Close()
+            cmd.CommandText = "select BackUpDate from UserLog_BackUp_dtls"
+            dr = cmd.ExecuteReader
+            While dr.Read
+                If dr("BackUpDate").ToString = yDate Then iCountTotBack = 1
+            End While
+            dr.Close()
+            If iCountTotBack = 0 AndAlso (strAutoBakDay = TodaysDay Or strAutoBakDay = "All") AndAlso iAutoBakTime = DateTime.Now.Hour Then
+                cmd.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values(?,?,?)"
+                cmd.Parameters.AddWithValue("@BackUpDate", yDate)
+                cmd.Parameters.AddWithValue("@BackUpTime", CStr(TimeOfDay))
+                cmd.Parameters.AddWithValue("@BackupPath", strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterAutoBackUP.mdb")
+                cmd.ExecuteNonQuery()
+                IO.Directory.CreateDirectory(strBackPT & "AutoBackUP")
+                IO.File.Copy(Split(Split(constr, "Data Source=")(1), ";")(0), strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterAutoBackUP.mdb", True)
+            End If
+            con.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub settingSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles settingSetMnu.Click, SettingToolStripMenuItem.Click, lblSetting.Click, picSetting.Click
+        frmSettings.ShowDialog(Me)
+    End Sub
+
+    Private Sub chanPasSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chanPasSetMnu.Click, picChange.Click
+        frmChangePassWord.ShowDialog(Me)
+    End Sub
+
 
 #End Region
 
