@@ -4,27 +4,6 @@ Imports techLoanAssist
 ''' <summary>Deposits (issue 8): frmDepositList, frmDepositeDetails, and the dashboard drill-down frmDepositeMainList with frmDepoMsg.</summary>
 Public Class DepositTests
 
-    ''' <summary>Answers every frmMessgage shown while it lives (Ok, or the other button) and keeps the texts.</summary>
-    Private Class Messages
-        Implements IDisposable
-        Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly tim As New Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New(Optional ok As Boolean = True)
-            AddHandler tim.Tick, Sub()
-                                     Dim msg = Ui.Forms.frmMessgage
-                                     If Not msg.Visible Then Return
-                                     Seen.Add(msg.lblMessage.Text)
-                                     If ok Then msg.btnOk.PerformClick() Else msg.btnClose.PerformClick()
-                                 End Sub
-            tim.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tim.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>Raises a control's event the way a click does (its protected On... method).</summary>
     Private Shared Sub Raise(ctl As Control, onEvent As String, args As EventArgs)
         ctl.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ctl, {args})

@@ -5,27 +5,6 @@ Imports techLoanAssist
 ''' <summary>Issued cheques (issue 7): frmIssueCheqDtls from frmIssueList, printing through frmPrintPopUp and rptReporting.</summary>
 Public Class IssueChequeTests
 
-    ''' <summary>Answers every frmMessgage shown while it lives (Ok, or the other button) and keeps the texts.</summary>
-    Private Class Messages
-        Implements IDisposable
-        Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly tim As New Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New(Optional ok As Boolean = True)
-            AddHandler tim.Tick, Sub()
-                                     Dim msg = Ui.Forms.frmMessgage
-                                     If Not msg.Visible Then Return
-                                     Seen.Add(msg.lblMessage.Text)
-                                     If ok Then msg.btnOk.PerformClick() Else msg.btnClose.PerformClick()
-                                 End Sub
-            tim.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tim.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>Closes every print preview shown while it lives and keeps the report it showed.</summary>
     Private Class Previews
         Implements IDisposable

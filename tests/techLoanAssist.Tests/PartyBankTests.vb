@@ -3,27 +3,6 @@ Imports techLoanAssist
 ''' <summary>Parties and banks (issue 6): frmCreateCust and frmBankDetails opened from frmCustList and frmBankList.</summary>
 Public Class PartyBankTests
 
-    ''' <summary>Answers every frmMessgage shown while it lives (Ok, or the other button) and keeps the texts.</summary>
-    Private Class Messages
-        Implements IDisposable
-        Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly tim As New Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New(Optional ok As Boolean = True)
-            AddHandler tim.Tick, Sub()
-                                     Dim msg = Ui.Forms.frmMessgage
-                                     If Not msg.Visible Then Return
-                                     Seen.Add(msg.lblMessage.Text)
-                                     If ok Then msg.btnOk.PerformClick() Else msg.btnClose.PerformClick()
-                                 End Sub
-            tim.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tim.Dispose()
-        End Sub
-    End Class
-
     <Fact>
     Public Sub PartyIsAddedRefusedUnderTheSameNameAndEdited()
         Ui.Run(Sub()

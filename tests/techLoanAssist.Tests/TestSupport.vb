@@ -88,3 +88,24 @@ Friend Module Ui
     End Property
 
 End Module
+
+''' <summary>Answers every frmMessgage shown while it lives (Ok, or the other button) and keeps the texts.</summary>
+Friend Class Messages
+    Implements IDisposable
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly tim As New Windows.Forms.Timer With {.Interval = 50}
+
+    Public Sub New(Optional ok As Boolean = True)
+        AddHandler tim.Tick, Sub()
+                                 Dim msg = Ui.Forms.frmMessgage
+                                 If Not msg.Visible Then Return
+                                 Seen.Add(msg.lblMessage.Text)
+                                 If ok Then msg.btnOk.PerformClick() Else msg.btnClose.PerformClick()
+                             End Sub
+        tim.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tim.Dispose()
+    End Sub
+End Class
