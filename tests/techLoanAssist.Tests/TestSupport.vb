@@ -76,6 +76,11 @@ Friend Module Ui
         For Each f As Form In Application.OpenForms
             open.Add(f)
         Next
+        ' A default instance that was never shown (e.g. the main window behind a dialog) is not listed.
+        For Each fld In GetType(techLoanAssist.My.MyProject.MyForms).GetFields()
+            Dim f = TryCast(fld.GetValue(Forms), Form)
+            If f IsNot Nothing AndAlso Not open.Contains(f) Then open.Add(f)
+        Next
         For Each f In open
             f.Dispose()
         Next

@@ -4,27 +4,6 @@ Imports techLoanAssist
 Public Class UserPathSmtpTests
     Implements IDisposable
 
-    ''' <summary>Answers every frmMessgage shown while it lives with Ok and keeps the texts.</summary>
-    Private Class Messages
-        Implements IDisposable
-        Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly tim As New Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler tim.Tick, Sub()
-                                     Dim msg = Ui.Forms.frmMessgage
-                                     If Not msg.Visible Then Return
-                                     Seen.Add(msg.lblMessage.Text)
-                                     msg.btnOk.PerformClick()
-                                 End Sub
-            tim.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tim.Dispose()
-        End Sub
-    End Class
-
     Private Shared Sub FillUser(f As Form, strName As String, strPass As String, strRetype As String)
         Dim u = CType(f, frmUserDetails)
         u.txtUserNM.Text = strName
