@@ -62,6 +62,8 @@ Public Class frmLogin
         lblError.Visible = False
         ' Hidden, not closed: this is the main form, and Log Off shows it again.
         Me.Hide()
+        ' A sign-in after Log Off gets a new company list, whose Load applies this user's type.
+        frmWelcome.Dispose()
         frmWelcome.Show()
     End Sub
 

@@ -316,6 +316,7 @@ Public Class SettingsTests
                 Ui.Pump()
                 Assert.False(main.tim.Enabled)
                 SignIn("clerk", "clerk1")
+                Assert.False(Ui.Forms.frmWelcome.btnAdd.Visible)
                 Dim grid = Ui.Forms.frmWelcome.dgvComp
                 grid.CurrentCell = grid.Item(1, 1)
                 Raise(grid, "OnKeyDown", New KeyEventArgs(Keys.A))
