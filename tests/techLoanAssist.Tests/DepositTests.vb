@@ -4,11 +4,6 @@ Imports techLoanAssist
 ''' <summary>Deposits (issue 8): frmDepositList, frmDepositeDetails, and the dashboard drill-down frmDepositeMainList with frmDepoMsg.</summary>
 Public Class DepositTests
 
-    ''' <summary>Raises a control's event the way a click does (its protected On... method).</summary>
-    Private Shared Sub Raise(ctl As Control, onEvent As String, args As EventArgs)
-        ctl.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ctl, {args})
-    End Sub
-
     Private Shared Function SqlToday() As String
         Return "'" & Format(Date.Today, "MM/dd/yyyy") & "'"
     End Function

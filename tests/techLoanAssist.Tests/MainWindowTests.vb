@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports techLoanAssist
 
 ''' <summary>The main window's menu shortcuts and their visible links open the forms of their jobs.</summary>
@@ -15,10 +14,6 @@ Public Class MainWindowTests
         Ui.Pump()
         Return shown
     End Function
-
-    Private Shared Sub Raise(ctl As Control, onEvent As String, args As EventArgs)
-        ctl.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {args})
-    End Sub
 
     <Fact>
     Public Sub EachMenuItemAndLinkOpensItsForm()

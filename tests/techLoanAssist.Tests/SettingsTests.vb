@@ -8,11 +8,6 @@ Public Class SettingsTests
 
     Private ReadOnly strDir As String = Path.Combine(Path.GetTempPath(), "tlaBackup" & Guid.NewGuid().ToString("N"))
 
-    ''' <summary>Raises an event the way the control or timer does (its protected On... method).</summary>
-    Private Shared Sub Raise(target As Object, onEvent As String, args As EventArgs)
-        target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
-
     ''' <summary>Ui.Run, then frees the Settings and main windows so their timers do not run on in later tests.</summary>
     Private Shared Sub Run(body As Action)
         Ui.Run(Sub()
@@ -36,15 +31,6 @@ Public Class SettingsTests
         Ui.Pump()
         Return Ui.Forms.frmNewMain
     End Function
-
-    Private Shared Sub SignIn(user As String, pass As String)
-        Ui.Forms.frmLogin.Show()
-        Ui.Pump()
-        Ui.Forms.frmLogin.cmbUserNM.Text = user
-        Ui.Forms.frmLogin.txtPW.Text = pass
-        Ui.Forms.frmLogin.btnLogin.PerformClick()
-        Ui.Pump()
-    End Sub
 
     Private Shared Sub AnswerOk()
         Ui.WhenShown("frmMessgage", Sub(m) CType(m, frmMessgage).btnOk.PerformClick())

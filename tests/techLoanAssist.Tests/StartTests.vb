@@ -1,24 +1,8 @@
-Imports System.Reflection
 Imports techLoanAssist
 
 ''' <summary>Sign-in, company choice and the main window (issue 3), on a fresh database.</summary>
 Public Class StartTests
     Implements IDisposable
-
-    ''' <summary>Raises a control's event the way a click does (its protected On... method).</summary>
-    Private Shared Sub Raise(ctl As Control, onEvent As String, args As EventArgs)
-        ctl.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ctl, {args})
-    End Sub
-
-    Private Shared Sub SignIn(user As String, pass As String)
-        Dim login = Ui.Forms.frmLogin
-        login.Show()
-        Ui.Pump()
-        login.cmbUserNM.Text = user
-        login.txtPW.Text = pass
-        login.btnLogin.PerformClick()
-        Ui.Pump()
-    End Sub
 
     ''' <summary>Double-clicks a company in frmWelcome; the main window asks for the working year when it loads.</summary>
     Private Shared Sub OpenCompany(row As Integer)

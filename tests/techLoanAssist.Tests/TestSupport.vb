@@ -64,6 +64,22 @@ Friend Module Ui
         tim.Start()
     End Sub
 
+    ''' <summary>Raises a control's (or form's) event the way the user does: its protected On... method.</summary>
+    Public Sub Raise(target As Object, onEvent As String, args As EventArgs)
+        target.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>Signs in through frmLogin as the user does.</summary>
+    Public Sub SignIn(user As String, pass As String)
+        Dim login = Forms.frmLogin
+        login.Show()
+        Pump()
+        login.cmbUserNM.Text = user
+        login.txtPW.Text = pass
+        login.btnLogin.PerformClick()
+        Pump()
+    End Sub
+
     ''' <summary>Lets shown forms load and paint.</summary>
     Public Sub Pump()
         For i = 1 To 5

@@ -12,16 +12,6 @@ Public Class UserPathSmtpTests
         u.picSave.PerformClick()
     End Sub
 
-    Private Shared Sub SignIn(user As String, pass As String)
-        Dim login = Ui.Forms.frmLogin
-        login.Show()
-        Ui.Pump()
-        login.cmbUserNM.Text = user
-        login.txtPW.Text = pass
-        login.btnLogin.PerformClick()
-        Ui.Pump()
-    End Sub
-
     ''' <summary>
     ''' Runs the body on the UI thread with the main window (never shown here). Its handle is made as the
     ''' owner of the dialogs, so it is disposed afterwards: a later test must find it new and unloaded.
