@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports techLoanAssist
 
 ''' <summary>Deposits (issue 8): frmDepositList, frmDepositeDetails, and the dashboard drill-down frmDepositeMainList with frmDepoMsg.</summary>
