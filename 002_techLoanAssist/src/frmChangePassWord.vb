@@ -15,6 +15,10 @@ Public Class frmChangePassWord
     Public Sub New()
         InitializeComponent()
         AddHandler Me.Load, AddressOf frmChangePassWord_Load
+        ' Their DialogResult Cancel (btnClos's set by CancelButton) would close the window before
+        ' picClose_Click has asked: they close through picClose_Click alone.
+        btnClos.DialogResult = DialogResult.None
+        Button1.DialogResult = DialogResult.None
     End Sub
 
     ''' <summary>

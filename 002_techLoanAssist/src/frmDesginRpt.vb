@@ -346,14 +346,17 @@ Public Class frmDesginRpt
     End Sub
 
     Private Sub getCryslNm()
-        ' A new instance discards all in-memory changes made to the previous one.
+        ' A new instance discards all in-memory changes made to the previous one; the saved layout
+        ' rows are applied to it, so it shows the layout as saved.
         rpt = New cryChqPortrait
+        rptReporting.applyDesign(rpt)
     End Sub
 
 
     ''' <summary>
-    ''' Every call builds a fresh report instance, so only the selected field's control values are
-    ''' reapplied. Values typed earlier for other fields do not appear in the preview.
+    ''' Every call builds a fresh report instance with the saved layout rows, and the selected
+    ''' field's control values are reapplied. Values typed but not saved for other fields do not
+    ''' appear in the preview.
     ''' </summary>
     Private Sub getLoadedCrystals()
         pnlLoad.Visible = True

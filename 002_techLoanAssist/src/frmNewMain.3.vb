@@ -63,6 +63,7 @@ Partial Public Class frmNewMain
                 strWrkStatus = ds.Tables("Working_dates").Rows(i).Item(1)
 
                 If strWrkStatus = "Enabled" Then
+                    strInvYear = strWrkYrVal
                     ' strToYear is the start year. A working year that starts before the current
                     ' calendar year asks for a date, unless strChkedWrkDates is already set.
                     If strToYear < CInt(Date.Today.Year) Then
@@ -276,6 +277,8 @@ Partial Public Class frmNewMain
 
         End Try
 
+        ' Asked before the licence check starts, so the banner comes down when the window is shown.
+        WorkingDatesChecking()
         ' At -80 the panel sits above the visible area.
         pnlModeDetails.Location = New Point(0, -80)
         strLicMsg = ""
@@ -303,7 +306,6 @@ Partial Public Class frmNewMain
         ' This runs after the schema upgrade above, because it reads PortraitCryNm, LandScapCryNm
         ' and PopUpNegative, which that upgrade adds to older databases.
         GetcmpDtls()
-        WorkingDatesChecking()
     End Sub
 
 #Region "Menu panels"

@@ -200,7 +200,7 @@ Partial Public Class frmNewMain
     ''' <summary>
     ''' Each time the main window is shown: Load runs only the first time, and after a log off the
     ''' hidden window is shown again for the new sign-in. Shows that user and company, and starts the
-    ''' idle check when the user's IdealTime_tb row says Yes.
+    ''' idle check (getAutoLogOff).
     ''' </summary>
     Private Sub frmNewMain_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         tim.Stop()
@@ -208,6 +208,15 @@ Partial Public Class frmNewMain
         lblLogNm.Text = "Hi, " & strLoginNm
         GetcmpDtls()
         showDataOnLables()
+        getAutoLogOff()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the user's IdealTime_tb row and starts the idle check when it says Yes; also called by
+    ''' Settings after its auto log-off values are saved.
+    ''' </summary>
+    Friend Sub getAutoLogOff()
+        tim.Stop()
         Dim cmd As New OleDbCommand
         Try
             iTimeMnu = 0
@@ -301,7 +310,7 @@ Partial Public Class frmNewMain
         frmSettings.ShowDialog(Me)
     End Sub
 
-    Private Sub chanPasSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chanPasSetMnu.Click, picChange.Click
+    Private Sub chanPasSetMnu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chanPasSetMnu.Click, picChange.MouseDown
         frmChangePassWord.ShowDialog(Me)
     End Sub
 

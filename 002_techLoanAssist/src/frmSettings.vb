@@ -86,6 +86,9 @@ Partial Public Class frmSettings
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' CancelButton gives btnClos the DialogResult Cancel, which closes the window before
+        ' picClose_Click has asked: it closes through picClose_Click alone.
+        btnClos.DialogResult = DialogResult.None
     End Sub
 
 End Class

@@ -14,7 +14,7 @@ Public Class rptReporting
     Friend Sub rptChqPrint()
         setImage()
         If TypeOf rpt Is cryChqPortrait Then
-            applyDesign()
+            applyDesign(rpt)
         End If
         fillCheque()
         CrystalReportViewer1.ReportSource = rpt
@@ -128,9 +128,11 @@ Public Class rptReporting
     ''' <summary>
     ''' Applies the layout rows the cheque designer saved (RepID 1, Align_Status 'Changed') to the
     ''' report objects of the same name, per kind as frmDesginRpt.ChangesONEnterCrystl does. A field
-    ''' object's Default_Text is the preview's sample value, so only a text object takes it.
+    ''' object's Default_Text is the preview's sample value, so only a text object takes it. The
+    ''' designer applies them too, each time it builds its report.
     ''' </summary>
-    Private Sub applyDesign()
+    Friend Shared Sub applyDesign(ByVal rpt As Object)
+        Dim con As New OleDbConnection(constr)
         Dim cmd As New OleDbCommand
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet

@@ -77,6 +77,20 @@ Public Class DesignerTests
                                  Saved("Label_Height", "paramAmt"), Saved("Align_Status", "paramAmt"), Saved("Align_Suppress", "paramAmt")})
                    Assert.Equal("", Saved("Align_Status", "paramD1"))
                    Assert.Equal(9000, f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").Left)
+                   f.cmbFieldNm.SelectedItem = "txtAmtEnd"
+                   f.txtDefaultText.Text = "/- Only"
+                   PressEnter(f.txtDefaultText)
+
+                   ' Built again, the designer shows the layout as saved, and Enter keeps it.
+                   f.btnCancel.PerformClick()
+                   f = OpenDesigner()
+                   Assert.Equal(9000, f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").Left)
+                   f.cmbFieldNm.SelectedItem = "paramAmt"
+                   Assert.Equal("9000", f.txtLeft.Text)
+                   f.cmbFieldNm.SelectedItem = "txtAmtEnd"
+                   Assert.Equal("/- Only", f.txtDefaultText.Text)
+                   PressEnter(f.txtDefaultText)
+                   Assert.Equal({"9000", "/- Only"}, {Saved("Align_Left", "paramAmt"), Saved("Default_Text", "txtAmtEnd")})
                End Sub)
     End Sub
 

@@ -33,7 +33,17 @@ Public Class LicenceTests
     <Fact>
     Public Sub WithoutAKeyTheTrialBannerSlidesInAndOut()
         Ui.Run(Sub()
-                   Dim main = OpenMain()
+                   ' However long the working-year question stays open, the banner waits for the window.
+                   Dim strTextWhileAsked As String = Nothing
+                   Ui.WhenShown("frmSelectDate", Sub(f)
+                                                    WaitFor(Function() False, 2)
+                                                    strTextWhileAsked = Ui.Forms.frmNewMain.lblTrialDaysLeft.Text
+                                                    CType(f, frmSelectDate).btnOk.PerformClick()
+                                                End Sub)
+                   Dim main = Ui.Forms.frmNewMain
+                   main.Show()
+                   Ui.Pump()
+                   Assert.NotEqual("Trial Version", strTextWhileAsked)
                    Assert.True(WaitFor(Function() main.pnlModeDetails.Top = 0))
                    Assert.Equal("Trial Version", main.lblTrialDaysLeft.Text)
                    ' It stays for TimerAutoHide's 5 s, then goes back up.

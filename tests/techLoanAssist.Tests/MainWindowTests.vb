@@ -33,11 +33,12 @@ Public Class MainWindowTests
                                 (main.PDCListToolStripMenuItem, main.mnuRtLoanLst, "frmPDCList"),
                                 (main.NewWithToolStripMenuItem, main.mnuNewWithdraw, "frmCashWithdraw"),
                                 (main.WithdListToolStripMenuItem, main.mnuWithdrawList, "frmCashWithdrawList"),
-                                (main.ReportsToolStripMenuItem, main.lblRpt, "frmDesginRpt")}
+                                (main.ReportsToolStripMenuItem, main.lblRpt, "frmDesginRpt"),
+                                (main.chanPasSetMnu, main.picChange, "frmChangePassWord")}
                    For Each c In cases
                        Assert.Equal(c.Item3, Opens(c.Item3, Sub() c.Item1.PerformClick()))
-                       ' The two withdraw links answer a mouse press, the others a click.
-                       If c.Item3.StartsWith("frmCashWithdraw") Then
+                       ' The two withdraw links and the key picture answer a mouse press, the others a click.
+                       If c.Item3.StartsWith("frmCashWithdraw") OrElse c.Item3 = "frmChangePassWord" Then
                            Assert.Equal(c.Item3, Opens(c.Item3, Sub() Raise(c.Item2, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))))
                        Else
                            Assert.Equal(c.Item3, Opens(c.Item3, Sub() Raise(c.Item2, "OnClick", EventArgs.Empty)))

@@ -92,11 +92,17 @@ Public Class SettingsTests
                 Ui.WhenShown("frmSettings", Sub(f)
                                                 Dim s = CType(f, frmSettings)
                                                 strLoaded = s.chkEsc.Checked & "|" & s.chkUpper.Checked & "|" & s.chkDefPrintMode.Checked & "|" & s.txtTextSign.Text & "|" & s.txtTextSign.Enabled & "|" & s.chkSv.Checked
+                                                ' Cancel in the confirmation keeps the window, though the last answer was Ok.
+                                                Dim iClosed As Integer = 0
+                                                AddHandler s.FormClosed, Sub() iClosed += 1
+                                                Ui.WhenShown("frmMessgage", Sub(m) CType(m, frmMessgage).btnClose.PerformClick())
+                                                s.btnClos.PerformClick()
+                                                strLoaded &= "|" & iClosed
                                                 AnswerOk()
                                                 s.btnClos.PerformClick()
                                             End Sub)
                 main.settingSetMnu.PerformClick()
-                Assert.Equal("True|True|True|#|True|False", strLoaded)
+                Assert.Equal("True|True|True|#|True|False|0", strLoaded)
             End Sub)
     End Sub
 
@@ -136,14 +142,20 @@ Public Class SettingsTests
     <Fact>
     Public Sub AutoLogOffMinutesAndSwitchSaveAndLoadBack()
         Run(Sub()
+                Dim main = ShowMain()
+                Assert.False(main.tim.Enabled)
+                ' The main window's idle check follows the saved values at once.
+                Dim bTimOn As Boolean = False
                 Ui.WhenShown("frmSettings", Sub(f)
                                                 Dim s = CType(f, frmSettings)
                                                 s.txtMinute.SelectedIndex = 4
                                                 s.rdnYes.Checked = True
                                                 s.picSave.PerformClick()
+                                                bTimOn = main.tim.Enabled
                                                 s.btnClos.PerformClick()
                                             End Sub)
                 Ui.Forms.frmSettings.ShowDialog()
+                Assert.True(bTimOn)
                 Assert.Equal("5", GetValuefromID("IdleMinutes", "IdealTime_tb", "UserID=1"))
                 Assert.Equal("Yes", GetValuefromID("AutoLogOff", "IdealTime_tb", "UserID=1"))
 
@@ -158,6 +170,7 @@ Public Class SettingsTests
                                             End Sub)
                 Ui.Forms.frmSettings.ShowDialog()
                 Assert.Equal("5|True", strLoaded)
+                Assert.False(main.tim.Enabled)
                 Assert.Equal("No", GetValuefromID("AutoLogOff", "IdealTime_tb", "UserID=1"))
                 Assert.Equal("1", Count("IdealTime_tb"))
             End Sub)
@@ -243,18 +256,29 @@ Public Class SettingsTests
                                                           p.txtOldPW.Text = strPass.Split("|"c)(0)
                                                           p.txtPassWD.Text = strPass.Split("|"c)(1)
                                                           p.txtRePW.Text = p.txtPassWD.Text
+                                                          If strPass = "admin|secret1" Then
+                                                              ' With confirmation on, Cancel in it keeps the window, though the last answer was Ok.
+                                                              strAllwEsc = "True"
+                                                              AddHandler p.FormClosed, Sub() lstMsg.Add("closed")
+                                                              Ui.WhenShown("frmMessgage", Sub(m) CType(m, frmMessgage).btnClose.PerformClick())
+                                                              p.btnClos.PerformClick()
+                                                              lstMsg.Add("asked")
+                                                              strAllwEsc = "False"
+                                                          Else
+                                                              Ui.WhenShown("frmMessgage", Sub(m)
+                                                                                              lstMsg.Add(CType(m, frmMessgage).lblMessage.Text)
+                                                                                              CType(m, frmMessgage).btnOk.PerformClick()
+                                                                                          End Sub)
+                                                          End If
                                                           ' The last one is saved: no message.
-                                                          If strPass <> "admin|secret1" Then Ui.WhenShown("frmMessgage", Sub(m)
-                                                                                          lstMsg.Add(CType(m, frmMessgage).lblMessage.Text)
-                                                                                          CType(m, frmMessgage).btnOk.PerformClick()
-                                                                                      End Sub)
                                                           p.picSave.PerformClick()
                                                       Next
                                                   End Sub)
                 main.chanPasSetMnu.PerformClick()
                 Assert.Equal("admin", strName)
-                Assert.Equal({"Please Enter Valid Password", "Password should be greater than or equal to six character"}, lstMsg.ToArray())
+                Assert.Equal({"Please Enter Valid Password", "Password should be greater than or equal to six character", "asked", "closed"}, lstMsg.ToArray())
                 Assert.False(Ui.Forms.frmChangePassWord.Visible)
+                Assert.EndsWith(" - Password Changed By  : admin[1]", File.ReadAllLines(Path.Combine(Application.StartupPath, "plugins", "tech", "LogFile.tes")).Last())
 
                 SignIn("admin", "admin")
                 Assert.Equal("Invalid User Name or Password", Ui.Forms.frmLogin.lblError.Text)

@@ -247,16 +247,21 @@ Public Class StartTests
                    Assert.Equal("1", GetValuefromID("count(*)", "Working_dates", ""))
                    Assert.Equal("2019/20", strInvYear)
 
-                   ' Read back for the user the next time the main window opens; a past year is asked again.
+                   ' Read back for the user after a restart (strInvYear at its default); a past year is asked again.
                    main.Dispose()
+                   strInvYear = "2014/15"
                    Dim strShownYear As String = ""
+                   Dim strPreselected As String = ""
                    Ui.WhenShown("frmSelectDate", Sub(f)
                                                     strShownYear = Ui.Forms.frmNewMain.lblWorkYr.Text
+                                                    strPreselected = CType(f, frmSelectDate).cmbWrkYr.Text
                                                     CType(f, frmSelectDate).btnOk.PerformClick()
                                                 End Sub)
                    Ui.Forms.frmNewMain.Show()
                    Ui.Pump()
                    Assert.Equal("Working On : 2019 to 2020", strShownYear)
+                   Assert.Equal("2019/20", strPreselected)
+                   Assert.Equal("2019/20", strInvYear)
                End Sub)
     End Sub
 
