@@ -17,9 +17,9 @@ Public Class LicenceTests
         Return cond()
     End Function
 
-    ''' <summary>Opens the main window (its Load starts the licence check); the working-year question is answered.</summary>
-    Private Shared Function OpenMain() As frmNewMain
-        Ui.WhenShown("frmSelectDate", Sub(f) CType(f, frmSelectDate).btnOk.PerformClick())
+    ''' <summary>Opens the main window (its Load starts the licence check); the working-year question is answered (by the given answer, if any).</summary>
+    Private Shared Function OpenMain(Optional answer As Action(Of Form) = Nothing) As frmNewMain
+        Ui.WhenShown("frmSelectDate", If(answer, Sub(f) CType(f, frmSelectDate).btnOk.PerformClick()))
         Dim main = Ui.Forms.frmNewMain
         main.Show()
         Ui.Pump()
@@ -35,14 +35,11 @@ Public Class LicenceTests
         Ui.Run(Sub()
                    ' However long the working-year question stays open, the banner waits for the window.
                    Dim strTextWhileAsked As String = Nothing
-                   Ui.WhenShown("frmSelectDate", Sub(f)
-                                                    WaitFor(Function() False, 2)
-                                                    strTextWhileAsked = Ui.Forms.frmNewMain.lblTrialDaysLeft.Text
-                                                    CType(f, frmSelectDate).btnOk.PerformClick()
-                                                End Sub)
-                   Dim main = Ui.Forms.frmNewMain
-                   main.Show()
-                   Ui.Pump()
+                   Dim main = OpenMain(Sub(f)
+                                           WaitFor(Function() False, 2)
+                                           strTextWhileAsked = Ui.Forms.frmNewMain.lblTrialDaysLeft.Text
+                                           CType(f, frmSelectDate).btnOk.PerformClick()
+                                       End Sub)
                    Assert.NotEqual("Trial Version", strTextWhileAsked)
                    Assert.True(WaitFor(Function() main.pnlModeDetails.Top = 0))
                    Assert.Equal("Trial Version", main.lblTrialDaysLeft.Text)
