@@ -21,22 +21,6 @@ Public Class DesignerTests
         Return GetValuefromID(col, "Desg_Default_Report_OthDetails_tb", "RepID=1 and Parameter_TextName='" & name & "'")
     End Function
 
-    ''' <summary>Answers the modal dialog of that type once it shows (Mono's folder browser and MsgBox forms have no Name).</summary>
-    Private Shared Sub Answer(typeName As String, result As DialogResult)
-        Dim tim As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tim.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If f.GetType().Name = typeName AndAlso f.Visible Then
-                                         tim.Stop()
-                                         tim.Dispose()
-                                         f.DialogResult = result
-                                         Return
-                                     End If
-                                 Next
-                             End Sub
-        tim.Start()
-    End Sub
-
     <Fact>
     Public Sub SelectingAFieldShowsItsLayoutValues()
         Ui.Run(Sub()

@@ -64,6 +64,26 @@ Friend Module Ui
         tim.Start()
     End Sub
 
+    ''' <summary>Answers the modal dialog of that type once it shows (Mono's folder browser and MsgBox forms
+    ''' have no Name); the function returned tells whether it was shown.</summary>
+    Public Function Answer(typeName As String, result As DialogResult) As Func(Of Boolean)
+        Dim answered = False
+        Dim tim As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tim.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.GetType().Name = typeName AndAlso f.Visible Then
+                                         tim.Stop()
+                                         tim.Dispose()
+                                         answered = True
+                                         f.DialogResult = result
+                                         Return
+                                     End If
+                                 Next
+                             End Sub
+        tim.Start()
+        Return Function() answered
+    End Function
+
     ''' <summary>Raises a control's (or form's) event the way the user does: its protected On... method.</summary>
     Public Sub Raise(target As Object, onEvent As String, args As EventArgs)
         target.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
