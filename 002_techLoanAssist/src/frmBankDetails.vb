@@ -187,10 +187,14 @@ Public Class frmBankDetails
                 frmDone.Show()
                 ClearAll()
             Catch ex As Exception
-                trans.Rollback()
+                If trans IsNot Nothing Then trans.Rollback()
+                con.Close()
+                MsgBox("Error during Saving data : " & ex.Message)
+                Exit Sub
             End Try
-            ' The form is closed whether the save succeeded or was rolled back. The close still
-            ' passes through the FormClosing check.
+            con.Close()
+            ' The form is closed once the save succeeded; a failed save keeps it open with its entries.
+            ' The close still passes through the FormClosing check.
             Me.Close()
         End If
 
@@ -223,8 +227,8 @@ Public Class frmBankDetails
     End Sub
 
     ''' <summary>
-    ''' Only the first returned row is shown. If no row is returned or the query fails, the fields
-    ''' keep their current text.
+    ''' Only the first returned row is shown. If no row is returned the fields keep their current
+    ''' text; if the query fails, the error is shown.
     ''' </summary>
     Private Sub RefreshData()
         If strBankId <> "" Then
@@ -262,7 +266,9 @@ Public Class frmBankDetails
                 End If
                 ds9.Tables("Bank").Rows.Clear()
             Catch ex As Exception
+                MsgBox("Error during Refreshing data : " & ex.Message)
             End Try
+            con.Close()
         End If
         ' This runs even when strBankId is empty. It records the account number as loaded, which
         ' Save compares against to decide whether to look for a duplicate.

@@ -80,7 +80,7 @@ Public Class frmCreateCust
 
     ''' <summary>
     ''' In edit mode this loads the customer whose ID is strPartyId. An empty ID leaves the cleared
-    ''' fields as they are. Any error is swallowed and the fields stay cleared.
+    ''' fields as they are. An error is shown.
     ''' </summary>
     Private Sub refreshData()
         strExistCustNm = ""
@@ -129,7 +129,9 @@ Public Class frmCreateCust
                 Next
                 ds.Tables("Party").Rows.Clear()
             Catch ex As Exception
+                MsgBox("Error during Refreshing data : " & ex.Message)
             End Try
+            con.Close()
         End If
     End Sub
 
@@ -460,7 +462,9 @@ Allw:
                 Next
                 ds.Tables("Party").Rows.Clear()
             Catch ex As Exception
+                MsgBox("Error during Refreshing data : " & ex.Message)
             End Try
+            con.Close()
         End If
     End Sub
 

@@ -141,7 +141,7 @@ Public Class frmDepositeDetails
         Try
             If Trim(cmbPartyNm.Text) <> "" Then
                 If Not isNoPresent("Party_Name", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "'") Then
-                    insertData("Party_Name,CreatedBy,CreationDate", "Party_Details_tb", "'" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "', " & strLoginID & ",'" & Date.Today.ToShortDateString & "'")
+                    If Not insertData("Party_Name,CreatedBy,CreationDate", "Party_Details_tb", "?,?,?", Trim(cmbPartyNm.Text), strLoginID, Date.Today.ToShortDateString) Then Exit Sub
                 End If
 sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNm.Text)) & "'")
                 If strPartyID = "" Or strPartyID = "0" Then

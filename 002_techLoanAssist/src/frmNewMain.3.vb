@@ -32,7 +32,7 @@ Partial Public Class frmNewMain
             ' Only the first row for the user is read, because i is always 0 here.
             If i <= ds.Tables("Working_dates").Rows.Count - 1 Then
                 strWrkYrVal = ds.Tables("Working_dates").Rows(i).Item(0)
-                ' Any value not listed leaves strToYear at 0, and lblWorkYr unchanged.
+                ' A later year of the same form is read from its first four digits.
                 If strWrkYrVal = "2012/13" Then
                     strToYear = 2012
                     lblWorkYr.Text = "Working On : 2012 to 2013"
@@ -57,6 +57,9 @@ Partial Public Class frmNewMain
                 ElseIf strWrkYrVal = "2019/20" Then
                     strToYear = 2019
                     lblWorkYr.Text = "Working On : 2019 to 2020"
+                ElseIf strWrkYrVal Like "####/##" Then
+                    strToYear = Val(strWrkYrVal.Substring(0, 4))
+                    lblWorkYr.Text = "Working On : " & strToYear & " to " & strToYear + 1
                 End If
 
 
@@ -114,8 +117,9 @@ Partial Public Class frmNewMain
 
             End If
         Catch ex As Exception
-
+            MsgBox("Error during Working Year : " & ex.Message)
         End Try
+        con.Close()
 
     End Sub
 

@@ -17,7 +17,7 @@ Module mdlCheckAvailibility
             If selDs.Tables("Prsnt_tbls").Rows.Count - 1 >= 0 Then
                 isNoPresent = True
             Else
-                Return False
+                isNoPresent = False
             End If
             selDs.Tables("Prsnt_tbls").Rows.Clear()
             selDs.Dispose()
@@ -41,14 +41,15 @@ Module mdlCheckAvailibility
             selCmd.Parameters.AddWithValue("?", match)
             selDa = selCmd.ExecuteReader
             If selDa.Read Then
-                Return True
+                isNothingPresent = True
             Else
-                Return False
+                isNothingPresent = False
             End If
 
         Catch ex As Exception
 
         End Try
+        con.Close()
     End Function
     Public Function isValuePresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
         Dim con As New OleDbConnection(constr)

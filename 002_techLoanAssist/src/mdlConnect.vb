@@ -126,6 +126,8 @@ Module mdlConnect
             End If
         Catch ex As Exception
             Return constrTemp
+        Finally
+            con.Close()
         End Try
 
     End Function
@@ -137,7 +139,7 @@ Module mdlConnect
                 End Using
             End Using
         Catch
-            Return True
+            Return False
         End Try
     End Function
     Public Function IsConnectionAvailable() As Boolean
@@ -165,7 +167,7 @@ Module mdlConnect
             ' Release the variable.
             myWebRequest = Nothing
 
-            Return True
+            Return False
 
         End Try
 

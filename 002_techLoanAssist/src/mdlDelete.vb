@@ -13,12 +13,13 @@ Module mdlDelete
             delCmd.CommandText = "delete from " & tableNM & " where " & ColumnNM
             count = delCmd.ExecuteNonQuery
             If count > 0 Then
-                Return True
+                deleData = True
             Else
-                Return False
+                deleData = False
             End If
         Catch ex As Exception
 
         End Try
+        con.Close()
     End Function
 End Module

@@ -14,36 +14,37 @@ Module mdlEmail
         strSMTPNm = strSMTP
         Try
             Dim mailAttachment As Attachment = Nothing
-            Dim message As New MailMessage
-            message.IsBodyHtml = True
-            message.From = New MailAddress(strEmailFrom)
-            Dim strAllToEmail As String = ""
-            strAllToEmail = strToEmail
-            If strAltEmail <> "" Then
-                strAllToEmail = strAllToEmail + "," + strAltEmail
-            End If
-            message.To.Add(strAllToEmail)
-            If strCCEmail <> "" Then
-                message.CC.Add(strCCEmail)
-            End If
-            If strBCCEmail <> "" Then
-                message.Bcc.Add(strBCCEmail)
-            End If
-            message.Subject = strSubject
-            message.Body = strBody
+            Using message As New MailMessage
+                message.IsBodyHtml = True
+                message.From = New MailAddress(strEmailFrom)
+                Dim strAllToEmail As String = ""
+                strAllToEmail = strToEmail
+                If strAltEmail <> "" Then
+                    strAllToEmail = strAllToEmail + "," + strAltEmail
+                End If
+                message.To.Add(strAllToEmail)
+                If strCCEmail <> "" Then
+                    message.CC.Add(strCCEmail)
+                End If
+                If strBCCEmail <> "" Then
+                    message.Bcc.Add(strBCCEmail)
+                End If
+                message.Subject = strSubject
+                message.Body = strBody
 
-            mailAttachment = New Attachment(strFileName)
-            message.Attachments.Add(mailAttachment)
-            'send the message
-            'smtp server name if GMail Then is: 
-            'smtp.gmail.com
-            Dim smtp As New SmtpClient(strSMTPNm)
+                mailAttachment = New Attachment(strFileName)
+                message.Attachments.Add(mailAttachment)
+                'send the message
+                'smtp server name if GMail Then is: 
+                'smtp.gmail.com
+                Dim smtp As New SmtpClient(strSMTPNm)
 
-            smtp.Port = CInt(strPortNo)
-            smtp.EnableSsl = True
-            smtp.Credentials = New System.Net.NetworkCredential(strEmailFrom, strPass)
-            smtp.DeliveryMethod = SmtpDeliveryMethod.Network
-            smtp.Send(message)
+                smtp.Port = CInt(strPortNo)
+                smtp.EnableSsl = True
+                smtp.Credentials = New System.Net.NetworkCredential(strEmailFrom, strPass)
+                smtp.DeliveryMethod = SmtpDeliveryMethod.Network
+                smtp.Send(message)
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
             frmMessgage.strMsgType = "Info"
@@ -63,42 +64,43 @@ Module mdlEmail
         strSMTPNm = strSMTP
         Try
             Dim mailAttachment As Attachment = Nothing
-            Dim message As New MailMessage
-            message.IsBodyHtml = True
-            message.From = New MailAddress(strEmailFrom)
-            Dim strAllToEmail As String = ""
-            strAllToEmail = strToEmail
-            If strAltEmail <> "" Then
-                strAllToEmail = strAllToEmail + "," + strAltEmail
-            End If
-            message.To.Add(strAllToEmail)
-            If strCCEmail <> "" Then
-                message.CC.Add(strCCEmail)
-            End If
-            If strBCCEmail <> "" Then
-                message.Bcc.Add(strBCCEmail)
-            End If
-            message.Subject = strSubject
-            message.Body = strBody
-
-            Dim strFileNameArr() As String = strFileName.Split(",")
-            For i As Integer = 0 To strFileNameArr.Length - 1
-                If strFileNameArr(i).ToString = "" Then
-                    Continue For
+            Using message As New MailMessage
+                message.IsBodyHtml = True
+                message.From = New MailAddress(strEmailFrom)
+                Dim strAllToEmail As String = ""
+                strAllToEmail = strToEmail
+                If strAltEmail <> "" Then
+                    strAllToEmail = strAllToEmail + "," + strAltEmail
                 End If
-                mailAttachment = New Attachment(strFileNameArr(i))
-                message.Attachments.Add(mailAttachment)
-            Next
-            'send the message
-            'smtp server name if GMail Then is: 
-            'smtp.gmail.com
-            Dim smtp As New SmtpClient(strSMTPNm)
+                message.To.Add(strAllToEmail)
+                If strCCEmail <> "" Then
+                    message.CC.Add(strCCEmail)
+                End If
+                If strBCCEmail <> "" Then
+                    message.Bcc.Add(strBCCEmail)
+                End If
+                message.Subject = strSubject
+                message.Body = strBody
 
-            smtp.Port = CInt(strPortNo)
-            smtp.EnableSsl = True
-            smtp.Credentials = New System.Net.NetworkCredential(strEmailFrom, strPass)
-            smtp.Send(message)
-            Return "Done"
+                Dim strFileNameArr() As String = strFileName.Split(",")
+                For i As Integer = 0 To strFileNameArr.Length - 1
+                    If strFileNameArr(i).ToString = "" Then
+                        Continue For
+                    End If
+                    mailAttachment = New Attachment(strFileNameArr(i))
+                    message.Attachments.Add(mailAttachment)
+                Next
+                'send the message
+                'smtp server name if GMail Then is: 
+                'smtp.gmail.com
+                Dim smtp As New SmtpClient(strSMTPNm)
+
+                smtp.Port = CInt(strPortNo)
+                smtp.EnableSsl = True
+                smtp.Credentials = New System.Net.NetworkCredential(strEmailFrom, strPass)
+                smtp.Send(message)
+                Return "Done"
+            End Using
         Catch ex As Exception
             Return ex.Message.ToString
         End Try

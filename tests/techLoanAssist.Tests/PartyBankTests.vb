@@ -105,6 +105,35 @@ Public Class PartyBankTests
     End Sub
 
     <Fact>
+    Public Sub AnUnreadableDatabaseIsReportedAndTheEntriesStay()
+        Ui.Run(Sub()
+                   insertData("Party_Name", "Party_Details_tb", "?", "Acme Traders")
+                   Dim b = Ui.Forms.frmBankDetails
+                   b.Show()
+                   Ui.Pump()
+                   b.cmbBnkName.Text = "State Bank"
+                   b.cmbBranchName.Text = "Fort"
+                   b.cmbAccNo.Text = "1001"
+                   b.txtOpenBal.Text = "5000"
+                   IO.File.WriteAllText(Ui.DbFile, "not a database")
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   b.picSave.PerformClick()
+                   Ui.Pump()
+                   Assert.True(shown())
+                   Assert.True(b.Visible)
+                   Assert.Equal("1001", b.cmbAccNo.Text)
+
+                   ' A party opened for editing: the failed load is told.
+                   shown = Answer("MessageBoxForm", DialogResult.OK)
+                   Dim c = Ui.Forms.frmCreateCust
+                   c.strPartyId = "1"
+                   c.Show()
+                   Ui.Pump()
+                   Assert.True(shown())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PartyListFindsDeletesAndRefusesAPartyInUse()
         Ui.Run(Sub()
                    insertData("Party_Name,Party_Mob1", "Party_Details_tb", "'Acme Traders','9800000001'")

@@ -262,6 +262,19 @@ Public Class StartTests
                    Assert.Equal("Working On : 2019 to 2020", strShownYear)
                    Assert.Equal("2019/20", strPreselected)
                    Assert.Equal("2019/20", strInvYear)
+
+                   ' A year later than the list's is shown as well.
+                   Ui.Forms.frmNewMain.Dispose()
+                   deleData("Working_dates", "User_Id=1")
+                   insertData("wrk_dts,wrk_Status,User_Id", "Working_dates", "?,?,?", "2021/22", "Enabled", 1)
+                   Ui.WhenShown("frmSelectDate", Sub(f)
+                                                    strShownYear = Ui.Forms.frmNewMain.lblWorkYr.Text
+                                                    CType(f, frmSelectDate).cmbWrkYr.SelectedItem = "2019/20"
+                                                    CType(f, frmSelectDate).btnOk.PerformClick()
+                                                End Sub)
+                   Ui.Forms.frmNewMain.Show()
+                   Ui.Pump()
+                   Assert.Equal("Working On : 2021 to 2022", strShownYear)
                End Sub)
     End Sub
 
