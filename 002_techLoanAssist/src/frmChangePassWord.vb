@@ -96,7 +96,7 @@ PictureBox2.MouseUp
             txtPassWD.Select()
         Else
             If Trim(txtPassWD.Text) <> "admin" Then
-                If txtPassWD.Text.Length < 6 Then
+                If Trim(txtPassWD.Text).Length < 6 Then
                     frmMessgage.lblMessage.Text = "Password should be greater than or equal to six character"
                     frmMessgage.ShowDialog(Me)
                     txtPassWD.Select()
@@ -131,8 +131,9 @@ PictureBox2.MouseUp
 
                 Catch ex As Exception
                     JCWin.LogFileDetails(System.Windows.Forms.Application.StartupPath & "\plugins\tech\LogFile.tes", DateTime.Now.ToString & " - Password Changed Problem  : Error " & ex.Message)
-
+                    MsgBox("Error during Changing password : " & ex.Message)
                 End Try
+                con.Close()
             End If
         End If
 

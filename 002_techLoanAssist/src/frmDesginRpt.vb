@@ -256,7 +256,17 @@ Public Class frmDesginRpt
                 strWidth = rpt.ReportDefinition.ReportObjects(strFieldNm).Width
                 strHeight = rpt.ReportDefinition.ReportObjects(strFieldNm).Height
 
-                strAlign = rpt.ReportDefinition.ReportObjects(strFieldNm).ObjectFormat.HorizontalAlignment
+                ' The alignment is shown and saved by the name cmbAlign lists and applyDesign reads.
+                Select Case rpt.ReportDefinition.ReportObjects(strFieldNm).ObjectFormat.HorizontalAlignment
+                    Case CrystalDecisions.Shared.Alignment.RightAlign
+                        strAlign = "Right"
+                    Case CrystalDecisions.Shared.Alignment.LeftAlign
+                        strAlign = "Left"
+                    Case CrystalDecisions.Shared.Alignment.HorizontalCenterAlign
+                        strAlign = "Center"
+                    Case CrystalDecisions.Shared.Alignment.Justified
+                        strAlign = "Justified"
+                End Select
 
                 strColor = rpt.ReportDefinition.ReportObjects(strFieldNm).Color.ToString
 
@@ -346,8 +356,9 @@ Public Class frmDesginRpt
     End Sub
 
     Private Sub getCryslNm()
-        ' A new instance discards all in-memory changes made to the previous one; the saved layout
-        ' rows are applied to it, so it shows the layout as saved.
+        ' A new instance discards all in-memory changes made to the previous one, which is disposed;
+        ' the saved layout rows are applied to it, so it shows the layout as saved.
+        If rpt IsNot Nothing Then rpt.Dispose()
         rpt = New cryChqPortrait
         rptReporting.applyDesign(rpt)
     End Sub
@@ -416,6 +427,7 @@ Public Class frmDesginRpt
         ' ReadBytes returns a new array, so the buffer sized above is replaced. The file length
         ' must fit in an Int32.
         by0 = rdr0.ReadBytes(Convert.ToInt32(stream0.Length))
+        rdr0.Close()
 
         Dim dr0 As DataRow
         dr0 = dt.NewRow
@@ -508,10 +520,11 @@ Public Class frmDesginRpt
                     rpt.ReportDefinition.ReportObjects(strFieldNm).Height = txtH.Text
 
                 Else
-                    ' For boxes only Bottom and Right are written here. Top and Left keep the
-                    ' values from the report definition.
+                    ' Boxes take all four edges.
                     rpt.ReportDefinition.ReportObjects(strFieldNm).Bottom = txtBtm.Text
                     rpt.ReportDefinition.ReportObjects(strFieldNm).Right = txtRight.Text
+                    rpt.ReportDefinition.ReportObjects(strFieldNm).Top = txtTop.Text
+                    rpt.ReportDefinition.ReportObjects(strFieldNm).Left = txtLeft.Text
                 End If
             Else
                 Select Case cmbAlign.Text
@@ -563,6 +576,8 @@ Public Class frmDesginRpt
 
     Private Sub OnEnter_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Or (e.KeyCode = Keys.Control And e.KeyCode = Keys.Enter) Then
+            ' With no field chosen there is nothing to save or move.
+            If strFieldNm = "" Then Exit Sub
             ' strLineType is reset at each rebuild and set only for lines. The else branch
             ' therefore copies Top and Bottom only for a line whose Left and Right differ.
             If strLineType <> "Vertical" Then
@@ -620,7 +635,7 @@ Public Class frmDesginRpt
             sqlupdate.Parameters.AddWithValue("@Parameter_TextName", cmbFieldNm.Text)
             sqlupdate.ExecuteNonQuery()
         Catch ex As Exception
-
+            MsgBox("Error during Saving layout : " & ex.Message)
         End Try
     End Sub
 
@@ -723,7 +738,7 @@ Public Class frmDesginRpt
                 If Not writer Is Nothing Then writer.Close()
 
             Catch ex As Exception
-
+                MsgBox("Error during Exporting : " & ex.Message)
             End Try
         End If
     End Sub

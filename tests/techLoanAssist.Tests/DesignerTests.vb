@@ -25,6 +25,8 @@ Public Class DesignerTests
     Public Sub SelectingAFieldShowsItsLayoutValues()
         Ui.Run(Sub()
                    Dim f = OpenDesigner()
+                   ' Enter before any field is chosen does nothing.
+                   PressEnter(f.txtLeft)
                    Assert.Equal({"Section1", "Section2", "Section3", "Section4", "Section5"}, f.cmbSection.Items.Cast(Of String).ToArray())
                    Assert.Equal(16, f.cmbFieldNm.Items.Count)
 
@@ -32,7 +34,7 @@ Public Class DesignerTests
                    Assert.Equal({"8880", "2100", "1900", "360"}, {f.txtLeft.Text, f.txtTop.Text, f.txtW.Text, f.txtH.Text})
                    ' Arial as this machine resolves it.
                    Assert.Equal({New Drawing.Font("Arial", 12).Name, "12", "Bold"}, {f.lblFontNm.Text, f.lblSize.Text, f.lblStyle.Text})
-                   Assert.Equal({"3", "True", "Black"}, {f.cmbAlign.Text, f.cmbVisible.Text, f.cmbColor.Text})
+                   Assert.Equal({"Right", "True", "Black"}, {f.cmbAlign.Text, f.cmbVisible.Text, f.cmbColor.Text})
                    ' A field object has no text of its own: the preview's parameter value is shown.
                    Assert.Equal("10000", f.txtDefaultText.Text)
 
@@ -53,8 +55,12 @@ Public Class DesignerTests
         Ui.Run(Sub()
                    Dim f = OpenDesigner()
                    f.cmbFieldNm.SelectedItem = "paramAmt"
+                   ' The report each rebuild replaces is let go.
+                   Dim bDisposed As Boolean = False
+                   AddHandler CType(f.CrystalReportViewer1.ReportSource, ComponentModel.Component).Disposed, Sub() bDisposed = True
                    f.txtLeft.Text = "9000"
                    PressEnter(f.txtLeft)
+                   Assert.True(bDisposed)
 
                    Assert.Equal({"9000", "2100", "1900", "360", "Changed", "False"},
                                 {Saved("Align_Left", "paramAmt"), Saved("Align_Top", "paramAmt"), Saved("Label_Width", "paramAmt"),
@@ -88,6 +94,24 @@ Public Class DesignerTests
 
                    Assert.Equal("True", Saved("Align_Suppress", "paramCross"))
                    Assert.True(f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramCross").ObjectFormat.EnableSuppress)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AChosenAlignmentIsShownByNameAndKeptByALaterEnter()
+        Ui.Run(Sub()
+                   Dim f = OpenDesigner()
+                   f.cmbFieldNm.SelectedItem = "paramAmt"
+                   f.cmbAlign.Text = "Left"
+                   PressEnter(f.cmbAlign)
+                   f.cmbFieldNm.SelectedItem = "txtAmtEnd"
+                   f.cmbFieldNm.SelectedItem = "paramAmt"
+                   Assert.Equal("Left", f.cmbAlign.Text)
+
+                   f.txtTop.Text = "2200"
+                   PressEnter(f.txtTop)
+                   Assert.Equal({"Left", "2200"}, {Saved("Label_Alignment", "paramAmt"), Saved("Align_Top", "paramAmt")})
+                   Assert.Equal(1, CInt(f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").ObjectFormat.HorizontalAlignment))
                End Sub)
     End Sub
 
@@ -126,8 +150,33 @@ Public Class DesignerTests
                        ' One line per row of the layout, columns joined by "$", "^" after every row but the last, ";" after the last.
                        Assert.Equal(16, lines.Length)
                        Assert.Equal("1$paramD2$$$$$$$$$$$^", lines(0))
-                       Assert.Equal("1$paramAmt$9000$$2100$$1900$360$Black$3$False$Changed$10000^", lines(8))
+                       Assert.Equal("1$paramAmt$9000$$2100$$1900$360$Black$Right$False$Changed$10000^", lines(8))
                        Assert.Equal("1$txtAmtEnd$$$$$$$$$$$;", lines(15))
+                   End Sub)
+        Finally
+            Directory.Delete(strFolder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnUnreadableDatabaseIsToldOnSaveAndExport()
+        Dim strFolder = Path.Combine(Path.GetTempPath(), "designer-export-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strFolder)
+        Try
+            Ui.Run(Sub()
+                       Dim f = OpenDesigner()
+                       f.cmbFieldNm.SelectedItem = "paramAmt"
+                       File.WriteAllText(Ui.DbFile, New String("x"c, 4096))
+                       f.txtLeft.Text = "9000"
+                       Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                       PressEnter(f.txtLeft)
+                       Assert.True(shown())
+
+                       f.fld.SelectedPath = strFolder
+                       Answer("DialogForm", DialogResult.OK)
+                       shown = Answer("MessageBoxForm", DialogResult.OK)
+                       f.btnExport.PerformClick()
+                       Assert.True(shown())
                    End Sub)
         Finally
             Directory.Delete(strFolder, True)

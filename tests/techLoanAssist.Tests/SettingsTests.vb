@@ -183,11 +183,22 @@ Public Class SettingsTests
                 Dim bSame As Boolean = False
                 Dim strRefused As String = ""
                 Dim strOtherDay = If(Date.Today.DayOfWeek = DayOfWeek.Monday, "Tuesday", "Monday")
+                Dim bFailTold As Boolean = False
+                Dim strFailLog As String = ""
                 Ui.WhenShown("frmSettings", Sub(f)
                                                 Dim s = CType(f, frmSettings)
                                                 s.lblPath.Text = strDir
+                                                ' A file where the AutoBackUP folder goes: the copy fails, is told, and today is not logged.
+                                                File.WriteAllText(Path.Combine(strDir, "AutoBackUP"), "")
+                                                Dim shown = Answer("MessageBoxForm", DialogResult.OK)
                                                 s.btnBackupNow.PerformClick()
-                                                bSame = File.Exists(BackupFile) AndAlso File.ReadAllBytes(BackupFile).SequenceEqual(File.ReadAllBytes(Ui.DbFile))
+                                                bFailTold = shown()
+                                                strFailLog = Count("UserLog_BackUp_dtls")
+                                                File.Delete(Path.Combine(strDir, "AutoBackUP"))
+                                                ' The copy is made before its log row is written.
+                                                Dim bytDb = File.ReadAllBytes(Ui.DbFile)
+                                                s.btnBackupNow.PerformClick()
+                                                bSame = File.Exists(BackupFile) AndAlso File.ReadAllBytes(BackupFile).SequenceEqual(bytDb)
 
                                                 s.tbSetting.SelectedTab = s.tbGen
                                                 s.cmbDays.Text = "Funday"
@@ -200,6 +211,8 @@ Public Class SettingsTests
                                                 s.btnClos.PerformClick()
                                             End Sub)
                 Ui.Forms.frmSettings.ShowDialog()
+                Assert.True(bFailTold)
+                Assert.Equal("0", strFailLog)
                 Assert.True(bSame)
                 Assert.Equal("1", Count("UserLog_BackUp_dtls"))
                 Assert.Equal(Format(Date.Today, "dd/MM/yyyy"), GetValuefromID("BackUpDate", "UserLog_BackUp_dtls", ""))
@@ -221,8 +234,10 @@ Public Class SettingsTests
 
                 ' Every day at this hour, applied on the backup tab: it runs at once, and once only.
                 Dim strCounts As String = ""
+                Dim strHours As String = ""
                 Ui.WhenShown("frmSettings", Sub(f)
                                                 Dim s = CType(f, frmSettings)
+                                                strHours = String.Join(",", s.txtTime.Items.Cast(Of Object))
                                                 s.cmbDays.Text = "All"
                                                 s.txtTime.Text = strHour
                                                 s.btnBackupSave.PerformClick()
@@ -237,9 +252,35 @@ Public Class SettingsTests
                                                 s.btnClos.PerformClick()
                                             End Sub)
                 main.settingSetMnu.PerformClick()
+                ' The hours offered are those of the clock, 0 to 23.
+                Assert.Equal(String.Join(",", Enumerable.Range(0, 24)), strHours)
                 Assert.Equal("1|True|1|2", strCounts)
                 Raise(main.timAutoBk, "OnTick", EventArgs.Empty)
                 Assert.Equal("2", Count("UserLog_BackUp_dtls"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnreadableDatabaseStopsTheSaveWithAMessage()
+        Run(Sub()
+                Directory.CreateDirectory(strDir)
+                Dim s = Ui.Forms.frmSettings
+                s.Show()
+                Ui.Pump()
+                ' The timed backup check is not this step.
+                s.timAutoBk.Stop()
+                Dim bDone As Boolean = False
+                AddHandler Ui.Forms.frmDone.Shown, Sub() bDone = True
+                File.WriteAllText(Ui.DbFile, New String("x"c, 4096))
+
+                ' With a backup path the backup row is saved first; without one, the auto log-off row.
+                For Each strPath In {strDir, "Path"}
+                    s.lblPath.Text = strPath
+                    Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                    s.picSave.PerformClick()
+                    Assert.True(shown())
+                Next
+                Assert.False(bDone)
             End Sub)
     End Sub
 
