@@ -82,8 +82,8 @@ Public Class frmDepositList
     ''' <summary>
     ''' Fills the page-size combo from the total number of deposits. With 50 or fewer rows the only
     ''' choice is 50. Up to 499 rows, the choices are steps of 50 up to the next multiple: 120 rows
-    ''' gives 50, 100, 150. From 500 rows, one step is counted per started 500 but each step adds
-    ''' only 100: 1200 rows gives 100, 200, 300.
+    ''' gives 50, 100, 150. From 500 rows, the steps are of 100: 1200 rows gives 100, 200, ... 1200.
+    ''' The largest choice takes every row.
     ''' </summary>
     Private Sub TotalCount()
         Dim iCmdEmp As OleDbCommand = New OleDbCommand
@@ -108,7 +108,7 @@ Public Class frmDepositList
                     HTISmallest = True
                     Do
                         BndrCount = BndrCount + 1
-                        newTot = newTot - 500
+                        newTot = newTot - 100
                     Loop While newTot > 0
                 Else
                     Do
@@ -135,8 +135,9 @@ Public Class frmDepositList
             ' the grid.
             cmbPages.SelectedIndex = 0
         Catch ex As Exception
-
+            MsgBox("Error during Counting rows : " & ex.Message)
         End Try
+        con.Close()
     End Sub
 
     ''' <summary>
@@ -183,8 +184,9 @@ Public Class frmDepositList
             End While
             iDsetEmp.Tables("Depo").Rows.Clear()
         Catch ex As Exception
-
+            MsgBox("Error during Filling data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
 
     Private Sub dgvRcpt_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellLeave
@@ -238,7 +240,8 @@ Public Class frmDepositList
     End Sub
     ''' <summary>
     ''' When strAllwEsc is "True", closing is cancelled unless the dialog's last answer was Ok.
-    ''' strClickbtn holds the answer of whichever frmMessgage dialog ran last.
+    ''' strClickbtn holds the answer of whichever frmMessgage dialog ran last: picClose and Esc ask
+    ''' just before they close.
     ''' </summary>
     Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
@@ -319,11 +322,10 @@ Public Class frmDepositList
     Private Sub picPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.Click, PrintToolStripMenuItem.Click
     End Sub
     ''' <summary>
-    ''' Button1 is the form's CancelButton, so Escape lands here and goes through the FormClosing
-    ''' check.
+    ''' Button1 is the form's CancelButton, so Escape lands here and asks as picClose does.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Close()
+        picClose_Click(sender, e)
     End Sub
     Friend Sub picPrint_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPrint.MouseEnter
         picPrint.Image = My.Resources.Print_O

@@ -156,7 +156,7 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
             cmdSave.Connection = con
             cmdSave.Transaction = trn
             If strDepoId <> "" Then
-                cmdSave.CommandText = "Update Deposite_Entry_tb set Bank_ID=" & Val(strBankID) & ",Deposite_Date='" & Trim(dtpDate.Value) & "',Party_ID=" & Val(strPartyID) & ",Payment_type=?,Deposite_Amt=" & Val(txtDepoAmt.Text) & ",Bank_Name=?,Branch_Name=?,ChequeNo=?,ChequeDate='" & Trim(dtpChqDt.Value) & "',Remarks=?,Status=?,UpdatedBy=" & strLoginID & ",UpdationDate='" & Format(Date.Today, "MM/dd/yyyy") & "',BackSideDetails=? where DepositeID=" & strDepoId
+                cmdSave.CommandText = "Update Deposite_Entry_tb set Bank_ID=" & Val(strBankID) & ",Deposite_Date='" & Format(dtpDate.Value, "MM/dd/yyyy") & "',Party_ID=" & Val(strPartyID) & ",Payment_type=?,Deposite_Amt=" & Val(txtDepoAmt.Text) & ",Bank_Name=?,Branch_Name=?,ChequeNo=?,ChequeDate='" & Format(dtpChqDt.Value, "MM/dd/yyyy") & "',Remarks=?,Status=?,UpdatedBy=" & strLoginID & ",UpdationDate='" & Format(Date.Today, "MM/dd/yyyy") & "',BackSideDetails=? where DepositeID=" & strDepoId
                 cmdSave.Parameters.AddWithValue("@Payment_type", Trim(cmbPayType.Text))
                 cmdSave.Parameters.AddWithValue("@Bank_Name", Trim(cmbPayBank.Text))
                 cmdSave.Parameters.AddWithValue("@Branch_Name", Trim(cmbPayBrnch.Text))
@@ -181,6 +181,8 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
             If trn IsNot Nothing Then
                 trn.Rollback()
             End If
+            MsgBox("Error during Saving data : " & ex.Message)
+            Exit Sub
         End Try
         strDepoId = ""
         frmNewMain.showDataOnLables()
@@ -258,6 +260,7 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
         txtChqNo.Text = ""
         txtRemark.Text = ""
         txtDepoAmt.Text = ""
+        txtBckSideDtls.Text = ""
 
     End Sub
 

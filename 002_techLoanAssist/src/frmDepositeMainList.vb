@@ -141,7 +141,7 @@ Public Class frmDepositeMainList
 
     ''' <summary>
     ''' When strAllwEsc is "True", closing goes ahead only if the last message-box click was "Ok".
-    ''' This covers Esc through Button1 as well as picClose.
+    ''' Esc through Button1 and picClose ask just before they close, so their answer is read here.
     ''' </summary>
     Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If strAllwEsc = "True" Then
@@ -190,9 +190,9 @@ Public Class frmDepositeMainList
                 Exit Sub
             End If
             ' The receipt is not deleted if a matching row exists in either the Brk or the Int
-            ' bill table.
-            If isNoPresent("Bill_No", strCmpId & "_Brk_BillOth_Details_tb", "Rcpt_No='" & dgvRcpt.Item(1, dgvRcpt.CurrentRow.Index).Value & "'") Or _
-                 isNoPresent("Bill_No", strCmpId & "_Int_BillOth_Details_tb", "Rcpt_No='" & dgvRcpt.Item(1, dgvRcpt.CurrentRow.Index).Value & "'") Then
+            ' bill table. Column 0 holds its number.
+            If isNoPresent("Bill_No", strCmpId & "_Brk_BillOth_Details_tb", "Rcpt_No='" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value & "'") Or _
+                 isNoPresent("Bill_No", strCmpId & "_Int_BillOth_Details_tb", "Rcpt_No='" & dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value & "'") Then
                 frmMessgage.strMsgType = "Warning"
                 frmMessgage.strMsgButton = "Diff"
                 frmMessgage.btnClose.Visible = False
@@ -250,10 +250,10 @@ Public Class frmDepositeMainList
     End Sub
 
     ''' <summary>
-    ''' Button1 is the form's CancelButton, so pressing Esc also comes here.
+    ''' Button1 is the form's CancelButton, so pressing Esc also comes here and asks as picClose does.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Close()
+        picClose_Click(sender, e)
     End Sub
 
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
@@ -349,8 +349,8 @@ Public Class frmDepositeMainList
 
     End Sub
     ''' <summary>
-    ''' The grid is cleared before the query runs. If anything fails, the empty Catch stops the fill
-    ''' with no message, and only the rows added so far remain.
+    ''' The grid is cleared before the query runs. If anything fails, the Catch stops the fill and
+    ''' shows the error, and only the rows added so far remain.
     ''' </summary>
     Private Sub fillGrid()
         dgvRcpt.Rows.Clear()
@@ -390,8 +390,8 @@ Public Class frmDepositeMainList
             Dim i As Integer = 0
             Do While i <= dsCount.Tables("Depo").Rows.Count - 1
                 strFromData = ""
-                ' Val turns a null or non-numeric ID into 0, so the lookup is still run with that
-                ' value.
+                ' Val turns a non-numeric ID into 0, so the lookup is still run with that value. A
+                ' null ID throws.
                 pName = GetValuefromID("Party_Name", "Party_Details_tb", "Party_ID=" & Val(dsCount.Tables("Depo").Rows(i).Item("Party_ID")) & "")
                 strAcnt = GetValuefromID("Account_No", "BankDetails_tb", "Bank_ID=" & Val(dsCount.Tables("Depo").Rows(i).Item("Bank_ID")) & "")
                 strBank = GetValuefromID("Bank_Name", "BankDetails_tb", "Bank_ID=" & Val(dsCount.Tables("Depo").Rows(i).Item("Bank_ID")) & "")
@@ -437,8 +437,9 @@ Public Class frmDepositeMainList
             dsCount.Tables("Depo").Rows.Clear()
 
         Catch ex As Exception
-
+            MsgBox("Error during Filling data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
 
     Private Sub dgvRcpt_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellContentClick

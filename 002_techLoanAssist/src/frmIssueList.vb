@@ -117,15 +117,15 @@ Public Class frmIssueList
 
             ' Page sizes come from the total row count. From 51 to 499 rows there is one step of
             ' 50 per started 50, so 120 rows gives 50, 100, 150. From 500 rows up there is one
-            ' step per started 500, listed as multiples of 100, so 1200 rows gives 100, 200, 300.
-            ' At 50 rows or fewer only 50 is offered.
+            ' step of 100 per started 100, so 1200 rows gives 100, 200, ... 1200. The largest
+            ' size takes every row. At 50 rows or fewer only 50 is offered.
             If Val(ds.Tables("Raw_count").Rows.Count) > 50 Then
                 Dim RecodeCount As Integer = Val(ds.Tables("Raw_count").Rows.Count)
                 If RecodeCount >= 500 Then
                     blnCountarise100 = True
                     Do
                         intCount = intCount + 1
-                        RecodeCount = RecodeCount - 500
+                        RecodeCount = RecodeCount - 100
                     Loop While RecodeCount > 0
                 Else
                     Do
@@ -151,12 +151,12 @@ Public Class frmIssueList
 
 
             ' Setting the index raises SelectedIndexChanged, which runs search and fills the grid.
-            ' On any error the catch stays silent and the combo can be left empty, so
-            ' Val(cmbPages.Text) becomes 0.
+            ' On an error the combo can be left empty, so Val(cmbPages.Text) becomes 0.
             cmbPages.SelectedIndex = 0
         Catch ex As Exception
-
+            MsgBox("Error during Counting rows : " & ex.Message)
         End Try
+        con.Close()
 
     End Sub
 
@@ -190,12 +190,14 @@ Public Class frmIssueList
             da.Fill(ds, "IssChq")
 
             While r <= ds.Tables("IssChq").Rows.Count - 1
+                strBankname = ""
+                strbranch = ""
+                strAcNO = ""
                 cmd1.CommandText = "select * from BankDetails_tb where Bank_ID=" & Val(ds.Tables("IssChq").Rows(r)("Bank_ID"))
                 da1.SelectCommand = cmd1
                 da1.Fill(ds1, "Bnk_Dtls")
 
-                ' When no bank row is found, the bank, branch and account values keep whatever
-                ' they held before.
+                ' When no bank row is found, the bank, branch and account stay empty.
                 If ds1.Tables("Bnk_Dtls").Rows.Count - 1 >= 0 Then
                     strBankname = ds1.Tables("Bnk_Dtls").Rows(0)("Bank_Name").ToString
                     strbranch = ds1.Tables("Bnk_Dtls").Rows(0)("Branch_Name").ToString
@@ -216,12 +218,13 @@ Public Class frmIssueList
                                  ds.Tables("IssChq").Rows(r)("ChequeNo").ToString, Format(ds.Tables("IssChq").Rows(r)("Cheque_Date"), "dd/MM/yyyy"))
                 r = r + 1
             End While
-            ' Errors are swallowed, so a failure partway through leaves the rows added so far and
-            ' shows no message.
+            ' A failure partway through leaves the rows added so far and shows the error.
             ds.Tables("IssChq").Rows.Clear()
 
         Catch ex As Exception
+            MsgBox("Error during Filling data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
 
 #End Region
@@ -281,7 +284,7 @@ Public Class frmIssueList
 
     ''' <summary>
     ''' When strAllwEsc is "True", closing is cancelled unless the last frmMessgage result was "Ok".
-    ''' This reads whatever any earlier dialog on this form left behind.
+    ''' picClose and Esc ask just before they close, so it is their answer that is read here.
     ''' </summary>
     Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
@@ -439,16 +442,16 @@ Public Class frmIssueList
             picLoading.Visible = False
 
         Catch ex As Exception
-
+            picLoading.Visible = False
+            MsgBox("Error during Printing : " & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Button1 is the form's CancelButton, so Esc closes through here and passes the FormClosing
-    ''' check.
+    ''' Button1 is the form's CancelButton, so Esc closes through here, asking as picClose does.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Close()
+        picClose_Click(sender, e)
     End Sub
 
     Friend Sub picPrint_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.MouseEnter

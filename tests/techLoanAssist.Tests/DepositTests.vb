@@ -40,6 +40,19 @@ Public Class DepositTests
         Return String.Join(",", values)
     End Function
 
+    ''' <summary>Runs one statement on the database through the program's OleDb stand-in (late bound: its
+    ''' names are also System.Data's).</summary>
+    Private Shared Sub Execute(strSql As String)
+        Dim asm = GetType(frmDepositeDetails).Assembly
+        Dim con As Object = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), constr)
+        Dim cmd As Object = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbCommand"))
+        con.Open()
+        cmd.Connection = con
+        cmd.CommandText = strSql
+        cmd.ExecuteNonQuery()
+        con.Close()
+    End Sub
+
     ''' <summary>Fills the details form for a cheque deposit and saves it.</summary>
     Private Shared Sub SaveDeposit(d As frmDepositeDetails, party As String, chqNo As String)
         d.cmbBnkName.Text = "State Bank | Fort | 1001"
@@ -94,7 +107,14 @@ Public Class DepositTests
                                                                           Format(d.dtpDate.Value, "yyyy-MM-dd") & "|" & Format(d.dtpChqDt.Value, "yyyy-MM-dd") & "|" & d.cmbStatus.Text
                                                               d.cmbPartyNm.Text = "Bharat Steel"
                                                               d.txtDepoAmt.Text = "750"
-                                                              d.picSave.PerformClick()
+                                                              ' Saved on a machine whose dates are day first.
+                                                              Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                                                              Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                                                              Try
+                                                                  d.picSave.PerformClick()
+                                                              Finally
+                                                                  Threading.Thread.CurrentThread.CurrentCulture = culture
+                                                              End Try
                                                               d.Close()
                                                           End Sub)
                        Raise(lst.picEdit, "OnClick", EventArgs.Empty)
@@ -104,6 +124,40 @@ Public Class DepositTests
                    Assert.Equal("1", GetValuefromID("count(*)", "Deposite_Entry_tb", "Deposite_Amt=750 and Deposite_Date=#03/25/2024# and ChequeDate=#03/05/2024#"))
                    Assert.Equal("Bharat Steel", lst.dgvRcpt.Item(2, 0).Value)
                    Assert.Equal("2", GetValuefromID("count(*)", "Party_Details_tb", ""))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedSaveIsShownAndKeepsTheEntry()
+        Ui.Run(Sub()
+                   AddBank()
+                   insertData("Party_Name", "Party_Details_tb", "'Acme Traders'")
+                   Dim d = Ui.Forms.frmDepositeDetails
+                   d.Show()
+                   Ui.Pump()
+                   d.cmbBnkName.Text = "State Bank | Fort | 1001"
+                   d.cmbPartyNm.Text = "Acme Traders"
+                   d.cmbPayType.Text = "Cash"
+                   d.txtDepoAmt.Text = "2500"
+                   ' The deposit table is out of reach for the save.
+                   Execute("alter table Deposite_Entry_tb rename to Deposite_Held_tb")
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   d.picSave.PerformClick()
+                   Assert.True(shown())
+                   Assert.Equal("Acme Traders|Cash|2500", d.cmbPartyNm.Text & "|" & d.cmbPayType.Text & "|" & d.txtDepoAmt.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AListFailureIsShown()
+        Ui.Run(Sub()
+                   AddBank()
+                   AddDeposit("Acme Traders", "111111", "In Process", "Null", chqDate:="Null")
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   Dim lst = Ui.Forms.frmDepositList
+                   lst.Show()
+                   Ui.Pump()
+                   Assert.True(shown())
                End Sub)
     End Sub
 
@@ -190,6 +244,31 @@ Public Class DepositTests
                    ShowTile("bounce", Sub(l) left = Column(l.dgvRcpt, 5))
                    Assert.Equal("100002", left)
                    Assert.Equal("1", GetValuefromID("count(*)", "IssueCheque_Entry_tb", "Status='Cancelled' and StatusDate=#" & Format(Date.Today, "MM/dd/yyyy") & "#"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDrillDownKeepsARowThatABillNames()
+        Ui.Run(Sub()
+                   Dim strCmp = strCmpId
+                   Try
+                       strCmpId = "1"
+                       AddBank()
+                       AddDeposit("Acme Traders", "100001", "In Process", "Null")
+                       insertData("Bill_No,Rcpt_No", "1_Brk_BillOth_Details_tb", "'B1','1'")
+                       Dim seen As New List(Of String)
+                       ShowTile("Inprocess", Sub(l)
+                                                 l.dgvRcpt.CurrentCell = l.dgvRcpt.Item(2, 0)
+                                                 Using msgs As New Messages
+                                                     l.DeleteToolStripMenuItem.PerformClick()
+                                                     seen.AddRange(msgs.Seen)
+                                                 End Using
+                                             End Sub)
+                       Assert.Equal({"Can't Delete this Receipt" & vbNewLine & "Bill has Already made."}, seen)
+                       Assert.Equal("1", GetValuefromID("count(*)", "Deposite_Entry_tb", ""))
+                   Finally
+                       strCmpId = strCmp
+                   End Try
                End Sub)
     End Sub
 

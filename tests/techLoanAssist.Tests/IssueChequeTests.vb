@@ -294,6 +294,42 @@ Public Class IssueChequeTests
     End Sub
 
     <Fact>
+    Public Sub EveryChequeCanBeListed()
+        Ui.Run(Sub()
+                   Seed()
+                   For i = 1 To 500
+                       insertData("Bank_ID,Party_ID,Issue_On,Cheque_Date,ChequeNo,Cheque_Amt", "IssueCheque_Entry_tb", "1,1,'03/01/2026','03/07/2026'," & i & ",10")
+                   Next
+                   Dim lst = OpenList()
+                   Assert.Equal(100, lst.dgvRcpt.Rows.Count)
+                   ' The largest page size takes every cheque.
+                   lst.cmbPages.SelectedIndex = lst.cmbPages.Items.Count - 1
+                   Assert.Equal(500, lst.dgvRcpt.Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedListOrPrintIsShown()
+        Ui.Run(Sub()
+                   Seed()
+                   ' A cheque with no dates cannot be listed; the newer one is.
+                   insertData("Bank_ID,Party_ID,ChequeNo,Cheque_Amt", "IssueCheque_Entry_tb", "1,1,100001,10")
+                   insertData("Bank_ID,Party_ID,Issue_On,Cheque_Date,ChequeNo,Cheque_Amt", "IssueCheque_Entry_tb", "1,1,'03/01/2026','03/07/2026',100002,10")
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   Dim lst = OpenList()
+                   Assert.True(shown())
+                   Assert.Equal(1, lst.dgvRcpt.Rows.Count)
+
+                   ' Print with no row selected.
+                   lst.dgvRcpt.CurrentCell = Nothing
+                   shown = Answer("MessageBoxForm", DialogResult.OK)
+                   lst.PrintToolStripMenuItem.PerformClick()
+                   Assert.True(shown())
+                   Assert.False(lst.picLoading.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EmptyListRefusesEditAndPrint()
         Ui.Run(Sub()
                    Dim lst = OpenList()
