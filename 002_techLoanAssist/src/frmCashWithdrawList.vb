@@ -62,8 +62,8 @@ Public Class frmCashWithdrawList
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
         End If
         fillGrid()
@@ -144,7 +144,9 @@ Public Class frmCashWithdrawList
             ' load.
             cmbPages.SelectedIndex = 0
         Catch ex As Exception
+            MsgBox("Error during Counting data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
     Private Sub fillGrid()
 
@@ -182,6 +184,9 @@ Public Class frmCashWithdrawList
             adp.SelectCommand = cmd
             adp.Fill(ds, "IssChq")
             While (rowCount <= ds.Tables("IssChq").Rows.Count - 1)
+                bnkName = ""
+                bnkBrnch = ""
+                bnkAccNo = ""
                 cmdBnk.CommandText = "select * from BankDetails_tb where Bank_ID=" & Val(ds.Tables("IssChq").Rows(rowCount)("Bank_ID"))
                 adpBnk.SelectCommand = cmdBnk
                 adpBnk.Fill(dsBnk, "Bnk_Dtls")
@@ -205,7 +210,9 @@ Public Class frmCashWithdrawList
             ds.Tables("IssChq").Rows.Clear()
 
         Catch ex As Exception
+            MsgBox("Error during Refreshing data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
     Private Sub dgvRcpt_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellLeave
 

@@ -82,9 +82,9 @@ Public Class frmChqBookList
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
         End If
         ' fillGrid reads strqry and searchParams, so both must be set before this call.
         fillGrid()
@@ -155,7 +155,9 @@ Public Class frmChqBookList
             ' runs search() and reloads the grid with the first page size.
             cmbPages.SelectedIndex = 0
         Catch ex As Exception
+            MsgBox("Error during Counting data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
     Private Sub fillGrid()
         dgvRcpt.Rows.Clear()
@@ -190,11 +192,15 @@ Public Class frmChqBookList
             locaddapter.SelectCommand = localCommand
             locaddapter.Fill(localdataset, "Chq")
             Do Until i > localdataset.Tables("Chq").Rows.Count - 1
+                tmpId1 = ""
+                tmpId2 = ""
+                tmpId3 = ""
+                tmpId4 = ""
                 tmpCmd.CommandText = "select * from BankDetails_tb where Bank_ID=" & Val(localdataset.Tables("Chq").Rows(i).Item("Bank_ID"))
                 tmpAdtr.SelectCommand = tmpCmd
                 tmpAdtr.Fill(tmpDst, "Bnk_Dtls")
-                ' tmpId1 to tmpId4 are set only when a bank row is found; otherwise they keep the
-                ' previous row's values.
+                ' tmpId1 to tmpId4 are set only when a bank row is found; otherwise they stay
+                ' empty.
                 If tmpDst.Tables("Bnk_Dtls").Rows.Count - 1 >= 0 Then
                     tmpId1 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Bank_Name").ToString
                     tmpId2 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Branch_Name").ToString
@@ -213,7 +219,9 @@ Public Class frmChqBookList
             localdataset.Tables("Chq").Rows.Clear()
 
         Catch ex As Exception
+            MsgBox("Error during Refreshing data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
     Private Sub dgvRcpt_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellLeave
     End Sub
@@ -241,9 +249,9 @@ Public Class frmChqBookList
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             End If
-            ' A book counts as in use only if its first or last cheque number is found in
-            ' IssueCheque_Entry_tb.
-            If isNoPresent("ChequeNo", "IssueCheque_Entry_tb", "ChequeNo=" & Val(dgvRcpt.Item(5, dgvRcpt.CurrentRow.Index).Value) & " or ChequeNo=" & Val(dgvRcpt.Item(6, dgvRcpt.CurrentRow.Index).Value) & "") Then
+            ' A book counts as in use if any cheque number from its first to its last is issued
+            ' on its bank in IssueCheque_Entry_tb.
+            If isNoPresent("ChequeNo", "IssueCheque_Entry_tb", "Bank_ID in (select Bank_ID from ChequeBook_Details_tb where ChequeID=" & Val(dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value) & ") and ChequeNo>=" & Val(dgvRcpt.Item(5, dgvRcpt.CurrentRow.Index).Value) & " and ChequeNo<=" & Val(dgvRcpt.Item(6, dgvRcpt.CurrentRow.Index).Value) & "") Then
                 frmMessgage.strMsgType = "Warning"
                 frmMessgage.strMsgButton = "Diff"
                 frmMessgage.btnClose.Visible = False
@@ -312,7 +320,7 @@ Public Class frmChqBookList
         frmMessgage.strMsgType = "Info"
         Try
 
-            If isNoPresent("ChequeNo", "IssueCheque_Entry_tb", "ChequeNo=" & Val(dgvRcpt.Item(5, dgvRcpt.CurrentRow.Index).Value) & " or ChequeNo=" & Val(dgvRcpt.Item(6, dgvRcpt.CurrentRow.Index).Value) & "") Then
+            If isNoPresent("ChequeNo", "IssueCheque_Entry_tb", "Bank_ID in (select Bank_ID from ChequeBook_Details_tb where ChequeID=" & Val(dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value) & ") and ChequeNo>=" & Val(dgvRcpt.Item(5, dgvRcpt.CurrentRow.Index).Value) & " and ChequeNo<=" & Val(dgvRcpt.Item(6, dgvRcpt.CurrentRow.Index).Value) & "") Then
                 frmMessgage.strMsgType = "Warning"
                 frmMessgage.strMsgButton = "Diff"
                 frmMessgage.btnClose.Visible = False

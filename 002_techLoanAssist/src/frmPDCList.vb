@@ -77,7 +77,7 @@ Public Class frmPDCList
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
-            searchParams.Add("%" & txtSearch.Text & "%")
+            searchParams.Add("%" & Trim(txtSearch.Text) & "%")
             searchParams.Add("%" & Trim(txtSearch.Text) & "%")
         End If
         fillGrid()
@@ -146,10 +146,12 @@ Public Class frmPDCList
             ConversionCountDap.Dispose()
             con.Close()
             ' Setting the index raises SelectedIndexChanged, which runs search. Any exception
-            ' before this line leaves cmbPages empty with no message shown.
+            ' before this line leaves cmbPages empty, and the Catch shows it.
             cmbPages.SelectedIndex = 0
         Catch ex As Exception
+            MsgBox("Error during Counting data : " & ex.Message)
         End Try
+        con.Close()
     End Sub
     ''' <summary>
     ''' Loads the query results into dgvRcpt, looking up bank and party details one row at a time.
@@ -185,6 +187,9 @@ Public Class frmPDCList
             daSup.Fill(dsSup, "IssChq")
 
             While i <= dsSup.Tables("IssChq").Rows.Count - 1
+                BankName = ""
+                BranchName = ""
+                AccNo = ""
 
                 drBn.CommandText = "select * from BankDetails_tb where Bank_ID=" & Val(dsSup.Tables("IssChq").Rows(i).Item("Bank_ID"))
                 daBn.SelectCommand = drBn
@@ -216,6 +221,7 @@ Public Class frmPDCList
             MsgBox("Error Here : " & ex.Message)
 
         End Try
+        con.Close()
     End Sub
     Private Sub dgvRcpt_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellLeave
 

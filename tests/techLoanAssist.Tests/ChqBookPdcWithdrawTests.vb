@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports techLoanAssist
 
@@ -34,6 +35,11 @@ Public Class ChqBookPdcWithdrawTests
                                            d.btnClos.PerformClick()
                                        End Sub)
         open()
+    End Sub
+
+    ''' <summary>Makes the database file unreadable (no SQLite file); the next Ui.Run makes it anew.</summary>
+    Private Shared Sub SpoilDatabase()
+        File.WriteAllText(Ui.DbFile, "not a database")
     End Sub
 
     Private Shared Sub AddBanksAndParty()
@@ -111,6 +117,23 @@ Public Class ChqBookPdcWithdrawTests
     End Sub
 
     <Fact>
+    Public Sub ChequeBookWithAChequeIssuedInsideItsRangeIsInUse()
+        Ui.Run(Sub()
+                   AddBanksAndParty()
+                   insertData("Bank_ID,StartChq_No,EndChq_No", "ChequeBook_Details_tb", "1,101,150")
+                   insertData("Bank_ID,Party_ID,ChequeNo,Status", "IssueCheque_Entry_tb", "1,1,120,'Issued'")
+                   Dim lst = Ui.Forms.frmChqBookList
+                   lst.Show()
+                   Ui.Pump()
+                   PickFirstRow(lst.dgvRcpt)
+                   AnswerOk()
+                   lst.DeleteToolStripMenuItem.PerformClick()
+                   Assert.Equal("This Cheque Book is Already in Used", strLastMsg)
+                   Assert.Equal(1, lst.dgvRcpt.Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PdcIssuesItsChequesFromTheBookAndIsDeletedWithThem()
         Ui.Run(Sub()
                    AddBanksAndParty()
@@ -184,6 +207,32 @@ Public Class ChqBookPdcWithdrawTests
     End Sub
 
     <Fact>
+    Public Sub PdcWhoseBankWasRemovedShowsNoBankOfTheRowBefore()
+        Ui.Run(Sub()
+                   AddBanksAndParty()
+                   insertData("Bank_ID,Party_ID,PDC_StartDate,PDCAmount,ChequeType,PDCTotalChequs", "PDC_Details_tb", "1,1,'" & Date.Today.ToShortDateString & "',100,'Barrer',1")
+                   insertData("Bank_ID,Party_ID,PDC_StartDate,PDCAmount,ChequeType,PDCTotalChequs", "PDC_Details_tb", "2,1,'" & Date.Today.ToShortDateString & "',200,'Barrer',1")
+                   deleData("BankDetails_tb", "Bank_ID=1")
+                   Dim lst = Ui.Forms.frmPDCList
+                   lst.Show()
+                   Ui.Pump()
+                   Assert.Equal({"2002", "City Bank", "Park"}, {lst.dgvRcpt.Item(3, 0).Value, lst.dgvRcpt.Item(4, 0).Value, lst.dgvRcpt.Item(5, 0).Value})
+                   Assert.Equal({"", "", ""}, {lst.dgvRcpt.Item(3, 1).Value, lst.dgvRcpt.Item(4, 1).Value, lst.dgvRcpt.Item(5, 1).Value})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PdcListTellsThatTheDatabaseCannotBeRead()
+        Ui.Run(Sub()
+                   SpoilDatabase()
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   Ui.Forms.frmPDCList.Show()
+                   Ui.Pump()
+                   Assert.True(shown())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WithdrawalIsAddedEditedSearchedAndDeleted()
         Ui.Run(Sub()
                    AddBanksAndParty()
@@ -235,6 +284,20 @@ Public Class ChqBookPdcWithdrawTests
                    lst.DeleteToolStripMenuItem.PerformClick()
                    Assert.Equal(0, lst.dgvRcpt.Rows.Count)
                    Assert.False(isNoPresent("Cash_Id", "Bank_Withdrawal_tb", "Cash_Id>0"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithdrawalListTellsThatTheDatabaseCannotBeRead()
+        Ui.Run(Sub()
+                   Dim lst = Ui.Forms.frmCashWithdrawList
+                   lst.Show()
+                   Ui.Pump()
+                   SpoilDatabase()
+                   Dim shown = Answer("MessageBoxForm", DialogResult.OK)
+                   lst.search()
+                   Ui.Pump()
+                   Assert.True(shown())
                End Sub)
     End Sub
 
