@@ -261,7 +261,7 @@ Partial Public Class frmNewMain
     ''' <summary>
     ''' The automatic backup, the steps of frmSettings' chkDaysForAutoBakup / getAutoBackUp: on the
     ''' day of AutoBackUp_db (or "All") at its hour, once a day as UserLog_BackUp_dtls records, the
-    ''' database the program uses is copied to &lt;path&gt;\AutoBackUP.
+    ''' database the program uses is copied to &lt;path&gt;\AutoBackUP; the day is recorded once the copy is made.
     ''' </summary>
     Private Sub timAutoBk_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timAutoBk.Tick
         Dim cmd As New OleDbCommand
@@ -293,13 +293,13 @@ Partial Public Class frmNewMain
             End While
             dr.Close()
             If iCountTotBack = 0 AndAlso (strAutoBakDay = TodaysDay Or strAutoBakDay = "All") AndAlso iAutoBakTime = DateTime.Now.Hour Then
+                IO.Directory.CreateDirectory(strBackPT & "AutoBackUP")
+                IO.File.Copy(Split(Split(constr, "Data Source=")(1), ";")(0), strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterAutoBackUP.mdb", True)
                 cmd.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values(?,?,?)"
                 cmd.Parameters.AddWithValue("@BackUpDate", yDate)
                 cmd.Parameters.AddWithValue("@BackUpTime", CStr(TimeOfDay))
                 cmd.Parameters.AddWithValue("@BackupPath", strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterAutoBackUP.mdb")
                 cmd.ExecuteNonQuery()
-                IO.Directory.CreateDirectory(strBackPT & "AutoBackUP")
-                IO.File.Copy(Split(Split(constr, "Data Source=")(1), ";")(0), strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterAutoBackUP.mdb", True)
             End If
             con.Close()
         Catch ex As Exception

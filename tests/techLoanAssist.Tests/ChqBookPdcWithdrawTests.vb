@@ -37,11 +37,6 @@ Public Class ChqBookPdcWithdrawTests
         open()
     End Sub
 
-    ''' <summary>Makes the database file unreadable (no SQLite file); the next Ui.Run makes it anew.</summary>
-    Private Shared Sub SpoilDatabase()
-        File.WriteAllText(Ui.DbFile, "not a database")
-    End Sub
-
     Private Shared Sub AddBanksAndParty()
         insertData("Bank_Name,Branch_Name,Account_No", "BankDetails_tb", "'State Bank','Fort','1001'")
         insertData("Bank_Name,Branch_Name,Account_No", "BankDetails_tb", "'City Bank','Park','2002'")

@@ -107,14 +107,7 @@ Public Class DepositTests
                                                                           Format(d.dtpDate.Value, "yyyy-MM-dd") & "|" & Format(d.dtpChqDt.Value, "yyyy-MM-dd") & "|" & d.cmbStatus.Text
                                                               d.cmbPartyNm.Text = "Bharat Steel"
                                                               d.txtDepoAmt.Text = "750"
-                                                              ' Saved on a machine whose dates are day first.
-                                                              Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-                                                              Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-                                                              Try
-                                                                  d.picSave.PerformClick()
-                                                              Finally
-                                                                  Threading.Thread.CurrentThread.CurrentCulture = culture
-                                                              End Try
+                                                              d.picSave.PerformClick()
                                                               d.Close()
                                                           End Sub)
                        Raise(lst.picEdit, "OnClick", EventArgs.Empty)

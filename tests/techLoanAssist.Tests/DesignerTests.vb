@@ -166,7 +166,7 @@ Public Class DesignerTests
             Ui.Run(Sub()
                        Dim f = OpenDesigner()
                        f.cmbFieldNm.SelectedItem = "paramAmt"
-                       File.WriteAllText(Ui.DbFile, New String("x"c, 4096))
+                       SpoilDatabase()
                        f.txtLeft.Text = "9000"
                        Dim shown = Answer("MessageBoxForm", DialogResult.OK)
                        PressEnter(f.txtLeft)

@@ -115,7 +115,7 @@ Public Class PartyBankTests
                    b.cmbBranchName.Text = "Fort"
                    b.cmbAccNo.Text = "1001"
                    b.txtOpenBal.Text = "5000"
-                   IO.File.WriteAllText(Ui.DbFile, "not a database")
+                   SpoilDatabase()
                    Dim shown = Answer("MessageBoxForm", DialogResult.OK)
                    b.picSave.PerformClick()
                    Ui.Pump()

@@ -271,7 +271,7 @@ Public Class SettingsTests
                 s.timAutoBk.Stop()
                 Dim bDone As Boolean = False
                 AddHandler Ui.Forms.frmDone.Shown, Sub() bDone = True
-                File.WriteAllText(Ui.DbFile, New String("x"c, 4096))
+                SpoilDatabase()
 
                 ' With a backup path the backup row is saved first; without one, the auto log-off row.
                 For Each strPath In {strDir, "Path"}

@@ -19,6 +19,11 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>Makes the database file unreadable (no SQLite file); the next Run makes it anew.</summary>
+    Public Sub SpoilDatabase()
+        File.WriteAllText(DbFile, "not a database")
+    End Sub
+
     ''' <summary>Runs the body on the UI thread against a fresh database; rethrows what it throws.</summary>
     Public Sub Run(body As Action)
         If uiThread Is Nothing Then
