@@ -188,11 +188,11 @@ Public Class frmBankDetails
                 ClearAll()
             Catch ex As Exception
                 If trans IsNot Nothing Then trans.Rollback()
-                con.Close()
                 MsgBox("Error during Saving data : " & ex.Message)
                 Exit Sub
+            Finally
+                con.Close()
             End Try
-            con.Close()
             ' The form is closed once the save succeeded; a failed save keeps it open with its entries.
             ' The close still passes through the FormClosing check.
             Me.Close()
