@@ -1,6 +1,6 @@
 Imports techLoanAssist
 
-''' <summary>Deposits (issue 8): frmDepositList, frmDepositeDetails, and the dashboard drill-down frmDepositeMainList with frmDepoMsg.</summary>
+''' <summary>Deposits: frmDepositList, frmDepositeDetails, and the dashboard drill-down frmDepositeMainList with frmDepoMsg.</summary>
 Public Class DepositTests
 
     Private Shared Function SqlToday() As String

@@ -2,7 +2,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports techLoanAssist
 
-''' <summary>Issued cheques (issue 7): frmIssueCheqDtls from frmIssueList, printing through frmPrintPopUp and rptReporting.</summary>
+''' <summary>Issued cheques: frmIssueCheqDtls from frmIssueList, printing through frmPrintPopUp and rptReporting.</summary>
 Public Class IssueChequeTests
 
     ''' <summary>Closes every print preview shown while it lives and keeps the report it showed.</summary>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports techLoanAssist
 
 ''' <summary>
-''' The licence / trial banner and Buy Now (issue 4), from the main window's Load as the program starts it.
+''' The licence / trial banner and Buy Now, from the main window's Load as the program starts it.
 ''' No test writes a valid key: every stored key here is one the check must refuse.
 ''' </summary>
 Public Class LicenceTests

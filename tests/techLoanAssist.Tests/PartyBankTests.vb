@@ -1,6 +1,6 @@
 Imports techLoanAssist
 
-''' <summary>Parties and banks (issue 6): frmCreateCust and frmBankDetails opened from frmCustList and frmBankList.</summary>
+''' <summary>Parties and banks: frmCreateCust and frmBankDetails opened from frmCustList and frmBankList.</summary>
 Public Class PartyBankTests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports techLoanAssist
 
-''' <summary>Settings, backups, auto log-off and change password (issue 10), on a fresh database.</summary>
+''' <summary>Settings, backups, auto log-off and change password, on a fresh database.</summary>
 Public Class SettingsTests
     Implements IDisposable
 

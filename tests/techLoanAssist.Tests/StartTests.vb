@@ -1,6 +1,6 @@
 Imports techLoanAssist
 
-''' <summary>Sign-in, company choice and the main window (issue 3), on a fresh database.</summary>
+''' <summary>Sign-in, company choice and the main window, on a fresh database.</summary>
 Public Class StartTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports techLoanAssist
 
-''' <summary>Users, the shared database path, SMTP settings and the shortcut-key list (issue 12), opened from frmNewMain.</summary>
+''' <summary>Users, the shared database path, SMTP settings and the shortcut-key list, opened from frmNewMain.</summary>
 Public Class UserPathSmtpTests
     Implements IDisposable
 
