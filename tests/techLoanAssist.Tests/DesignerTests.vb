@@ -111,7 +111,7 @@ Public Class DesignerTests
                    f.txtTop.Text = "2200"
                    PressEnter(f.txtTop)
                    Assert.Equal({"Left", "2200"}, {Saved("Label_Alignment", "paramAmt"), Saved("Align_Top", "paramAmt")})
-                   Assert.Equal(1, CInt(f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").ObjectFormat.HorizontalAlignment))
+                   Assert.Equal(CInt(CrystalDecisions.Shared.Alignment.LeftAlign), CInt(f.CrystalReportViewer1.ReportSource.ReportDefinition.ReportObjects("paramAmt").ObjectFormat.HorizontalAlignment))
                End Sub)
     End Sub
 
