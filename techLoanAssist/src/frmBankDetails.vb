@@ -159,9 +159,9 @@ Public Class frmBankDetails
             Dim trans As OleDbTransaction
 
             Try
-                ' State is Closed (0) only when the connection is shut. Any other state is closed
-                ' first, so Open never runs on a connection that is already open.
-                If con.State Then con.Close()
+                ' Any state but Closed is closed first, so Open never runs on a connection that is
+                ' already open.
+                If con.State <> ConnectionState.Closed Then con.Close()
 
                 con.Open()
                 trans = con.BeginTransaction
@@ -237,7 +237,7 @@ Public Class frmBankDetails
             Dim ds9 As New DataSet
             Dim i As Integer = 0
             Try
-                If con.State Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
 
                 cmd9.Connection = con
@@ -368,7 +368,7 @@ Public Class frmBankDetails
             Try
                 Dim i As Integer
                 Dim j As Integer = 1
-                While (1)
+                While True
                     ' Enter on txtRemark ends the loop without moving focus.
                     If pnlCntrl.Controls.Item(sender.TabIndex).Name.ToString = "txtRemark" Then Exit While
                     i = Val(sender.TabIndex) + j

@@ -75,8 +75,7 @@ Public Class frmCashWithdrawList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' 13 is the Enter key.
-        If Asc(e.KeyChar) = "13" Then
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub
@@ -91,9 +90,8 @@ Public Class frmCashWithdrawList
         Dim total As Integer = 0
         Try
             cmbPages.Items.Clear()
-            ' ConnectionState.Closed is 0, so any other state counts as True. The shared
-            ' connection is closed before it is reopened.
-            If con.State Then
+            ' The shared connection is closed before it is reopened.
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -168,7 +166,7 @@ Public Class frmCashWithdrawList
         Dim dsBnk As New DataSet
 
         Try
-            If con.State Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -347,7 +345,7 @@ Public Class frmCashWithdrawList
             If (dgvRcpt.Rows.Count - 1 < 0) Then
                 frmMessgage.btnClose.Visible = False
                 frmMessgage.btnOk.Text = "Ok"
-                frmMessgage.lblMessage.Text = "There is no Details in List." & Chr(13) & Chr(10) & "Please make one Receipt."
+                frmMessgage.lblMessage.Text = "There is no Details in List." & vbCrLf & "Please make one Receipt."
 
                 frmMessgage.ShowDialog(Me)
                 Exit Sub

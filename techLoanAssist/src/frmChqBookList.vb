@@ -94,8 +94,8 @@ Public Class frmChqBookList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' Character 13 is Enter, matching the "Search on Enter" tooltip.
-        If Microsoft.VisualBasic.Asc(e.KeyChar) = "13" Then
+        ' Enter searches, matching the "Search on Enter" tooltip.
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub

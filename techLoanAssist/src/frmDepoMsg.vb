@@ -28,7 +28,7 @@ Public Class frmDepoMsg
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Dim cmd As New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             If strFrom = "issue" Then

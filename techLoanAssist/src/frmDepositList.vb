@@ -74,8 +74,8 @@ Public Class frmDepositList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' Character 13 is Enter, so searching runs on Enter and not on every keystroke.
-        If Asc(e.KeyChar) = "13" Then
+        ' Searching runs on Enter and not on every keystroke.
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub

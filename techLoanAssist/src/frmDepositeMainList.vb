@@ -38,8 +38,7 @@ Public Class frmDepositeMainList
     End Sub
 
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' 13 is the Enter key. VB converts the string "13" to a number for this comparison.
-        If Asc(e.KeyChar) = "13" Then
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub

@@ -85,8 +85,7 @@ Public Class frmIssueList
     End Sub
 
     Private Sub txtSearch_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' --- Check if Enter key was pressed.
-        If Asc(e.KeyChar) = ("13") Then
+        If e.KeyChar = ControlChars.Cr Then
             ' --- Do Search.
             search()
 

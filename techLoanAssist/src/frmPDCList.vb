@@ -87,8 +87,8 @@ Public Class frmPDCList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' 13 is Enter, so a search runs only when Enter is pressed, not on each keystroke.
-        If Asc(e.KeyChar) = 13 Then
+        ' A search runs only when Enter is pressed, not on each keystroke.
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub

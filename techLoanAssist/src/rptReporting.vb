@@ -39,7 +39,7 @@ Public Class rptReporting
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select BackSideDetails from IssueCheque_Entry_tb where Issu_ChqID=?"
@@ -79,7 +79,7 @@ Public Class rptReporting
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select c.Cheque_Date,c.Cheque_Amt,c.Cheque_Type,p.Party_Name from IssueCheque_Entry_tb c left join Party_Details_tb p on c.Party_ID=p.Party_ID where c.Issu_ChqID=?"
@@ -137,7 +137,7 @@ Public Class rptReporting
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from Desg_Default_Report_OthDetails_tb where RepID=? and Align_Status='Changed'"
