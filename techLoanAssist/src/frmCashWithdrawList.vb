@@ -102,9 +102,9 @@ Public Class frmCashWithdrawList
             ' The row count sets the "Show" choices. For 120 rows, 120→70→20→-30 gives 3 passes,
             ' so the choices are 50, 100 and 150. For 1200 rows, 1200→700→200→-300 gives 3 passes,
             ' so the choices are 100, 200 and 300. With 50 rows or fewer, 50 is the only choice.
-            If (Val(ds.Tables("Raw_count").Rows.Count) > 50) Then
+            If (ds.Tables("Raw_count").Rows.Count > 50) Then
 
-                RawCount = Val(ds.Tables("Raw_count").Rows.Count)
+                RawCount = ds.Tables("Raw_count").Rows.Count
 
                 If (RawCount >= 500) Then
                     testNOD = True

@@ -122,8 +122,8 @@ Public Class frmChqBookList
             ' steps of 500 (at 500 rows or more) or 50 (below). For example, 120 rows counts 120,
             ' 70, 20, -30, so 3 blocks and options 50, 100, 150; 1200 rows gives 3 blocks and
             ' options 100, 200, 300.
-            If Val(localdataset.Tables("Raw_count").Rows.Count) > 50 Then
-                localrowcount = Val(localdataset.Tables("Raw_count").Rows.Count)
+            If localdataset.Tables("Raw_count").Rows.Count > 50 Then
+                localrowcount = localdataset.Tables("Raw_count").Rows.Count
                 If localrowcount >= 500 Then
                     blnmore500 = True
                     Do

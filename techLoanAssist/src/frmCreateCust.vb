@@ -148,9 +148,9 @@ Public Class frmCreateCust
                 strImageCopy = "NoPics.png"
             Else
                 strImageFile = pic.ImageLocation.Substring(pic.ImageLocation.LastIndexOf("."))
-                If pic.ImageLocation.ToString = Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str Then
+                If pic.ImageLocation = Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str Then
                 Else
-                    System.IO.File.Copy(pic.ImageLocation.ToString, Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str, True)
+                    System.IO.File.Copy(pic.ImageLocation, Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str, True)
                 End If
                 strImageCopy = strCmpId & "_" & str
             End If

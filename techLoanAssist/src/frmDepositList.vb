@@ -101,8 +101,8 @@ Public Class frmDepositList
             iCmdEmp.CommandText = "select DepositeID from Deposite_Entry_tb "
             iDastEmp.SelectCommand = iCmdEmp
             iDastEmp.Fill(iDsetEmp, "Raw_count")
-            If Val(iDsetEmp.Tables("Raw_count").Rows.Count) > 50.0 Then
-                Dim newTot As Integer = Val(iDsetEmp.Tables("Raw_count").Rows.Count)
+            If iDsetEmp.Tables("Raw_count").Rows.Count > 50 Then
+                Dim newTot As Integer = iDsetEmp.Tables("Raw_count").Rows.Count
                 If newTot >= 500 Then
 
                     HTISmallest = True

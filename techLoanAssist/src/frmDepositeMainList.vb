@@ -70,8 +70,8 @@ Public Class frmDepositeMainList
             cmdCount.CommandText = "select Issu_ChqID from IssueCheque_Entry_tb "
             daCount.SelectCommand = cmdCount
             daCount.Fill(dsCount, "Raw_count")
-            If Val(dsCount.Tables("Raw_count").Rows.Count) > 50 Then
-                raw_Count = CInt(Val(dsCount.Tables("Raw_count").Rows.Count))
+            If dsCount.Tables("Raw_count").Rows.Count > 50 Then
+                raw_Count = dsCount.Tables("Raw_count").Rows.Count
                 If raw_Count >= 500 Then
                     is500 = True
                     Do

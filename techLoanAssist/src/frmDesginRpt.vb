@@ -332,7 +332,7 @@ Public Class frmDesginRpt
 
                 ' Color.ToString gives "Color [Red]" for a named colour. Stripping the wrapper
                 ' leaves "Red", which matches an item in cmbColor.
-                col = strColor.ToString.Replace("Color [", "")
+                col = strColor.Replace("Color [", "")
                 col = col.Replace("]", "")
                 cmbColor.Text = col
             End If
@@ -492,7 +492,7 @@ Public Class frmDesginRpt
                     ' Equal Left and Right sets strLineType to "Horizontal", which makes
                     ' OnEnter_KeyPress copy Left and Right into each other. Any other line gets
                     ' "Vertical", and Top and Bottom are copied instead.
-                    If lleft.ToString = lRight.ToString Then
+                    If lleft = lRight Then
                         strLineType = "Horizontal"
                     Else
                         strLineType = "Vertical"

@@ -118,8 +118,8 @@ Public Class frmIssueList
             ' 50 per started 50, so 120 rows gives 50, 100, 150. From 500 rows up there is one
             ' step of 100 per started 100, so 1200 rows gives 100, 200, ... 1200. The largest
             ' size takes every row. At 50 rows or fewer only 50 is offered.
-            If Val(ds.Tables("Raw_count").Rows.Count) > 50 Then
-                Dim RecodeCount As Integer = Val(ds.Tables("Raw_count").Rows.Count)
+            If ds.Tables("Raw_count").Rows.Count > 50 Then
+                Dim RecodeCount As Integer = ds.Tables("Raw_count").Rows.Count
                 If RecodeCount >= 500 Then
                     blnCountarise100 = True
                     Do
@@ -238,7 +238,7 @@ Public Class frmIssueList
     ''' exist.
     ''' </summary>
     Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
-        If dgvRcpt.Rows.Count >= 1 = True Then
+        If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
             lblMsg.Visible = True

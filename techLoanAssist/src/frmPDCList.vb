@@ -114,8 +114,8 @@ Public Class frmPDCList
             drConversionCount.CommandText = "select PDC_ID from PDC_Details_tb "
             ConversionCountDap.SelectCommand = drConversionCount
             ConversionCountDap.Fill(ConversionCountDs, "Raw_count")
-            If (Val(ConversionCountDs.Tables("Raw_count").Rows.Count) > 50) Then
-                Dim _Temp1 As Integer = Val(ConversionCountDs.Tables("Raw_count").Rows.Count)
+            If (ConversionCountDs.Tables("Raw_count").Rows.Count > 50) Then
+                Dim _Temp1 As Integer = ConversionCountDs.Tables("Raw_count").Rows.Count
                 If (_Temp1 >= 500) Then
                     _ValuesExceed = True
                     ' The loop counts how many steps are needed to cover the total, rounding up.
