@@ -245,7 +245,6 @@ Public Class frmBankDetails
                 cmd9.Parameters.AddWithValue("?", strBankId)
                 da9.SelectCommand = cmd9
                 da9.Fill(ds9, "Bank")
-                i = 0
                 If i <= ds9.Tables("Bank").Rows.Count - 1 Then
                     cmbBnkName.Text = ds9.Tables("Bank").Rows(i).Item("Bank_Name").ToString
                     cmbBranchName.Text = ds9.Tables("Bank").Rows(i).Item("Branch_Name").ToString

@@ -158,8 +158,6 @@ Public Class frmCashWithdrawList
         Dim bnkBrnch As String = ""
         Dim prtName As String = ""
         Dim bnkAccNo As String = ""
-        Dim dsc As String = ""
-        Dim amt As String = ""
 
         Dim cmdBnk As New OleDbCommand
         Dim adpBnk As New OleDbDataAdapter

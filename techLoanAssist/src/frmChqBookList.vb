@@ -169,12 +169,10 @@ Public Class frmChqBookList
         Dim tmpId2 As String
         Dim tmpId3 As String
         Dim tmpId4 As String
-        Dim tmpId5 As String
         tmpId1 = ""
         tmpId2 = ""
         tmpId3 = ""
         tmpId4 = ""
-        tmpId5 = ""
         Dim tmpCmd As New OleDbCommand
         Dim tmpAdtr As New OleDbDataAdapter
         Dim tmpDst As New DataSet

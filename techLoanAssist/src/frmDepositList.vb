@@ -89,7 +89,6 @@ Public Class frmDepositList
         Dim iCmdEmp As OleDbCommand = New OleDbCommand
         Dim iDastEmp As OleDbDataAdapter = New OleDbDataAdapter
         Dim iDsetEmp As DataSet = New DataSet
-        Dim iCount As Integer = 0
         Dim HTISmallest As Boolean = False
         Dim BndrCount As Integer = 0
         Try
@@ -154,11 +153,6 @@ Public Class frmDepositList
         Dim Depo_AccountNo As String = ""
         Dim BankName As String = ""
         Dim ChqDate As String = ""
-        Dim LanId As String = ""
-        Dim LanNo As String = ""
-        Dim iCmd As New OleDbCommand
-        Dim iDast As New OleDbDataAdapter
-        Dim iDset As New DataSet
         Try
             If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()

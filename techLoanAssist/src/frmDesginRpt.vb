@@ -42,8 +42,6 @@ Public Class frmDesginRpt
         pnlFont.Visible = False
 
 
-        Dim list As New ArrayList()
-
         '--Iterate through all defined color properties and add to the list ---
         For Each kc As System.Reflection.PropertyInfo In GetType(Drawing.Color).GetProperties(System.Reflection.BindingFlags.Public Or _
                                                       System.Reflection.BindingFlags.Static Or _
@@ -110,17 +108,12 @@ Public Class frmDesginRpt
         Try
             enableObj(txtDefaultText, True)
             pnlFont.Visible = False
-            Dim txtbox As TextObject = Nothing
             Dim boxObj As BoxObject = Nothing
             Dim lineObj As LineObject = Nothing
             Dim blbImage As BlobFieldObject = Nothing
-            Dim fieldObj As FieldObject = Nothing
 
-            Dim strcrystalObjectKind As String = ""
             Dim strLine As String = "LineObject"
             Dim strBox As String = "BoxObject"
-            Dim strText As String = "TextObject"
-            Dim strField As String = "FieldObject"
             Dim strBlob As String = "BlobFieldObject"
 
 
@@ -143,23 +136,13 @@ Public Class frmDesginRpt
 
             '-------
             Dim strTextName As String = ""
-            Dim blnAntiAlia As Boolean = False
             Dim strCntSupress As String = ""
             Dim strLineWeight As String = ""
             Dim strSuppress As String = ""
-            Dim strLblKind As String = ""
 
             ' Kind.ToString yields the ReportObjectKind member name, which is compared with the
             ' strings above.
             strTextName = rpt.ReportDefinition.ReportObjects(strFieldNm).Kind.ToString()
-            strfntName = ""
-            strSize = ""
-            strStyle = ""
-            strGdiCartSet = ""
-            strGdiCartVerti = ""
-            strColor = ""
-            strAlign = ""
-            strLineWeight = ""
 
             '-- Line ----
             If strTextName = strLine Then
@@ -276,8 +259,6 @@ Public Class frmDesginRpt
                 strGdiCartSet = rpt.ReportDefinition.ReportObjects(strFieldNm).Font.GdiCharSet.ToString
                 strGdiCartVerti = rpt.ReportDefinition.ReportObjects(strFieldNm).Font.GdiVerticalFont.ToString
 
-                strColor = rpt.ReportDefinition.ReportObjects(strFieldNm).Color.ToString
-
                 lblFontNm.Text = strfntName
                 lblSize.Text = strSize
                 lblStyle.Text = strStyle
@@ -373,11 +354,8 @@ Public Class frmDesginRpt
         pnlLoad.Visible = True
         getCryslNm()
 
-        Dim tos As Integer
-
         Try
-            tos = rpt.ReportDefinition.ReportObjects.Count - 1
-            For idx As Integer = 0 To tos
+            For idx As Integer = 0 To rpt.ReportDefinition.ReportObjects.Count - 1
 
                 ' All borders are set to white, then lines and boxes to silver, so those shapes
                 ' stay visible in the preview. Any error stops the recolouring, but the load
@@ -395,18 +373,6 @@ Public Class frmDesginRpt
         End Try
 
         Dim dt As New DataTable("Reporting")
-        dt.Rows.Clear()
-        dt.Columns.Clear()
-        Dim blobarray As Integer = 0
-
-        '-------Cmd
-        Dim cmd0 As New OleDbCommand
-        Dim adp0 As New OleDbDataAdapter
-        Dim ds0 As New DataSet
-        Dim cmd As New OleDbCommand
-        Dim adp As New OleDbDataAdapter
-        Dim ds As New DataSet
-
 
         ' The report's data source is a one-row table whose only column holds the image bytes for
         ' the blob field.
@@ -422,11 +388,9 @@ Public Class frmDesginRpt
             stream0 = New FileStream(Application.StartupPath & "\plugins\Assist Image\" & "NoPics.png", FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         End Try
         Dim rdr0 As New BinaryReader(stream0)
-        Dim by0 As Byte() = New Byte(stream0.Length + 1) {}
 
-        ' ReadBytes returns a new array, so the buffer sized above is replaced. The file length
-        ' must fit in an Int32.
-        by0 = rdr0.ReadBytes(Convert.ToInt32(stream0.Length))
+        ' The file length must fit in an Int32.
+        Dim by0 As Byte() = rdr0.ReadBytes(Convert.ToInt32(stream0.Length))
         rdr0.Close()
 
         Dim dr0 As DataRow
@@ -472,11 +436,8 @@ Public Class frmDesginRpt
         Dim strKindObj As String
 
         strLineType = ""
-        strKindObj = ""
         Dim strLine As String = "LineObject"
         Dim strBox As String = "BoxObject"
-        Dim strText As String = "TextObject"
-        Dim strField As String = "FieldObject"
         Dim strBlob As String = "BlobFieldObject"
 
         strKindObj = rpt.ReportDefinition.ReportObjects(strFieldNm).Kind.ToString()
@@ -575,15 +536,14 @@ Public Class frmDesginRpt
     End Sub
 
     Private Sub OnEnter_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If e.KeyCode = Keys.Enter Or (e.KeyCode = Keys.Control And e.KeyCode = Keys.Enter) Then
+        If e.KeyCode = Keys.Enter Then
             ' With no field chosen there is nothing to save or move.
             If strFieldNm = "" Then Exit Sub
             ' strLineType is reset at each rebuild and set only for lines. The else branch
             ' therefore copies Top and Bottom only for a line whose Left and Right differ.
             If strLineType <> "Vertical" Then
-                Dim strbtn As String = ""
+                Dim strbtn As String = rpt.ReportDefinition.ReportObjects(strFieldNm).Kind.ToString()
                 Dim strLine As String = "LineObject"
-                strbtn = rpt.ReportDefinition.ReportObjects(strFieldNm).Kind.ToString()
                 If strbtn = strLine Then
                     If sender.Name.ToString = "txtLeft" Then
                         txtRight.Text = txtLeft.Text
@@ -608,7 +568,6 @@ Public Class frmDesginRpt
 
     Private Sub saveOnEnter()
         Dim sqlupdate As New OleDbCommand
-        Dim str As String = ""
         Try
             ' An open connection is closed first, so Open does not throw on a connection left open
             ' by an earlier call.
@@ -618,8 +577,7 @@ Public Class frmDesginRpt
             ' OLE DB binds the ? placeholders by position and ignores the parameter names. The
             ' AddWithValue calls below must stay in the same order as the placeholders in this
             ' text.
-            str = "Update Desg_Default_Report_OthDetails_tb set Align_Left=?,Align_Right=?,Align_Top=?,Align_Bottom=?,Label_Width=?,Label_Height=?,Label_ForeColor=?,Label_Alignment=?,Align_Suppress=?,Align_Status='Changed',Default_Text=?" & " where Parameter_TextName=? and RepID=" & rptId & ""
-            sqlupdate.CommandText = str
+            sqlupdate.CommandText = "Update Desg_Default_Report_OthDetails_tb set Align_Left=?,Align_Right=?,Align_Top=?,Align_Bottom=?,Label_Width=?,Label_Height=?,Label_ForeColor=?,Label_Alignment=?,Align_Suppress=?,Align_Status='Changed',Default_Text=?" & " where Parameter_TextName=? and RepID=" & rptId & ""
             sqlupdate.Parameters.AddWithValue("@Align_Left", Trim(txtLeft.Text))
             sqlupdate.Parameters.AddWithValue("@Align_Right", Trim(txtRight.Text))
             sqlupdate.Parameters.AddWithValue("@Align_Top", Trim(txtTop.Text))

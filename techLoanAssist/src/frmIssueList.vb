@@ -97,7 +97,6 @@ Public Class frmIssueList
         Dim cmd As OleDbCommand = New OleDbCommand
         Dim da As OleDbDataAdapter = New OleDbDataAdapter
         Dim ds As New DataSet()
-        Dim rc As Integer = 0
 
         Dim blnCountarise100 As Boolean = False
         Dim intCount As Integer = 0
@@ -173,8 +172,6 @@ Public Class frmIssueList
         Dim strbranch As String = ""
         Dim StrParty As String = ""
         Dim strAcNO As String = ""
-        Dim StrNotes As String = ""
-        Dim strRcvdAmount As String = ""
 
         Dim cmd1 As OleDbCommand = New OleDbCommand
         Dim da1 As OleDbDataAdapter = New OleDbDataAdapter

@@ -64,7 +64,6 @@ Public Class frmPDCList
     ''' cmbPages, and Val turns non-numeric text into 0.
     ''' </summary>
     Friend Sub search()
-        Dim drSearch As OleDbCommand
         ' Cleared first so a blank search reaches fillGrid with no leftover parameters.
         searchParams.Clear()
         If Validation.isBlank(txtSearch.Text) = True Then
@@ -102,7 +101,6 @@ Public Class frmPDCList
         Dim drConversionCount As New OleDbCommand
         Dim ConversionCountDap As New OleDbDataAdapter
         Dim ConversionCountDs As New DataSet
-        Dim ConversionCount As Integer = 0
         Dim _ValuesExceed As Boolean = False
         Dim Times500 As Integer = 0
         Try
@@ -166,8 +164,6 @@ Public Class frmPDCList
         Dim BranchName As String = ""
         Dim partyName As String = ""
         Dim AccNo As String = ""
-        Dim matchText As String = ""
-        Dim amount As String = ""
         Dim drBn As New OleDbCommand
         Dim daBn As New OleDbDataAdapter
         Dim dsBn As New DataSet
