@@ -322,7 +322,7 @@ Public Class frmBankDetails
     ''' When strAllwEsc is "True", closing is cancelled unless the last answer given on frmMessgage
     ''' was "Ok". This applies to every close of this form, including the one at the end of Save.
     ''' </summary>
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBankDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

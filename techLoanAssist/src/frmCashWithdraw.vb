@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Public Class frmCashWithdraw
     Dim con As New OleDbConnection(constr)
     Friend strFrom As String = ""
-    Friend strIssueChqBkId As String = "" 'Cash_Id of the withdrawal to edit, "" for a new one
+    Friend strCashId As String = "" 'Cash_Id of the withdrawal to edit, "" for a new one
 
     Private Sub frmCashWithdraw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ClearAll()
@@ -67,7 +67,7 @@ Public Class frmCashWithdraw
             If dr.Read Then strPartyID = dr("Party_ID").ToString
             dr.Close()
             cmd.Parameters.Clear()
-            If strIssueChqBkId <> "" Then
+            If strCashId <> "" Then
                 cmd.CommandText = "Update Bank_Withdrawal_tb set Bank_ID=?,Party_ID=?,Cash_Dt=?,Cash_Amt=?,Cheque_Type=?,Cheque_No=? where Cash_Id=?"
             Else
                 cmd.CommandText = "Insert into Bank_Withdrawal_tb(Bank_ID,Party_ID,Cash_Dt,Cash_Amt,Cheque_Type,Cheque_No) values(?,?,?,?,?,?)"
@@ -78,8 +78,8 @@ Public Class frmCashWithdraw
             cmd.Parameters.AddWithValue("?", Val(txtAmt.Text))
             cmd.Parameters.AddWithValue("?", Trim(cmbChqType.Text))
             cmd.Parameters.AddWithValue("?", Trim(txtChqNo.Text))
-            If strIssueChqBkId <> "" Then
-                cmd.Parameters.AddWithValue("?", Val(strIssueChqBkId))
+            If strCashId <> "" Then
+                cmd.Parameters.AddWithValue("?", Val(strCashId))
             End If
             cmd.ExecuteNonQuery()
             con.Close()
@@ -88,7 +88,7 @@ Public Class frmCashWithdraw
             MsgBox("Error during Saving data : " & ex.Message)
             Exit Sub
         End Try
-        strIssueChqBkId = ""
+        strCashId = ""
         Call ClearAll()
         If strFrom = "WithList" Then
             frmCashWithdrawList.search()
@@ -99,7 +99,7 @@ Public Class frmCashWithdraw
     End Sub
 
     Private Sub RefreshData()
-        If strIssueChqBkId <> "" Then
+        If strCashId <> "" Then
             Dim cmd As New OleDbCommand
             Dim dr As OleDbDataReader
             Try
@@ -107,7 +107,7 @@ Public Class frmCashWithdraw
                 con.Open()
                 cmd.Connection = con
                 cmd.CommandText = "select b.Bank_Name,b.Branch_Name,b.Account_No,p.Party_Name,w.Cash_Dt,w.Cash_Amt,w.Cheque_Type,w.Cheque_No from Bank_Withdrawal_tb w,BankDetails_tb b,Party_Details_tb p where w.Bank_ID=b.Bank_ID and w.Party_ID=p.Party_ID and w.Cash_Id=?"
-                cmd.Parameters.AddWithValue("?", Val(strIssueChqBkId))
+                cmd.Parameters.AddWithValue("?", Val(strCashId))
                 dr = cmd.ExecuteReader
                 If dr.Read Then
                     cmbBnkName.Text = dr("Bank_Name") & " | " & dr("Branch_Name") & " | " & dr("Account_No")

@@ -9,12 +9,12 @@ Public Class frmCashWithdrawList
     Public Sub New()
         InitializeComponent()
         ' Load is wired here instead of with a Handles clause.
-        AddHandler Load, AddressOf frmReciptList_Load
+        AddHandler Load, AddressOf frmCashWithdrawList_Load
     End Sub
     ''' <summary>
     ''' TotalCount fills cmbPages and sets its index, which runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCashWithdrawList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -86,7 +86,7 @@ Public Class frmCashWithdrawList
         Dim adp As New OleDbDataAdapter
         Dim ds As New DataSet
         Dim RawCount As Integer = 0
-        Dim testNOD As Boolean = False
+        Dim blnmore500 As Boolean = False
         Dim total As Integer = 0
         Try
             cmbPages.Items.Clear()
@@ -107,7 +107,7 @@ Public Class frmCashWithdrawList
                 RawCount = ds.Tables("Raw_count").Rows.Count
 
                 If (RawCount >= 500) Then
-                    testNOD = True
+                    blnmore500 = True
                     Do
                         total = total + 1
                         RawCount = RawCount - 500
@@ -122,7 +122,7 @@ Public Class frmCashWithdrawList
 
 
                 For i As Integer = 1 To total
-                    If (testNOD = True) Then
+                    If (blnmore500 = True) Then
                         cmbPages.Items.Add(i * 100)
                     Else
 
@@ -217,7 +217,7 @@ Public Class frmCashWithdrawList
     ''' <summary>
     ''' Each repaint shows the "No Data" overlay when the grid is empty and hides it otherwise.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
@@ -241,10 +241,10 @@ Public Class frmCashWithdrawList
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             End If
-            ' strFrom and strIssueChqBkId tell frmCashWithdraw where it was opened from and which
+            ' strFrom and strCashId tell frmCashWithdraw where it was opened from and which
             ' Cash_Id to load.
             frmCashWithdraw.strFrom = "WithList"
-            frmCashWithdraw.strIssueChqBkId = dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value
+            frmCashWithdraw.strCashId = dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value
             frmCashWithdraw.ShowDialog(Me)
         Catch ex As Exception
             frmMessgage.btnOk.Text = "Ok"
@@ -257,7 +257,7 @@ Public Class frmCashWithdrawList
     Private Sub picAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.Click, AddToolStripMenuItem.Click
         frmCashWithdraw.strFrom = "WithList"
         ' An empty id opens frmCashWithdraw for a new entry.
-        frmCashWithdraw.strIssueChqBkId = ""
+        frmCashWithdraw.strCashId = ""
         frmCashWithdraw.ShowDialog(Me)
     End Sub
 
@@ -266,7 +266,7 @@ Public Class frmCashWithdrawList
     ''' confirmed picClose, goes through here. The close is cancelled unless the last button clicked
     ''' on frmMessgage was "Ok".
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCashWithdrawList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

@@ -15,12 +15,12 @@ Public Class frmChqBookList
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmChqBookList_Load
     End Sub
     ''' <summary>
     ''' TotalCount fills cmbPages and sets its index, which runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmChqBookList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -165,14 +165,14 @@ Public Class frmChqBookList
         Dim locaddapter As New OleDbDataAdapter
         Dim localdataset As New DataSet
         Dim i As Integer = 0
-        Dim tmpId1 As String
-        Dim tmpId2 As String
-        Dim tmpId3 As String
-        Dim tmpId4 As String
-        tmpId1 = ""
-        tmpId2 = ""
-        tmpId3 = ""
-        tmpId4 = ""
+        Dim strBankNm As String
+        Dim strBranchNm As String
+        Dim strAccNo As String
+        Dim strAccName As String
+        strBankNm = ""
+        strBranchNm = ""
+        strAccNo = ""
+        strAccName = ""
         Dim tmpCmd As New OleDbCommand
         Dim tmpAdtr As New OleDbDataAdapter
         Dim tmpDst As New DataSet
@@ -190,20 +190,20 @@ Public Class frmChqBookList
             locaddapter.SelectCommand = localCommand
             locaddapter.Fill(localdataset, "Chq")
             Do Until i > localdataset.Tables("Chq").Rows.Count - 1
-                tmpId1 = ""
-                tmpId2 = ""
-                tmpId3 = ""
-                tmpId4 = ""
+                strBankNm = ""
+                strBranchNm = ""
+                strAccNo = ""
+                strAccName = ""
                 tmpCmd.CommandText = "select * from BankDetails_tb where Bank_ID=" & Val(localdataset.Tables("Chq").Rows(i).Item("Bank_ID"))
                 tmpAdtr.SelectCommand = tmpCmd
                 tmpAdtr.Fill(tmpDst, "Bnk_Dtls")
-                ' tmpId1 to tmpId4 are set only when a bank row is found; otherwise they stay
+                ' The bank details are set only when a bank row is found; otherwise they stay
                 ' empty.
                 If tmpDst.Tables("Bnk_Dtls").Rows.Count - 1 >= 0 Then
-                    tmpId1 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Bank_Name").ToString
-                    tmpId2 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Branch_Name").ToString
-                    tmpId3 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Account_No").ToString
-                    tmpId4 = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Account_Name").ToString
+                    strBankNm = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Bank_Name").ToString
+                    strBranchNm = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Branch_Name").ToString
+                    strAccNo = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Account_No").ToString
+                    strAccName = tmpDst.Tables("Bnk_Dtls").Rows(0).Item("Account_Name").ToString
                 End If
                 ' Fill appends to the existing Bnk_Dtls table. Without this clear, Rows(0) would
                 ' keep the first book's bank for every later row.
@@ -211,7 +211,7 @@ Public Class frmChqBookList
                 ' Values must follow the designer column order: hidden ID, Account No., Account
                 ' Name, Bank, Branch, Starts From, End To. Edit and Delete read indexes 0, 5 and
                 ' 6.
-                dgvRcpt.Rows.Add(localdataset.Tables("Chq").Rows(i).Item("ChequeID").ToString, Trim(tmpId3), tmpId4, Trim(tmpId1), Trim(tmpId2), localdataset.Tables("Chq").Rows(i).Item("StartChq_No").ToString, localdataset.Tables("Chq").Rows(i).Item("EndChq_No").ToString)
+                dgvRcpt.Rows.Add(localdataset.Tables("Chq").Rows(i).Item("ChequeID").ToString, Trim(strAccNo), strAccName, Trim(strBankNm), Trim(strBranchNm), localdataset.Tables("Chq").Rows(i).Item("StartChq_No").ToString, localdataset.Tables("Chq").Rows(i).Item("EndChq_No").ToString)
                 i = i + 1
             Loop
             localdataset.Tables("Chq").Rows.Clear()
@@ -223,7 +223,7 @@ Public Class frmChqBookList
     End Sub
     Private Sub dgvRcpt_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRcpt.CellLeave
     End Sub
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         ' lblMsg covers the grid area, so it is hidden whenever at least one row exists.
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
@@ -276,7 +276,7 @@ Public Class frmChqBookList
         frmChqBookDtls.strChqBkId = ""
         frmChqBookDtls.ShowDialog(Me)
     End Sub
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmChqBookList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' With strAllwEsc "True", closing goes ahead only if the last frmMessgage click was Ok.
         ' Esc and Button1 therefore close the form only after an earlier Ok.
         If strAllwEsc = "True" Then

@@ -417,7 +417,7 @@ Allw:
     ''' Picking an existing name fills in the stored details. A name with no match leaves the fields
     ''' unchanged.
     ''' </summary>
-    Private Sub cmbBillingNm_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPartyNM.SelectedIndexChanged
+    Private Sub cmbPartyNM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPartyNM.SelectedIndexChanged
         Dim partyId As String = GetValuefromID("Party_ID", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNM.Text)) & "'")
         If partyId <> "" Then
             Dim cmd As New OleDbCommand, da As New OleDbDataAdapter, ds As New DataSet, i As Integer = 0, strCity As String = "", strState As String = ""

@@ -16,12 +16,12 @@ Public Class frmDepositList
     Public Sub New()
         InitializeComponent()
         ' The Load handler is attached here rather than with a Handles clause.
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmDepositList_Load
     End Sub
     ''' <summary>
     ''' TotalCount ends by selecting the first page size, which runs search and loads the grid.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDepositList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -89,7 +89,7 @@ Public Class frmDepositList
         Dim iCmdEmp As OleDbCommand = New OleDbCommand
         Dim iDastEmp As OleDbDataAdapter = New OleDbDataAdapter
         Dim iDsetEmp As DataSet = New DataSet
-        Dim HTISmallest As Boolean = False
+        Dim blnmore500 As Boolean = False
         Dim BndrCount As Integer = 0
         Try
             ' Clearing first keeps repeated calls from stacking duplicate choices.
@@ -104,7 +104,7 @@ Public Class frmDepositList
                 Dim newTot As Integer = iDsetEmp.Tables("Raw_count").Rows.Count
                 If newTot >= 500 Then
 
-                    HTISmallest = True
+                    blnmore500 = True
                     Do
                         BndrCount = BndrCount + 1
                         newTot = newTot - 100
@@ -117,7 +117,7 @@ Public Class frmDepositList
 
                 End If
                 For i = 1 To BndrCount
-                    If HTISmallest = True Then
+                    If blnmore500 = True Then
                         cmbPages.Items.Add(i * 100)
                     Else
                         cmbPages.Items.Add(i * 50)
@@ -190,7 +190,7 @@ Public Class frmDepositList
     ''' <summary>
     ''' The "No Data Exist" label covers the grid whenever it has no rows.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
@@ -237,7 +237,7 @@ Public Class frmDepositList
     ''' strClickbtn holds the answer of whichever frmMessgage dialog ran last: picClose and Esc ask
     ''' just before they close.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDepositList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

@@ -282,7 +282,7 @@ sno:            strPartyID = GetValuefromID("Party_ID", "Party_Details_tb", "Par
         End If
     End Sub
 
-    Private Sub frmCustList_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDepositeDetails_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
 

@@ -142,7 +142,7 @@ Public Class frmDepositeMainList
     ''' When strAllwEsc is "True", closing goes ahead only if the last message-box click was "Ok".
     ''' Esc through Button1 and picClose ask just before they close, so their answer is read here.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmDepositeMainList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
                 Return
@@ -361,7 +361,7 @@ Public Class frmDepositeMainList
         Dim strBank As String = ""
         Dim strChqDate As String = ""
         Dim strStat As String = ""
-        Dim memStat As String = ""
+        Dim strUpdationDt As String = ""
         Dim userName As String = ""
         Dim strRcptID As String = ""
         Dim strFromData As String = ""
@@ -421,16 +421,16 @@ Public Class frmDepositeMainList
                 ' A null UpdationDate gives an empty string here, so the Modified date cell stays
                 ' blank instead of calling Format on a null value.
                 If dsCount.Tables("Depo").Rows(i).Item("UpdationDate").ToString = "" Then
-                    memStat = ""
+                    strUpdationDt = ""
                 Else
-                    memStat = Format(dsCount.Tables("Depo").Rows(i).Item("UpdationDate"), "dd/MM/yyyy")
+                    strUpdationDt = Format(dsCount.Tables("Depo").Rows(i).Item("UpdationDate"), "dd/MM/yyyy")
                 End If
                 userName = GetValuefromID("User_Name", "User_List_tb", "User_CreatedBy=" & Val(dsCount.Tables("Depo").Rows(i).Item("CreatedBy")))
 
                 ' These values must follow the designer's column order: ID, check, Name, A/C No.,
                 ' Bank, Cheque No., Cheque Date, Status, User Name, Creation date, Modified date,
                 ' dataFrom. Other code reads column 0 as the record ID.
-                dgvRcpt.Rows.Add(strRcptID, Trim(strStat), Trim(pName), Trim(strAcnt), Trim(strBank), dsCount.Tables("Depo").Rows(i).Item("ChequeNo").ToString, Trim(strChqDate), dsCount.Tables("Depo").Rows(i).Item("Status").ToString, Trim(userName), Format(dsCount.Tables("Depo").Rows(i).Item("CreationDate"), "dd/MM/yyyy"), memStat, strFromData)
+                dgvRcpt.Rows.Add(strRcptID, Trim(strStat), Trim(pName), Trim(strAcnt), Trim(strBank), dsCount.Tables("Depo").Rows(i).Item("ChequeNo").ToString, Trim(strChqDate), dsCount.Tables("Depo").Rows(i).Item("Status").ToString, Trim(userName), Format(dsCount.Tables("Depo").Rows(i).Item("CreationDate"), "dd/MM/yyyy"), strUpdationDt, strFromData)
                 i = i + 1
             Loop
             dsCount.Tables("Depo").Rows.Clear()

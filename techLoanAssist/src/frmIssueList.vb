@@ -20,13 +20,13 @@ Public Class frmIssueList
     Public Sub New()
         InitializeComponent()
         ' The Load handler is attached here instead of through a Handles clause.
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmIssueList_Load
     End Sub
 
     ''' <summary>
     ''' TotalCount fills the page sizes, and selecting the first one runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmIssueList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -234,7 +234,7 @@ Public Class frmIssueList
     ''' The "No Data" label is shown or hidden on every grid repaint, following whether any rows
     ''' exist.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
@@ -282,7 +282,7 @@ Public Class frmIssueList
     ''' When strAllwEsc is "True", closing is cancelled unless the last frmMessgage result was "Ok".
     ''' picClose and Esc ask just before they close, so it is their answer that is read here.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmIssueList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

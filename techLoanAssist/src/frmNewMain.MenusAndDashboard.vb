@@ -604,7 +604,7 @@ Partial Public Class frmNewMain
 
     Private Sub NewWithToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewWithToolStripMenuItem.Click
         frmCashWithdraw.strFrom = ""
-        frmCashWithdraw.strIssueChqBkId = ""
+        frmCashWithdraw.strCashId = ""
         frmCashWithdraw.ShowDialog(Me)
     End Sub
 

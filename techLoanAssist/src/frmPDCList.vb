@@ -12,12 +12,12 @@ Public Class frmPDCList
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmPDCList_Load
     End Sub
     ''' <summary>
     ''' TotalCount fills cmbPages and sets its index, which runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPDCList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -223,7 +223,7 @@ Public Class frmPDCList
 
     End Sub
 
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         ' The "No Data Exist" label overlays the grid and is shown or hidden on every repaint
         ' based on the row count.
         If dgvRcpt.Rows.Count >= 1 Then lblMsg.Visible = False Else lblMsg.Visible = True
@@ -239,7 +239,7 @@ Public Class frmPDCList
     ''' When strAllwEsc is "True", closing only goes ahead if the last frmMessgage dialog returned
     ''' "Ok". picClose_Click sets that value just before it calls Close.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPDCList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
 
