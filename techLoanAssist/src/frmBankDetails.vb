@@ -159,9 +159,9 @@ Public Class frmBankDetails
             Dim trans As OleDbTransaction
 
             Try
-                ' State is Closed (0) only when the connection is shut. Any other state is closed
-                ' first, so Open never runs on a connection that is already open.
-                If con.State Then con.Close()
+                ' Any state but Closed is closed first, so Open never runs on a connection that is
+                ' already open.
+                If con.State <> ConnectionState.Closed Then con.Close()
 
                 con.Open()
                 trans = con.BeginTransaction
@@ -237,7 +237,7 @@ Public Class frmBankDetails
             Dim ds9 As New DataSet
             Dim i As Integer = 0
             Try
-                If con.State Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
 
                 cmd9.Connection = con
@@ -245,7 +245,6 @@ Public Class frmBankDetails
                 cmd9.Parameters.AddWithValue("?", strBankId)
                 da9.SelectCommand = cmd9
                 da9.Fill(ds9, "Bank")
-                i = 0
                 If i <= ds9.Tables("Bank").Rows.Count - 1 Then
                     cmbBnkName.Text = ds9.Tables("Bank").Rows(i).Item("Bank_Name").ToString
                     cmbBranchName.Text = ds9.Tables("Bank").Rows(i).Item("Branch_Name").ToString
@@ -323,7 +322,7 @@ Public Class frmBankDetails
     ''' When strAllwEsc is "True", closing is cancelled unless the last answer given on frmMessgage
     ''' was "Ok". This applies to every close of this form, including the one at the end of Save.
     ''' </summary>
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBankDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else
@@ -368,7 +367,7 @@ Public Class frmBankDetails
             Try
                 Dim i As Integer
                 Dim j As Integer = 1
-                While (1)
+                While True
                     ' Enter on txtRemark ends the loop without moving focus.
                     If pnlCntrl.Controls.Item(sender.TabIndex).Name.ToString = "txtRemark" Then Exit While
                     i = Val(sender.TabIndex) + j

@@ -9,12 +9,12 @@ Public Class frmCashWithdrawList
     Public Sub New()
         InitializeComponent()
         ' Load is wired here instead of with a Handles clause.
-        AddHandler Load, AddressOf frmReciptList_Load
+        AddHandler Load, AddressOf frmCashWithdrawList_Load
     End Sub
     ''' <summary>
     ''' TotalCount fills cmbPages and sets its index, which runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCashWithdrawList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -75,8 +75,7 @@ Public Class frmCashWithdrawList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' 13 is the Enter key.
-        If Asc(e.KeyChar) = "13" Then
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub
@@ -87,13 +86,12 @@ Public Class frmCashWithdrawList
         Dim adp As New OleDbDataAdapter
         Dim ds As New DataSet
         Dim RawCount As Integer = 0
-        Dim testNOD As Boolean = False
+        Dim blnmore500 As Boolean = False
         Dim total As Integer = 0
         Try
             cmbPages.Items.Clear()
-            ' ConnectionState.Closed is 0, so any other state counts as True. The shared
-            ' connection is closed before it is reopened.
-            If con.State Then
+            ' The shared connection is closed before it is reopened.
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -104,12 +102,12 @@ Public Class frmCashWithdrawList
             ' The row count sets the "Show" choices. For 120 rows, 120→70→20→-30 gives 3 passes,
             ' so the choices are 50, 100 and 150. For 1200 rows, 1200→700→200→-300 gives 3 passes,
             ' so the choices are 100, 200 and 300. With 50 rows or fewer, 50 is the only choice.
-            If (Val(ds.Tables("Raw_count").Rows.Count) > 50) Then
+            If (ds.Tables("Raw_count").Rows.Count > 50) Then
 
-                RawCount = Val(ds.Tables("Raw_count").Rows.Count)
+                RawCount = ds.Tables("Raw_count").Rows.Count
 
                 If (RawCount >= 500) Then
-                    testNOD = True
+                    blnmore500 = True
                     Do
                         total = total + 1
                         RawCount = RawCount - 500
@@ -124,7 +122,7 @@ Public Class frmCashWithdrawList
 
 
                 For i As Integer = 1 To total
-                    If (testNOD = True) Then
+                    If (blnmore500 = True) Then
                         cmbPages.Items.Add(i * 100)
                     Else
 
@@ -160,15 +158,13 @@ Public Class frmCashWithdrawList
         Dim bnkBrnch As String = ""
         Dim prtName As String = ""
         Dim bnkAccNo As String = ""
-        Dim dsc As String = ""
-        Dim amt As String = ""
 
         Dim cmdBnk As New OleDbCommand
         Dim adpBnk As New OleDbDataAdapter
         Dim dsBnk As New DataSet
 
         Try
-            If con.State Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -221,7 +217,7 @@ Public Class frmCashWithdrawList
     ''' <summary>
     ''' Each repaint shows the "No Data" overlay when the grid is empty and hides it otherwise.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
@@ -245,10 +241,10 @@ Public Class frmCashWithdrawList
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             End If
-            ' strFrom and strIssueChqBkId tell frmCashWithdraw where it was opened from and which
+            ' strFrom and strCashId tell frmCashWithdraw where it was opened from and which
             ' Cash_Id to load.
             frmCashWithdraw.strFrom = "WithList"
-            frmCashWithdraw.strIssueChqBkId = dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value
+            frmCashWithdraw.strCashId = dgvRcpt.Item(0, dgvRcpt.CurrentRow.Index).Value
             frmCashWithdraw.ShowDialog(Me)
         Catch ex As Exception
             frmMessgage.btnOk.Text = "Ok"
@@ -261,7 +257,7 @@ Public Class frmCashWithdrawList
     Private Sub picAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.Click, AddToolStripMenuItem.Click
         frmCashWithdraw.strFrom = "WithList"
         ' An empty id opens frmCashWithdraw for a new entry.
-        frmCashWithdraw.strIssueChqBkId = ""
+        frmCashWithdraw.strCashId = ""
         frmCashWithdraw.ShowDialog(Me)
     End Sub
 
@@ -270,7 +266,7 @@ Public Class frmCashWithdrawList
     ''' confirmed picClose, goes through here. The close is cancelled unless the last button clicked
     ''' on frmMessgage was "Ok".
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCashWithdrawList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else
@@ -347,7 +343,7 @@ Public Class frmCashWithdrawList
             If (dgvRcpt.Rows.Count - 1 < 0) Then
                 frmMessgage.btnClose.Visible = False
                 frmMessgage.btnOk.Text = "Ok"
-                frmMessgage.lblMessage.Text = "There is no Details in List." & Chr(13) & Chr(10) & "Please make one Receipt."
+                frmMessgage.lblMessage.Text = "There is no Details in List." & vbCrLf & "Please make one Receipt."
 
                 frmMessgage.ShowDialog(Me)
                 Exit Sub

@@ -148,9 +148,9 @@ Public Class frmCreateCust
                 strImageCopy = "NoPics.png"
             Else
                 strImageFile = pic.ImageLocation.Substring(pic.ImageLocation.LastIndexOf("."))
-                If pic.ImageLocation.ToString = Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str Then
+                If pic.ImageLocation = Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str Then
                 Else
-                    System.IO.File.Copy(pic.ImageLocation.ToString, Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str, True)
+                    System.IO.File.Copy(pic.ImageLocation, Application.StartupPath & "\plugins\Assist Image\" & strCmpId & "_" & str, True)
                 End If
                 strImageCopy = strCmpId & "_" & str
             End If
@@ -417,9 +417,8 @@ Allw:
     ''' Picking an existing name fills in the stored details. A name with no match leaves the fields
     ''' unchanged.
     ''' </summary>
-    Private Sub cmbBillingNm_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPartyNM.SelectedIndexChanged
-        Dim partyId As String = ""
-        partyId = GetValuefromID("Party_ID", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNM.Text)) & "'")
+    Private Sub cmbPartyNM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPartyNM.SelectedIndexChanged
+        Dim partyId As String = GetValuefromID("Party_ID", "Party_Details_tb", "Party_Name='" & StrQuoteReplace(Trim(cmbPartyNM.Text)) & "'")
         If partyId <> "" Then
             Dim cmd As New OleDbCommand, da As New OleDbDataAdapter, ds As New DataSet, i As Integer = 0, strCity As String = "", strState As String = ""
             Try

@@ -16,12 +16,12 @@ Public Class frmDepositList
     Public Sub New()
         InitializeComponent()
         ' The Load handler is attached here rather than with a Handles clause.
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmDepositList_Load
     End Sub
     ''' <summary>
     ''' TotalCount ends by selecting the first page size, which runs search and loads the grid.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDepositList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -74,8 +74,8 @@ Public Class frmDepositList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' Character 13 is Enter, so searching runs on Enter and not on every keystroke.
-        If Asc(e.KeyChar) = "13" Then
+        ' Searching runs on Enter and not on every keystroke.
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub
@@ -89,8 +89,7 @@ Public Class frmDepositList
         Dim iCmdEmp As OleDbCommand = New OleDbCommand
         Dim iDastEmp As OleDbDataAdapter = New OleDbDataAdapter
         Dim iDsetEmp As DataSet = New DataSet
-        Dim iCount As Integer = 0
-        Dim HTISmallest As Boolean = False
+        Dim blnmore500 As Boolean = False
         Dim BndrCount As Integer = 0
         Try
             ' Clearing first keeps repeated calls from stacking duplicate choices.
@@ -101,11 +100,11 @@ Public Class frmDepositList
             iCmdEmp.CommandText = "select DepositeID from Deposite_Entry_tb "
             iDastEmp.SelectCommand = iCmdEmp
             iDastEmp.Fill(iDsetEmp, "Raw_count")
-            If Val(iDsetEmp.Tables("Raw_count").Rows.Count) > 50.0 Then
-                Dim newTot As Integer = Val(iDsetEmp.Tables("Raw_count").Rows.Count)
+            If iDsetEmp.Tables("Raw_count").Rows.Count > 50 Then
+                Dim newTot As Integer = iDsetEmp.Tables("Raw_count").Rows.Count
                 If newTot >= 500 Then
 
-                    HTISmallest = True
+                    blnmore500 = True
                     Do
                         BndrCount = BndrCount + 1
                         newTot = newTot - 100
@@ -118,7 +117,7 @@ Public Class frmDepositList
 
                 End If
                 For i = 1 To BndrCount
-                    If HTISmallest = True Then
+                    If blnmore500 = True Then
                         cmbPages.Items.Add(i * 100)
                     Else
                         cmbPages.Items.Add(i * 50)
@@ -154,11 +153,6 @@ Public Class frmDepositList
         Dim Depo_AccountNo As String = ""
         Dim BankName As String = ""
         Dim ChqDate As String = ""
-        Dim LanId As String = ""
-        Dim LanNo As String = ""
-        Dim iCmd As New OleDbCommand
-        Dim iDast As New OleDbDataAdapter
-        Dim iDset As New DataSet
         Try
             If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
@@ -196,7 +190,7 @@ Public Class frmDepositList
     ''' <summary>
     ''' The "No Data Exist" label covers the grid whenever it has no rows.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
@@ -243,7 +237,7 @@ Public Class frmDepositList
     ''' strClickbtn holds the answer of whichever frmMessgage dialog ran last: picClose and Esc ask
     ''' just before they close.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDepositList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

@@ -20,13 +20,13 @@ Public Class frmIssueList
     Public Sub New()
         InitializeComponent()
         ' The Load handler is attached here instead of through a Handles clause.
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmIssueList_Load
     End Sub
 
     ''' <summary>
     ''' TotalCount fills the page sizes, and selecting the first one runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmIssueList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -85,8 +85,7 @@ Public Class frmIssueList
     End Sub
 
     Private Sub txtSearch_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' --- Check if Enter key was pressed.
-        If Asc(e.KeyChar) = ("13") Then
+        If e.KeyChar = ControlChars.Cr Then
             ' --- Do Search.
             search()
 
@@ -98,7 +97,6 @@ Public Class frmIssueList
         Dim cmd As OleDbCommand = New OleDbCommand
         Dim da As OleDbDataAdapter = New OleDbDataAdapter
         Dim ds As New DataSet()
-        Dim rc As Integer = 0
 
         Dim blnCountarise100 As Boolean = False
         Dim intCount As Integer = 0
@@ -119,8 +117,8 @@ Public Class frmIssueList
             ' 50 per started 50, so 120 rows gives 50, 100, 150. From 500 rows up there is one
             ' step of 100 per started 100, so 1200 rows gives 100, 200, ... 1200. The largest
             ' size takes every row. At 50 rows or fewer only 50 is offered.
-            If Val(ds.Tables("Raw_count").Rows.Count) > 50 Then
-                Dim RecodeCount As Integer = Val(ds.Tables("Raw_count").Rows.Count)
+            If ds.Tables("Raw_count").Rows.Count > 50 Then
+                Dim RecodeCount As Integer = ds.Tables("Raw_count").Rows.Count
                 If RecodeCount >= 500 Then
                     blnCountarise100 = True
                     Do
@@ -174,8 +172,6 @@ Public Class frmIssueList
         Dim strbranch As String = ""
         Dim StrParty As String = ""
         Dim strAcNO As String = ""
-        Dim StrNotes As String = ""
-        Dim strRcvdAmount As String = ""
 
         Dim cmd1 As OleDbCommand = New OleDbCommand
         Dim da1 As OleDbDataAdapter = New OleDbDataAdapter
@@ -238,8 +234,8 @@ Public Class frmIssueList
     ''' The "No Data" label is shown or hidden on every grid repaint, following whether any rows
     ''' exist.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
-        If dgvRcpt.Rows.Count >= 1 = True Then
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+        If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else
             lblMsg.Visible = True
@@ -286,7 +282,7 @@ Public Class frmIssueList
     ''' When strAllwEsc is "True", closing is cancelled unless the last frmMessgage result was "Ok".
     ''' picClose and Esc ask just before they close, so it is their answer that is read here.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmIssueList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
             Else

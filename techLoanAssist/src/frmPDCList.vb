@@ -12,12 +12,12 @@ Public Class frmPDCList
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Me.Load, AddressOf frmReciptList_Load
+        AddHandler Me.Load, AddressOf frmPDCList_Load
     End Sub
     ''' <summary>
     ''' TotalCount fills cmbPages and sets its index, which runs the first search.
     ''' </summary>
-    Private Sub frmReciptList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPDCList_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         picLoading.Visible = False
         txtSearch.Text = ""
         TotalCount()
@@ -64,7 +64,6 @@ Public Class frmPDCList
     ''' cmbPages, and Val turns non-numeric text into 0.
     ''' </summary>
     Friend Sub search()
-        Dim drSearch As OleDbCommand
         ' Cleared first so a blank search reaches fillGrid with no leftover parameters.
         searchParams.Clear()
         If Validation.isBlank(txtSearch.Text) = True Then
@@ -87,8 +86,8 @@ Public Class frmPDCList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' 13 is Enter, so a search runs only when Enter is pressed, not on each keystroke.
-        If Asc(e.KeyChar) = 13 Then
+        ' A search runs only when Enter is pressed, not on each keystroke.
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub
@@ -102,7 +101,6 @@ Public Class frmPDCList
         Dim drConversionCount As New OleDbCommand
         Dim ConversionCountDap As New OleDbDataAdapter
         Dim ConversionCountDs As New DataSet
-        Dim ConversionCount As Integer = 0
         Dim _ValuesExceed As Boolean = False
         Dim Times500 As Integer = 0
         Try
@@ -114,8 +112,8 @@ Public Class frmPDCList
             drConversionCount.CommandText = "select PDC_ID from PDC_Details_tb "
             ConversionCountDap.SelectCommand = drConversionCount
             ConversionCountDap.Fill(ConversionCountDs, "Raw_count")
-            If (Val(ConversionCountDs.Tables("Raw_count").Rows.Count) > 50) Then
-                Dim _Temp1 As Integer = Val(ConversionCountDs.Tables("Raw_count").Rows.Count)
+            If (ConversionCountDs.Tables("Raw_count").Rows.Count > 50) Then
+                Dim _Temp1 As Integer = ConversionCountDs.Tables("Raw_count").Rows.Count
                 If (_Temp1 >= 500) Then
                     _ValuesExceed = True
                     ' The loop counts how many steps are needed to cover the total, rounding up.
@@ -166,8 +164,6 @@ Public Class frmPDCList
         Dim BranchName As String = ""
         Dim partyName As String = ""
         Dim AccNo As String = ""
-        Dim matchText As String = ""
-        Dim amount As String = ""
         Dim drBn As New OleDbCommand
         Dim daBn As New OleDbDataAdapter
         Dim dsBn As New DataSet
@@ -227,7 +223,7 @@ Public Class frmPDCList
 
     End Sub
 
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         ' The "No Data Exist" label overlays the grid and is shown or hidden on every repaint
         ' based on the row count.
         If dgvRcpt.Rows.Count >= 1 Then lblMsg.Visible = False Else lblMsg.Visible = True
@@ -243,7 +239,7 @@ Public Class frmPDCList
     ''' When strAllwEsc is "True", closing only goes ahead if the last frmMessgage dialog returned
     ''' "Ok". picClose_Click sets that value just before it calls Close.
     ''' </summary>
-    Private Sub frmReciptList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPDCList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
 
