@@ -27,9 +27,9 @@ Module Validation
         Dim iKeyAscii As Integer
         iKeyAscii = Asc(e.KeyChar)
         If Not IsAlphaNumeric(iKeyAscii) Then
-            ' Setting the character to Chr(0) discards the keystroke, because the ByRef change in
-            ' the check only alters the local copy.
-            e.KeyChar = Chr(0)
+            ' Setting the character to the null character discards the keystroke, because the ByRef
+            ' change in the check only alters the local copy.
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -37,7 +37,7 @@ Module Validation
         Dim iKeyAscii As Integer
         iKeyAscii = Asc(e.KeyChar)
         If Not IsNumeric(iKeyAscii) Then
-            e.KeyChar = Chr(0)
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 

@@ -30,7 +30,7 @@ Public Class frmChangePassWord
         lblUID.Text = strLoginID
         strEditPW = ""
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             sqlSelect.Connection = con
             sqlSelect.CommandText = "select User_Password from User_List_tb where UserID=?"

@@ -16,7 +16,7 @@ Public Class frmCmpDetails
             Dim da As New OleDbDataAdapter
             Dim ds As New DataSet
             Try
-                If con.State <> 0 Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
                 cmd.Connection = con
                 cmd.CommandText = "Select * from Company_Details_tb where CompId=?"
@@ -53,7 +53,7 @@ Public Class frmCmpDetails
         Dim cmd As New OleDbCommand
         Dim trans As OleDbTransaction = Nothing
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             trans = con.BeginTransaction
             cmd.Connection = con

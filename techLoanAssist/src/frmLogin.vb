@@ -23,7 +23,7 @@ Public Class frmLogin
         Dim da As New OleDbDataAdapter
         Dim ds As New DataSet
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from User_List_tb where User_Name=? and User_Password=? and User_Status='Active'"

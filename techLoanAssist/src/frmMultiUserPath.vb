@@ -11,7 +11,7 @@ Public Class frmMultiUserPath
         Dim cmd As New OleDbCommand
         txtPath.Text = ""
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select Path from MultiUser_Path"
@@ -55,7 +55,7 @@ Public Class frmMultiUserPath
     Private Sub savePath(ByVal strPath As String)
         Dim cmd As New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "delete from MultiUser_Path"

@@ -22,7 +22,7 @@ Partial Public Class frmNewMain
         Try
             ' con is shared across methods, so it is closed and then reopened to guarantee a fresh
             ' open state.
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "Select * from Working_dates where User_Id=?"
@@ -130,7 +130,7 @@ Partial Public Class frmNewMain
             Dim cmd As New OleDbCommand
             Dim ds As New DataSet
             Dim adp As New OleDbDataAdapter
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             Dim bounceCount, clearCount As Integer
             Dim cancelled, totPrcess As Integer
@@ -243,7 +243,7 @@ Partial Public Class frmNewMain
         Dim CmdDayChk As OleDbCommand
         CmdDayChk = New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             CmdDayChk.Connection = con
             CmdDayChk.CommandText = "Select IssueType from IssueCheque_Entry_tb"
@@ -254,7 +254,7 @@ Partial Public Class frmNewMain
             ' the rest, including the default-value updates.
             Try
 
-                If con.State <> 0 Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
                 CmdDayChk.Connection = con
                 CmdDayChk.CommandText = "ALTER TABLE IssueCheque_Entry_tb ADD COLUMN IssueType Text(100)"
@@ -485,7 +485,7 @@ Partial Public Class frmNewMain
         Dim ds As New DataSet
         Dim adp As New OleDbDataAdapter
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from SMTPdata_tb"
@@ -801,7 +801,7 @@ Partial Public Class frmNewMain
         Dim ds As New DataSet
         Dim adp As New OleDbDataAdapter
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             ' One joined row per company is expected. With no row, Rows(0) throws before any

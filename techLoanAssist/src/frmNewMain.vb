@@ -221,7 +221,7 @@ Partial Public Class frmNewMain
         Try
             iTimeMnu = 0
             strLogOffValue = ""
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from IdealTime_tb where UserID=?"
@@ -275,7 +275,7 @@ Partial Public Class frmNewMain
         strYearBKUP = Format(Date.Today, "yy")
         iCountTotBack = 0
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select BackUp_Day,BackUp_Time,BackUp_Path from AutoBackUp_db"

@@ -12,7 +12,7 @@ Public Class frmSMTPSetting
         txtEmail.Text = ""
         txtPass.Text = ""
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from SMTPdata_tb"
@@ -62,7 +62,7 @@ Public Class frmSMTPSetting
 
         Dim cmd As New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "delete from SMTPdata_tb"

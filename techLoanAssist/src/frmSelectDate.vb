@@ -21,7 +21,7 @@ Public Class frmSelectDate
         End If
         Dim cmd As New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             ' "Enabled" keeps the chosen year: WorkingDatesChecking replaces any other status with

@@ -46,7 +46,7 @@ Public Class frmUserDetails
             Dim da As New OleDbDataAdapter
             Dim ds As New DataSet
             Try
-                If con.State <> 0 Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
                 cmd.Connection = con
                 cmd.CommandText = "Select * from User_List_tb where UserID=?"
@@ -108,7 +108,7 @@ Public Class frmUserDetails
 
         Dim cmd As New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             ' Names compare without case (as Jet does); an edit does not match its own row.

@@ -61,8 +61,7 @@ Public Class frmUserList
         search()
     End Sub
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        ' Character 13 is Enter.
-        If Asc(e.KeyChar) = "13" Then
+        If e.KeyChar = ControlChars.Cr Then
             search()
         End If
     End Sub

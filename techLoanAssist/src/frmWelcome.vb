@@ -21,9 +21,9 @@ Public Class frmWelcome
         Dim ds As New DataSet
         Dim i As Integer = 0
         Try
-            ' A non-zero state means the shared connection is not Closed. Closing it first keeps
-            ' Open from failing on a connection that is already open.
-            If con.State <> 0 Then
+            ' Closing the shared connection first, unless it is Closed, keeps Open from failing on
+            ' a connection that is already open.
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -129,7 +129,7 @@ ds.Tables("Company_Details_tb").Rows(i)("Company_Name"))
             ' Only active employees are restricted by User_Control rows. Everyone else gets forms
             ' and reports enabled.
             If strLogType = "Employee" And strLogStatus = "Active" Then
-                If con.State <> 0 Then
+                If con.State <> ConnectionState.Closed Then
                     con.Close()
                 End If
                 con.Open()

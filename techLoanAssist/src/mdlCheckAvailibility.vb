@@ -6,7 +6,7 @@ Module mdlCheckAvailibility
         Dim selDa As New OleDbDataAdapter
         Dim selDs As New DataSet
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -32,7 +32,7 @@ Module mdlCheckAvailibility
         Dim selCmd As New OleDbCommand
         Dim selDa As OleDbDataReader
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -56,7 +56,7 @@ Module mdlCheckAvailibility
         Dim selCmd As New OleDbCommand
         Dim selDa As OleDbDataReader
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()

@@ -14,7 +14,7 @@ Module mdlCmbFunction
 
         Try
 
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -61,7 +61,7 @@ Module mdlCmbFunction
 
         Try
 
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -97,7 +97,7 @@ Module mdlCmbFunction
         Dim da1 As New OleDbDataAdapter
         Dim ds1 As New DataSet
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -157,7 +157,7 @@ Module mdlCmbFunction
 
         Dim intCount As Integer = 0
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()

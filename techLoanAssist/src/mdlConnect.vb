@@ -112,7 +112,7 @@ Module mdlConnect
         Dim selCmd As New OleDbCommand
         Dim selDa As OleDbDataReader
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()

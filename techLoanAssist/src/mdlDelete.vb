@@ -5,7 +5,7 @@ Module mdlDelete
         Dim con As New OleDbConnection(constr)
         Dim count As Integer = 0
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()

@@ -5,7 +5,7 @@ Module mdlInsertData
     Public Function insertData(ByVal colNM As String, ByVal tableNM As String, ByVal insertCols As String, ByVal ParamArray values() As Object) As Boolean
         Dim insCmd As New OleDbCommand
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
