@@ -164,7 +164,7 @@ Module Validation
         If Not dgv Is Nothing Then
             Dim intSlNo As Integer = 0
             Try
-                intSlNo = CInt(dgv.Rows.Count)
+                intSlNo = dgv.Rows.Count
             Catch ex As Exception
                 intSlNo = 0
             End Try

@@ -69,7 +69,7 @@ Partial Public Class frmNewMain
                     strInvYear = strWrkYrVal
                     ' strToYear is the start year. A working year that starts before the current
                     ' calendar year asks for a date, unless strChkedWrkDates is already set.
-                    If strToYear < CInt(Date.Today.Year) Then
+                    If strToYear < Date.Today.Year Then
 
                         If strChkedWrkDates = "" Then
                             frmSelectDate.ShowDialog(Me)
@@ -178,9 +178,9 @@ Partial Public Class frmNewMain
             ds.Tables("LabelDtls").Rows.Clear()
 
 
-            lblShowDlyClear.Text = Val(clearCount)
-            lblShowTotalProcess.Text = Val(totPrcess)
-            lblShowBounce.Text = Val(bounceCount)
+            lblShowDlyClear.Text = clearCount
+            lblShowTotalProcess.Text = totPrcess
+            lblShowBounce.Text = bounceCount
 
             cmd.CommandText = "select count(Issu_ChqID) as issued from IssueCheque_Entry_tb where Status='Issued'  and Cheque_Date<=#" & Format(Date.Today, "MM/dd/yyyy") & "#"
             adp.SelectCommand = cmd
@@ -226,9 +226,9 @@ Partial Public Class frmNewMain
         lblVersion.Text = "Version : " & Application.ProductVersion
         getSMTPSetting()
         ' The day, short month and two-digit year are stored as strings for the backup logic.
-        strDateBKUP = Convert.ToString(Format(Date.Today, "dd"))
-        strMonthBKUP = Convert.ToString(Format(Date.Today, "MMM"))
-        strYearBKUP = Convert.ToString(Format(Date.Today, "yy"))
+        strDateBKUP = Format(Date.Today, "dd")
+        strMonthBKUP = Format(Date.Today, "MMM")
+        strYearBKUP = Format(Date.Today, "yy")
 
         ' The auto-backup timer fires every 5000 ms, which is 5 seconds.
         timAutoBk.Interval = 5000

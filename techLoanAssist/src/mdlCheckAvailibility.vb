@@ -62,7 +62,7 @@ Module mdlCheckAvailibility
             con.Open()
             selCmd.Connection = con
             If condCol = "" And match = "" Then
-                selCmd.CommandText = "select " & coloName & " from " & tablName & ""
+                selCmd.CommandText = "select " & coloName & " from " & tablName
             Else
                 selCmd.CommandText = "select " & coloName & " from " & tablName & " where " & condCol & "=? "
                 selCmd.Parameters.AddWithValue("?", match)

@@ -27,7 +27,7 @@ Module mdlCmbFunction
             selDa.SelectCommand = selCmd
             selDa.Fill(selDs, "TableDtls")
 
-            If cmb.Name.ToString = "cmbBowRpt" Or cmb.Name.ToString = "cmbAdjRcptNo" Or cmb.Name.ToString = "cmbCustNm" Or cmb.Name.ToString = "cmbCust" Or cmb.Name.ToString = "cmbGrp" Or cmb.Name.ToString = "cmbEmailCompNm" Then
+            If cmb.Name = "cmbBowRpt" Or cmb.Name = "cmbAdjRcptNo" Or cmb.Name = "cmbCustNm" Or cmb.Name = "cmbCust" Or cmb.Name = "cmbGrp" Or cmb.Name = "cmbEmailCompNm" Then
                 bs.Add("All")
             End If
 
@@ -103,7 +103,7 @@ Module mdlCmbFunction
             con.Open()
             sCm.Connection = con
             If condCol = "" Then
-                sCm.CommandText = "select " & coloName & " as txt from " & tablName & ""
+                sCm.CommandText = "select " & coloName & " as txt from " & tablName
             Else
                 sCm.CommandText = "select " & coloName & " as txt from " & tablName & " where " & condCol
             End If
@@ -167,7 +167,7 @@ Module mdlCmbFunction
             selDa.Fill(selDs, "Bank")
             While intCount <= selDs.Tables("Bank").Rows.Count - 1
                 If intCount = 0 Then
-                    If cmb.Name.ToString = "cmbGrp" Or cmb.Name.ToString = "cmbCust" Then
+                    If cmb.Name = "cmbGrp" Or cmb.Name = "cmbCust" Then
                         cmb.Items.Add("All")
                     End If
                 End If

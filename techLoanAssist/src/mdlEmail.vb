@@ -84,7 +84,7 @@ Module mdlEmail
 
                 Dim strFileNameArr() As String = strFileName.Split(",")
                 For i As Integer = 0 To strFileNameArr.Length - 1
-                    If strFileNameArr(i).ToString = "" Then
+                    If strFileNameArr(i) = "" Then
                         Continue For
                     End If
                     mailAttachment = New Attachment(strFileNameArr(i))
@@ -102,7 +102,7 @@ Module mdlEmail
                 Return "Done"
             End Using
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
     End Function
 
