@@ -248,8 +248,7 @@ Module Validation
                 [Stream].Close()
             End If
         End Try
-        Bpp_1 = hBpp * 8
-        Return Bpp_1
+        Return hBpp * 8
     End Function
 
 

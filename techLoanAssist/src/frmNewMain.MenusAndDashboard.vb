@@ -80,9 +80,7 @@ Partial Public Class frmNewMain
                     ' January to March belong to the financial year that began in the previous
                     ' calendar year. So a date in February 2024 yields 2023 as the start year.
                     If Date.Today.Month <= 3 Then
-                        Dim strToYrInt As Integer
-                        strToYrInt = Val(DateTime.Today.Year) - 1
-                        strWorkingYrForApplication = strToYrInt
+                        strWorkingYrForApplication = Date.Today.Year - 1
 
                     Else
                         strWorkingYrForApplication = Date.Today.Year
@@ -207,7 +205,6 @@ Partial Public Class frmNewMain
 
         Me.Size = New Size(wid, hi)
         Dim leftWid, hgt As Integer
-        Dim leftLbl As Integer
         ' With the requested size applied, this is 10 and 5, giving a small offset. Location is
         ' set again from the working area further down.
         leftWid = wid + 10 - Me.Width
@@ -217,13 +214,11 @@ Partial Public Class frmNewMain
         pnlAllCont.Size = New Size(wid - 80, hi - 150)
         pnlModeDetails.Size = New Size(pnlTop.Width, pnlModeDetails.Height)
 
-        leftLbl = lblCompNm.Left + lblCompNm.Width
         lblVersion.Text = "Version : " & Application.ProductVersion
         lblLogNm.Text = "Hi, " & strLoginNm
         showDataOnLables()
 
         TodaysDay = DateTime.Now.DayOfWeek.ToString
-        lblVersion.Text = "Version : " & Application.ProductVersion
         getSMTPSetting()
         ' The day, short month and two-digit year are stored as strings for the backup logic.
         strDateBKUP = Format(Date.Today, "dd")

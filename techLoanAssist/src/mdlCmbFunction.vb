@@ -5,8 +5,7 @@ Module mdlCmbFunction
 
         cmb.Text = ""
         Dim selCmd As New OleDbCommand
-        Dim bs1 As New BindingSource
-        cmb.DataSource = bs1
+        cmb.DataSource = New BindingSource
         Dim bs As New BindingSource
         Dim intCount As Integer = 0
         Dim selDa As New OleDbDataAdapter

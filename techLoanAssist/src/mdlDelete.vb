@@ -3,7 +3,6 @@ Module mdlDelete
     Public Function deleData(ByVal tableNM As String, ByVal ColumnNM As String) As Boolean
         Dim delCmd As New OleDbCommand
         Dim con As New OleDbConnection(constr)
-        Dim count As Integer = 0
         Try
             If con.State <> ConnectionState.Closed Then
                 con.Close()
@@ -11,8 +10,7 @@ Module mdlDelete
             con.Open()
             delCmd.Connection = con
             delCmd.CommandText = "delete from " & tableNM & " where " & ColumnNM
-            count = delCmd.ExecuteNonQuery
-            If count > 0 Then
+            If delCmd.ExecuteNonQuery > 0 Then
                 deleData = True
             Else
                 deleData = False

@@ -17,8 +17,7 @@ Module mdlEmail
             Using message As New MailMessage
                 message.IsBodyHtml = True
                 message.From = New MailAddress(strEmailFrom)
-                Dim strAllToEmail As String = ""
-                strAllToEmail = strToEmail
+                Dim strAllToEmail As String = strToEmail
                 If strAltEmail <> "" Then
                     strAllToEmail = strAllToEmail + "," + strAltEmail
                 End If
@@ -67,8 +66,7 @@ Module mdlEmail
             Using message As New MailMessage
                 message.IsBodyHtml = True
                 message.From = New MailAddress(strEmailFrom)
-                Dim strAllToEmail As String = ""
-                strAllToEmail = strToEmail
+                Dim strAllToEmail As String = strToEmail
                 If strAltEmail <> "" Then
                     strAllToEmail = strAllToEmail + "," + strAltEmail
                 End If
