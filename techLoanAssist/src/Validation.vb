@@ -123,18 +123,18 @@ Module Validation
         frmMessgage.btnClose.Visible = False
         frmMessgage.btnOk.Visible = True
         frmMessgage.btnOk.Text = "Ok"
-        Dim signInType As Integer = 0
+        Dim iMatchCount As Integer = 0
         ' The count starts at -1 and rises with each matching item, so it stays -1 only when
         ' nothing in the list matches. Empty text passes, and every path that does not show the
         ' message returns False.
         If cmb.Text <> "" Then
-            signInType = -1
+            iMatchCount = -1
             For I As Integer = 0 To cmb.Items.Count - 1
                 If cmb.Text = cmb.Items(I).ToString() Then
-                    signInType = signInType + 1
+                    iMatchCount = iMatchCount + 1
                 End If
             Next
-            If signInType = -1 Then
+            If iMatchCount = -1 Then
                 frmMessgage.lblMessage.Text = "Please Select Valid " & strMsg
                 frmMessgage.ShowDialog()
                 Return True

@@ -73,7 +73,7 @@ Public Class frmUserList
         Dim iCmdEmp As New OleDbCommand
         Dim iDastEmp As New OleDbDataAdapter
         Dim iDsetEmp As New DataSet
-        Dim HTISmallest As Boolean = False
+        Dim blnmore500 As Boolean = False
         Dim BndrCount As Integer = 0
         Try
             cmbPages.Items.Clear()
@@ -86,7 +86,7 @@ Public Class frmUserList
             If iDsetEmp.Tables("Raw_count").Rows.Count > 50 Then
                 Dim newTot As Integer = iDsetEmp.Tables("Raw_count").Rows.Count
                 If newTot >= 500 Then
-                    HTISmallest = True
+                    blnmore500 = True
                     Do
                         BndrCount = BndrCount + 1
                         newTot = newTot - 500
@@ -98,7 +98,7 @@ Public Class frmUserList
                     Loop While newTot > 0
                 End If
                 For i = 1 To BndrCount
-                    If HTISmallest = True Then
+                    If blnmore500 = True Then
                         cmbPages.Items.Add(i * 100)
                     Else
                         cmbPages.Items.Add(i * 50)
@@ -149,7 +149,7 @@ Public Class frmUserList
     ''' <summary>
     ''' The "No Data Exist" label covers the grid whenever it has no rows.
     ''' </summary>
-    Private Sub dgvSup_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
+    Private Sub dgvRcpt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvRcpt.Paint
         If dgvRcpt.Rows.Count >= 1 Then
             lblMsg.Visible = False
         Else

@@ -30,7 +30,7 @@ Module mdlCheckAvailibility
     Public Function isNothingPresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
         Dim con As New OleDbConnection(constr)
         Dim selCmd As New OleDbCommand
-        Dim selDa As OleDbDataReader
+        Dim selDr As OleDbDataReader
         Try
             If con.State <> ConnectionState.Closed Then
                 con.Close()
@@ -39,8 +39,8 @@ Module mdlCheckAvailibility
             selCmd.Connection = con
             selCmd.CommandText = "select " & coloName & " from " & tablName & " where " & condCol & " not in (?) "
             selCmd.Parameters.AddWithValue("?", match)
-            selDa = selCmd.ExecuteReader
-            If selDa.Read Then
+            selDr = selCmd.ExecuteReader
+            If selDr.Read Then
                 isNothingPresent = True
             Else
                 isNothingPresent = False
@@ -54,7 +54,7 @@ Module mdlCheckAvailibility
     Public Function isValuePresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
         Dim con As New OleDbConnection(constr)
         Dim selCmd As New OleDbCommand
-        Dim selDa As OleDbDataReader
+        Dim selDr As OleDbDataReader
         Try
             If con.State <> ConnectionState.Closed Then
                 con.Close()
@@ -68,8 +68,8 @@ Module mdlCheckAvailibility
                 selCmd.Parameters.AddWithValue("?", match)
             End If
 
-            selDa = selCmd.ExecuteReader
-            If selDa.Read Then
+            selDr = selCmd.ExecuteReader
+            If selDr.Read Then
                 isValuePresent = True
             Else
                 isValuePresent = False

@@ -110,7 +110,7 @@ Module mdlConnect
     Public Function connection()
         Dim con As New OleDbConnection(constrTemp)
         Dim selCmd As New OleDbCommand
-        Dim selDa As OleDbDataReader
+        Dim selDr As OleDbDataReader
         Try
             If con.State <> ConnectionState.Closed Then
                 con.Close()
@@ -118,9 +118,9 @@ Module mdlConnect
             con.Open()
             selCmd.Connection = con
             selCmd.CommandText = "select Path from MultiUser_Path"
-            selDa = selCmd.ExecuteReader
-            If selDa.Read Then
-                Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & selDa("Path") & ";Jet OLEDB:Database Password=YOUR_SHARED_DB_PASSWORD"
+            selDr = selCmd.ExecuteReader
+            If selDr.Read Then
+                Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & selDr("Path") & ";Jet OLEDB:Database Password=YOUR_SHARED_DB_PASSWORD"
             Else
                 Return constrTemp
             End If
