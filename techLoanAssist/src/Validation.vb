@@ -27,9 +27,9 @@ Module Validation
         Dim iKeyAscii As Integer
         iKeyAscii = Asc(e.KeyChar)
         If Not IsAlphaNumeric(iKeyAscii) Then
-            ' Setting the character to Chr(0) discards the keystroke, because the ByRef change in
-            ' the check only alters the local copy.
-            e.KeyChar = Chr(0)
+            ' Setting the character to the null character discards the keystroke, because the ByRef
+            ' change in the check only alters the local copy.
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -37,7 +37,7 @@ Module Validation
         Dim iKeyAscii As Integer
         iKeyAscii = Asc(e.KeyChar)
         If Not IsNumeric(iKeyAscii) Then
-            e.KeyChar = Chr(0)
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -123,18 +123,18 @@ Module Validation
         frmMessgage.btnClose.Visible = False
         frmMessgage.btnOk.Visible = True
         frmMessgage.btnOk.Text = "Ok"
-        Dim signInType As Integer = 0
+        Dim iMatchCount As Integer = 0
         ' The count starts at -1 and rises with each matching item, so it stays -1 only when
         ' nothing in the list matches. Empty text passes, and every path that does not show the
         ' message returns False.
         If cmb.Text <> "" Then
-            signInType = -1
+            iMatchCount = -1
             For I As Integer = 0 To cmb.Items.Count - 1
                 If cmb.Text = cmb.Items(I).ToString() Then
-                    signInType = signInType + 1
+                    iMatchCount = iMatchCount + 1
                 End If
             Next
-            If signInType = -1 Then
+            If iMatchCount = -1 Then
                 frmMessgage.lblMessage.Text = "Please Select Valid " & strMsg
                 frmMessgage.ShowDialog()
                 Return True
@@ -164,7 +164,7 @@ Module Validation
         If Not dgv Is Nothing Then
             Dim intSlNo As Integer = 0
             Try
-                intSlNo = CInt(dgv.Rows.Count)
+                intSlNo = dgv.Rows.Count
             Catch ex As Exception
                 intSlNo = 0
             End Try
@@ -248,8 +248,7 @@ Module Validation
                 [Stream].Close()
             End If
         End Try
-        Bpp_1 = hBpp * 8
-        Return Bpp_1
+        Return hBpp * 8
     End Function
 
 

@@ -22,7 +22,7 @@ Partial Public Class frmNewMain
         Try
             ' con is shared across methods, so it is closed and then reopened to guarantee a fresh
             ' open state.
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "Select * from Working_dates where User_Id=?"
@@ -69,7 +69,7 @@ Partial Public Class frmNewMain
                     strInvYear = strWrkYrVal
                     ' strToYear is the start year. A working year that starts before the current
                     ' calendar year asks for a date, unless strChkedWrkDates is already set.
-                    If strToYear < CInt(Date.Today.Year) Then
+                    If strToYear < Date.Today.Year Then
 
                         If strChkedWrkDates = "" Then
                             frmSelectDate.ShowDialog(Me)
@@ -80,9 +80,7 @@ Partial Public Class frmNewMain
                     ' January to March belong to the financial year that began in the previous
                     ' calendar year. So a date in February 2024 yields 2023 as the start year.
                     If Date.Today.Month <= 3 Then
-                        Dim strToYrInt As Integer
-                        strToYrInt = Val(DateTime.Today.Year) - 1
-                        strWorkingYrForApplication = strToYrInt
+                        strWorkingYrForApplication = Date.Today.Year - 1
 
                     Else
                         strWorkingYrForApplication = Date.Today.Year
@@ -130,7 +128,7 @@ Partial Public Class frmNewMain
             Dim cmd As New OleDbCommand
             Dim ds As New DataSet
             Dim adp As New OleDbDataAdapter
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             Dim bounceCount, clearCount As Integer
             Dim cancelled, totPrcess As Integer
@@ -178,9 +176,9 @@ Partial Public Class frmNewMain
             ds.Tables("LabelDtls").Rows.Clear()
 
 
-            lblShowDlyClear.Text = Val(clearCount)
-            lblShowTotalProcess.Text = Val(totPrcess)
-            lblShowBounce.Text = Val(bounceCount)
+            lblShowDlyClear.Text = clearCount
+            lblShowTotalProcess.Text = totPrcess
+            lblShowBounce.Text = bounceCount
 
             cmd.CommandText = "select count(Issu_ChqID) as issued from IssueCheque_Entry_tb where Status='Issued'  and Cheque_Date<=#" & Format(Date.Today, "MM/dd/yyyy") & "#"
             adp.SelectCommand = cmd
@@ -207,7 +205,6 @@ Partial Public Class frmNewMain
 
         Me.Size = New Size(wid, hi)
         Dim leftWid, hgt As Integer
-        Dim leftLbl As Integer
         ' With the requested size applied, this is 10 and 5, giving a small offset. Location is
         ' set again from the working area further down.
         leftWid = wid + 10 - Me.Width
@@ -217,18 +214,16 @@ Partial Public Class frmNewMain
         pnlAllCont.Size = New Size(wid - 80, hi - 150)
         pnlModeDetails.Size = New Size(pnlTop.Width, pnlModeDetails.Height)
 
-        leftLbl = lblCompNm.Left + lblCompNm.Width
         lblVersion.Text = "Version : " & Application.ProductVersion
         lblLogNm.Text = "Hi, " & strLoginNm
         showDataOnLables()
 
         TodaysDay = DateTime.Now.DayOfWeek.ToString
-        lblVersion.Text = "Version : " & Application.ProductVersion
         getSMTPSetting()
         ' The day, short month and two-digit year are stored as strings for the backup logic.
-        strDateBKUP = Convert.ToString(Format(Date.Today, "dd"))
-        strMonthBKUP = Convert.ToString(Format(Date.Today, "MMM"))
-        strYearBKUP = Convert.ToString(Format(Date.Today, "yy"))
+        strDateBKUP = Format(Date.Today, "dd")
+        strMonthBKUP = Format(Date.Today, "MMM")
+        strYearBKUP = Format(Date.Today, "yy")
 
         ' The auto-backup timer fires every 5000 ms, which is 5 seconds.
         timAutoBk.Interval = 5000
@@ -243,7 +238,7 @@ Partial Public Class frmNewMain
         Dim CmdDayChk As OleDbCommand
         CmdDayChk = New OleDbCommand
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             CmdDayChk.Connection = con
             CmdDayChk.CommandText = "Select IssueType from IssueCheque_Entry_tb"
@@ -254,7 +249,7 @@ Partial Public Class frmNewMain
             ' the rest, including the default-value updates.
             Try
 
-                If con.State <> 0 Then con.Close()
+                If con.State <> ConnectionState.Closed Then con.Close()
                 con.Open()
                 CmdDayChk.Connection = con
                 CmdDayChk.CommandText = "ALTER TABLE IssueCheque_Entry_tb ADD COLUMN IssueType Text(100)"
@@ -485,7 +480,7 @@ Partial Public Class frmNewMain
         Dim ds As New DataSet
         Dim adp As New OleDbDataAdapter
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             cmd.CommandText = "select * from SMTPdata_tb"
@@ -801,7 +796,7 @@ Partial Public Class frmNewMain
         Dim ds As New DataSet
         Dim adp As New OleDbDataAdapter
         Try
-            If con.State <> 0 Then con.Close()
+            If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             cmd.Connection = con
             ' One joined row per company is expected. With no row, Rows(0) throws before any

@@ -6,7 +6,7 @@ Module mdlCheckAvailibility
         Dim selDa As New OleDbDataAdapter
         Dim selDs As New DataSet
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -30,17 +30,17 @@ Module mdlCheckAvailibility
     Public Function isNothingPresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
         Dim con As New OleDbConnection(constr)
         Dim selCmd As New OleDbCommand
-        Dim selDa As OleDbDataReader
+        Dim selDr As OleDbDataReader
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
             selCmd.Connection = con
             selCmd.CommandText = "select " & coloName & " from " & tablName & " where " & condCol & " not in (?) "
             selCmd.Parameters.AddWithValue("?", match)
-            selDa = selCmd.ExecuteReader
-            If selDa.Read Then
+            selDr = selCmd.ExecuteReader
+            If selDr.Read Then
                 isNothingPresent = True
             Else
                 isNothingPresent = False
@@ -54,22 +54,22 @@ Module mdlCheckAvailibility
     Public Function isValuePresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
         Dim con As New OleDbConnection(constr)
         Dim selCmd As New OleDbCommand
-        Dim selDa As OleDbDataReader
+        Dim selDr As OleDbDataReader
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
             selCmd.Connection = con
             If condCol = "" And match = "" Then
-                selCmd.CommandText = "select " & coloName & " from " & tablName & ""
+                selCmd.CommandText = "select " & coloName & " from " & tablName
             Else
                 selCmd.CommandText = "select " & coloName & " from " & tablName & " where " & condCol & "=? "
                 selCmd.Parameters.AddWithValue("?", match)
             End If
 
-            selDa = selCmd.ExecuteReader
-            If selDa.Read Then
+            selDr = selCmd.ExecuteReader
+            If selDr.Read Then
                 isValuePresent = True
             Else
                 isValuePresent = False

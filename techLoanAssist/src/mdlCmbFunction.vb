@@ -5,8 +5,7 @@ Module mdlCmbFunction
 
         cmb.Text = ""
         Dim selCmd As New OleDbCommand
-        Dim bs1 As New BindingSource
-        cmb.DataSource = bs1
+        cmb.DataSource = New BindingSource
         Dim bs As New BindingSource
         Dim intCount As Integer = 0
         Dim selDa As New OleDbDataAdapter
@@ -14,7 +13,7 @@ Module mdlCmbFunction
 
         Try
 
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -27,7 +26,7 @@ Module mdlCmbFunction
             selDa.SelectCommand = selCmd
             selDa.Fill(selDs, "TableDtls")
 
-            If cmb.Name.ToString = "cmbBowRpt" Or cmb.Name.ToString = "cmbAdjRcptNo" Or cmb.Name.ToString = "cmbCustNm" Or cmb.Name.ToString = "cmbCust" Or cmb.Name.ToString = "cmbGrp" Or cmb.Name.ToString = "cmbEmailCompNm" Then
+            If cmb.Name = "cmbBowRpt" Or cmb.Name = "cmbAdjRcptNo" Or cmb.Name = "cmbCustNm" Or cmb.Name = "cmbCust" Or cmb.Name = "cmbGrp" Or cmb.Name = "cmbEmailCompNm" Then
                 bs.Add("All")
             End If
 
@@ -61,7 +60,7 @@ Module mdlCmbFunction
 
         Try
 
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -97,13 +96,13 @@ Module mdlCmbFunction
         Dim da1 As New OleDbDataAdapter
         Dim ds1 As New DataSet
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
             sCm.Connection = con
             If condCol = "" Then
-                sCm.CommandText = "select " & coloName & " as txt from " & tablName & ""
+                sCm.CommandText = "select " & coloName & " as txt from " & tablName
             Else
                 sCm.CommandText = "select " & coloName & " as txt from " & tablName & " where " & condCol
             End If
@@ -157,7 +156,7 @@ Module mdlCmbFunction
 
         Dim intCount As Integer = 0
         Try
-            If con.State <> 0 Then
+            If con.State <> ConnectionState.Closed Then
                 con.Close()
             End If
             con.Open()
@@ -167,7 +166,7 @@ Module mdlCmbFunction
             selDa.Fill(selDs, "Bank")
             While intCount <= selDs.Tables("Bank").Rows.Count - 1
                 If intCount = 0 Then
-                    If cmb.Name.ToString = "cmbGrp" Or cmb.Name.ToString = "cmbCust" Then
+                    If cmb.Name = "cmbGrp" Or cmb.Name = "cmbCust" Then
                         cmb.Items.Add("All")
                     End If
                 End If

@@ -17,8 +17,7 @@ Module mdlEmail
             Using message As New MailMessage
                 message.IsBodyHtml = True
                 message.From = New MailAddress(strEmailFrom)
-                Dim strAllToEmail As String = ""
-                strAllToEmail = strToEmail
+                Dim strAllToEmail As String = strToEmail
                 If strAltEmail <> "" Then
                     strAllToEmail = strAllToEmail + "," + strAltEmail
                 End If
@@ -67,8 +66,7 @@ Module mdlEmail
             Using message As New MailMessage
                 message.IsBodyHtml = True
                 message.From = New MailAddress(strEmailFrom)
-                Dim strAllToEmail As String = ""
-                strAllToEmail = strToEmail
+                Dim strAllToEmail As String = strToEmail
                 If strAltEmail <> "" Then
                     strAllToEmail = strAllToEmail + "," + strAltEmail
                 End If
@@ -84,7 +82,7 @@ Module mdlEmail
 
                 Dim strFileNameArr() As String = strFileName.Split(",")
                 For i As Integer = 0 To strFileNameArr.Length - 1
-                    If strFileNameArr(i).ToString = "" Then
+                    If strFileNameArr(i) = "" Then
                         Continue For
                     End If
                     mailAttachment = New Attachment(strFileNameArr(i))
@@ -102,7 +100,7 @@ Module mdlEmail
                 Return "Done"
             End Using
         Catch ex As Exception
-            Return ex.Message.ToString
+            Return ex.Message
         End Try
     End Function
 
